@@ -1,0 +1,36 @@
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+
+Public NotInheritable Class FirstReport
+    Inherits ReportClass
+
+	Public Overrides Property ResourceName() As String
+		Get
+			Return "CrystalReport2.rpt"
+		End Get
+		Set
+			' Do nothing
+		End Set
+	End Property
+
+	Public Overrides Property NewGenerator() As Boolean
+		Get
+			Return true
+		End Get
+		Set
+			' Do nothing
+		End Set
+	End Property
+
+	Public Overrides Property FullResourceName() As String
+		Get
+			' This is the namespace-qualified form of ResourceName, and both must name the same
+			' embedded report file.
+			Return "SELNEZO2007.CrystalReport2.rpt"
+		End Get
+		Set
+			' Do nothing
+		End Set
+	End Property
+
+End Class

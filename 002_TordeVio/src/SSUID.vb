@@ -1,0 +1,27 @@
+Imports System.Management
+
+Public Class SSUID
+
+
+    ''' <summary>
+    ''' Queries are for things as general like graphic card, processor type, hard drive type, etc. A reliable way to identify
+    ''' a machine.
+    ''' </summary>
+    ''' <returns>The processor ID on the system</returns>
+    Public Function GetMachineUniqueID() As String
+        Dim query As New ObjectQuery("SELECT * FROM WIN32_PROCESSOR")
+        Dim gsmLookup As New ManagementObjectSearcher(query)
+        Dim moc As ManagementObjectCollection = gsmLookup.Get()
+        Dim FinalString As String = String.Empty
+
+        ' Each pass overwrites FinalString. With several processors the last one returned wins,
+        ' and with none the result is an empty string.
+        For Each mo As ManagementObject In moc
+            FinalString = CStr(mo("PROCESSORID"))
+        Next
+
+        Return FinalString
+
+    End Function
+
+End Class

@@ -12,3 +12,17 @@ Friend Module AppSettingsAccessor
         Return My.MySettings.Default
     End Function
 End Module
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.SELNEZO2007.My.MySettings
+            Get
+                Return AppSettingsAccessor.GetSettings()
+            End Get
+        End Property
+    End Module
+End Namespace

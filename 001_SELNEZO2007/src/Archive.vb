@@ -96,7 +96,7 @@ Public Class Archive
 BackupDatabase:
             Try
                 Try
-                    DS_.Kill(Main.GetDirectory & StringLookup.GetString(707896442))
+                    DS_.WriteXml(Main.GetDirectory & StringLookup.GetString(707896442))
                 Catch
                     If Not Directory.Exists(Main.GetDirectory & StringLookup.GetString(707896195)) Then
                         Directory.CreateDirectory(Main.GetDirectory & StringLookup.GetString(707896195))
@@ -455,7 +455,7 @@ BackupDatabase:
 SaveArchive:
             Try
                 Try
-                    DS.Kill(Main.GetDirectory & StringLookup.GetString(707896442))
+                    DS.WriteXml(Main.GetDirectory & StringLookup.GetString(707896442))
                 Catch
                     If Not Directory.Exists(Main.GetDirectory & StringLookup.GetString(707896195)) Then
                         Directory.CreateDirectory(Main.GetDirectory & StringLookup.GetString(707896195))

@@ -968,4 +968,51 @@ Continue_Row:       If Main.StopLoop Then
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Writes the import grid's rows that carry no error to the database table they came from;
+    ''' for the file table, each written file's entries in If_Import go in with it. A row whose key
+    ''' is already in the database updates it, any other row is added. Current_Adapter writes
+    ''' them, so each row is time-stamped.
+    ''' </summary>
+    Private Sub ImportButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Main.CheckState Then
+            Exit Sub
+        Else
+            Main.BusyState = True
+        End If
+        Main.SetStatusMessage("Importing data")
+        Dim Rows As New List(Of DataRow)
+        Dim Entries As New List(Of DataRow)
+        Try
+            For Each GridRow As DataGridViewRow In ImportGrid.Rows
+                If Not GridRow.IsNewRow AndAlso GridRow.ErrorText = String.Empty Then
+                    Rows.Add(CType(GridRow.DataBoundItem, DataRowView).Row)
+                    If ImportTable_View.DataMember = Master_Details Then
+                        Entries.AddRange(ImportTable.Tables(If_Import).Select(Main_Files_List & " = '" & GridRow.Cells(MasterFileID).Value & singleqote))
+                    End If
+                End If
+            Next
+            WriteRows(ImportTable_View.DataMember, Rows)
+            If Entries.Count > 0 Then WriteRows(If_Import, Entries)
+            Dialogs.MessageBox("Import complete", 3, 0, False, DialogResult.OK)
+        Catch
+            Dialogs.MessageBox("Error Importing Data", 3, 0, False, DialogResult.OK)
+            Main.CreateDump()
+        End Try
+        Main.BusyState = False
+        Main.ClearStatusMessage()
+    End Sub
+
+    Private Sub WriteRows(ByVal TableName As String, ByVal Rows As List(Of DataRow))
+        Current_Adapter.SelectCommand.CommandText = "SELECT * FROM " & TableName
+        Current_Adapter.SelectCommand.Parameters.Clear()
+        SELNEZOTable.Tables(TableName).Clear()
+        Current_Adapter.Fill(SELNEZOTable.Tables(TableName))
+        Main.GetAdaptorCommands(Current_Adapter)
+        For Each Row As DataRow In Rows
+            SELNEZOTable.Tables(TableName).LoadDataRow(Row.ItemArray, LoadOption.Upsert)
+        Next
+        Current_Adapter.Update(SELNEZOTable.Tables(TableName))
+    End Sub
+
 End Class

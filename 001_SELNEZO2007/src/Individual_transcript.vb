@@ -78,7 +78,7 @@ Public Class Individual_transcript
         Dim Temp As String = String.Empty
         ' The combo text is looked up in the profile table; an empty result leads to the notice
         ' below.
-        Temp = Me.DataSet.GiveValue(StringTable.GetString(707898647), StringTable.GetString(707897805), StringTable.GetString(707895483), Me.StudentComboBox.Text).Value
+        Temp = Me.DataSet.GiveValue(StringTable.GetString(707898647), StringTable.GetString(707897805), StringTable.GetString(707895483), Me.StudentComboBox.Text).Label
         'Check if the student ID is null 
         If Temp <> String.Empty Then
 

@@ -63,6 +63,18 @@ Partial Public Class Main
   Friend WithEvents SecurityMenuItem As System.Windows.Forms.ToolStripMenuItem
   Friend WithEvents FortyThirdMenuItem As System.Windows.Forms.ToolStripMenuItem
   Friend WithEvents FortyFourthMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents TopFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents EighthMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents NinthMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents SeventeenthMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents TwentyEighthMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ThirtiethMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents FortySecondMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents HelpTopMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents HelpExtraMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToggleMenuItem As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents UsersMenuItem As System.Windows.Forms.ToolStripMenuItem
 #End Region
 
 End Class

@@ -335,6 +335,7 @@ LoopAgain:
         Dim Final_Grade As String
         Dim My_Credits As CreditSummary
         MyHelpAdapter = New SqlDataAdapter(SQL_GPA.Calcul_Grade(Student_ID), MyConnection)
+        MyHelpAdapter.SelectCommand.Parameters.AddWithValue("@StudentID", Student_ID)
         MyHelpAdapter_Final = New SqlDataAdapter("SELECT * FROM Stbl_CreditsDone WHERE StudentID=@StudentID", MyConnection)
         MyHelpAdapter_Final.SelectCommand.Parameters.AddWithValue("@StudentID", Student_ID)
         MyHelpSRMdb = New BackupDataSet(GetFilePath)

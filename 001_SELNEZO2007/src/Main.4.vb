@@ -501,14 +501,14 @@ Partial Public Class Main
     End Sub
 
     Public Sub SetStatusMessage(ByVal MyMessage As String)
-        Me.Toolstrip1_statuslabel.Text = MyMessage
+        Me.StatusLabel.Text = MyMessage
         ' Refresh repaints at once so the text shows during long work on the UI thread.
         Me.Refresh()
 
 
     End Sub
     Public Sub ClearStatusMessage()
-        Me.Toolstrip1_statuslabel.Text = String.Empty
+        Me.StatusLabel.Text = String.Empty
         Me.Refresh()
     End Sub
 End Class

@@ -171,8 +171,8 @@ Partial Public Class Main
 
                             _currentKey = StringTable.GetWord(707898001)
 
-                            My.Forms.SVBasin.Mode = True
-                            My.Forms.SVBasin.ShowDialog()
+                            My.Forms.User_Manager.Mode = True
+                            My.Forms.User_Manager.ShowDialog()
 
                             Me.ProgressBar.Value = 65
 
@@ -216,12 +216,12 @@ Partial Public Class Main
                 SetStatusMessage(StringTable.GetWord(707917881))
                 _configValue = StringTable.GetWord(707917913)
 
-                My.Forms.ApplicationAccount.GetMode = True
+                My.Forms.School_Unit_Manager.GetMode = True
 
                 ' Exceptions from the account dialog are swallowed so the remaining setup steps
                 ' still run.
                 Try
-                    My.Forms.ApplicationAccount.ShowDialog()
+                    My.Forms.School_Unit_Manager.ShowDialog()
 
                 Catch
                     ' User clicked the cmd_Cancel button on the
@@ -384,7 +384,7 @@ Partial Public Class Main
 
                         ' The loop ends only when the serial matches the returned Password and
                         ' Notes is empty.
-                        If Not (My.Forms.SVConfig.txt_Serial.Text <> _permissions.Password Or _
+                        If Not (My.Forms.SVConfig.txt_Serial.Text <> _permissions.FullName Or _
                             _permissions.Notes <> String.Empty) Then
 
                             Exit Do
@@ -687,7 +687,7 @@ Partial Public Class Main
         ByVal e As EventArgs)
 
         ' The toolbar's visibility always follows the menu item's check mark.
-        Me.MainToolStrip.Visible = Menu_View_Toolbar_MenuItem.Checked
+        Me.MainToolStrip.Visible = Me.ToggleMenuItem.Checked
 
     End Sub
 
@@ -696,7 +696,7 @@ Partial Public Class Main
         ByVal e As EventArgs)
 
         ' The status strip's visibility follows RedoMenuItem's check mark.
-        StatusStripMain.Visible = _
+        StatusStrip.Visible = _
             Me.RedoMenuItem.Checked
 
     End Sub

@@ -340,7 +340,7 @@ Retry:
                 Str2 = MessageDialogs.DecryptText(Str2.Key, My.Resources.Language.DNSCPWD, String.Empty)
                 Str3 = MessageDialogs.DecryptText(Str3.Key, My.Resources.Language.DNSCPWD, String.Empty)
 
-                Str4.Key = MessageDialogs.DecryptText(Str3.Key, Str2.Key)
+                Str4.Key = MessageDialogs.DecryptText(Str3.Key, Str2.Key).Key
 
                 If Str4.Key = Str1.Key And Str1.Value = MessageDialogs.GetUniqueMac Then
 
@@ -370,7 +370,7 @@ Retry:
 
                     End If
 
-                    My.Forms.LicenseAgreement.ShowDialog()
+                    My.Forms.Terms.ShowDialog()
                     If Not _isSaved Then
                         Application.Exit()
                         Result1 = My.Resources.Language.LICENSE_NOT_ACCEPTED

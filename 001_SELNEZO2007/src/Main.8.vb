@@ -151,7 +151,7 @@ Partial Public Class Main
 
     Private Sub OpenRegistrationDialog(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            AddEditLicense.ShowDialog()
+            Registration_Manager.ShowDialog()
             ' Register is read after the dialog closes. Success disables both menu items.
             If Register Then
                 ThirtyFirstMenuItem.Enabled = False

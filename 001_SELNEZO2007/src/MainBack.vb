@@ -401,7 +401,7 @@ NextStudent:
         If StudentsFlagged Then
             SetStatusMessage(StringLookup.GetString(707910838))
             BusyState = False
-            My.Forms.GraduationSummary.ShowDialog()
+            My.Forms.Promote_Exception.ShowDialog()
         End If
 
         Dialogs.DisplayInformationMessage(StringLookup.GetString(707910905), 3, 0, False, Windows.Forms.DialogResult.OK)

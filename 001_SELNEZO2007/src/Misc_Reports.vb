@@ -782,9 +782,9 @@ Summary_Base:
 LoadFil_1:
         Try
             Main.SetStatusMessage(CPV)
-            SELNEZOReportForm.Info = ReportResult
-            SELNEZOReportForm.Table = Tab_Name
-            SELNEZOReportForm.ShowDialog()
+            Misc_Report_Preview.Info = ReportResult
+            Misc_Report_Preview.Table = Tab_Name
+            Misc_Report_Preview.ShowDialog()
         Catch
 
         End Try

@@ -336,7 +336,7 @@ Public Class New_Info
         If XMLSet.Tables(StringLookup.GetString(707898510)).Rows(7).Item(StringLookup.GetString(707898527)) <> String.Empty Then
             If XMLSet.Tables(StringLookup.GetString(707898510)).Rows(7).Item(StringLookup.GetString(707898527)) = _
                 XMLSet.GetAuthorizerData(StringLookup.GetString(707895356), StringLookup.GetString(707895641), StringLookup.GetString(707889547), _
-                                         CStr(InTurn)).Boss Then
+                                         CStr(InTurn)).Label Then
                 Main.FourteenthMenuItem.Enabled = True
                 Main.ThirteenthMenuItem.Enabled = False
             Else

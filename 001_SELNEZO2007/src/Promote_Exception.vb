@@ -43,15 +43,15 @@ Public Class Promote_Exception
             ExceptionAdapter.Fill(AcademicsDS.Tables(StringLookup.GetString(707898647)))
             For Each ROW As DataGridViewRow In DG_Student.Rows
                 If AcademicsDS.Tables(StringLookup.GetString(707898647)).Rows( _
-                 AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).RowIndex)(StringLookup.GetString(707911572)) <> _
+                 AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).Ticks)(StringLookup.GetString(707911572)) <> _
                  StringLookup.GetString(707910916) And _
                  AcademicsDS.Tables(StringLookup.GetString(707898647)).Rows( _
-                 AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).RowIndex)(StringLookup.GetString(707911572)) <> _
+                 AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).Ticks)(StringLookup.GetString(707911572)) <> _
                  StringLookup.GetString(707870288) Then
                     Dim tx As Integer = -1, div As Integer = 0
                     If Not ROW.IsNewRow Then
                         ExceptionAdapter.Fill(AcademicsDS.Tables(StringLookup.GetString(707898647)))
-                        tx = AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).RowIndex
+                        tx = AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).Ticks
                         AcademicsDS.Tables(StringLookup.GetString(707898647)).Rows(tx)(StringLookup.GetString(707911572)) = String.Empty
                         If AppHost.Forms.Main.IsGraduating = True Then
                             Try
@@ -168,7 +168,7 @@ Public Class Promote_Exception
         AppHost.Forms.Main.BusyState = True
         For Each ro As DataGridViewRow In DG_Student.SelectedRows
             If ro.IsNewRow = False Then
-                tx = AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ro.Cells(StringLookup.GetString(707897805)).Value).RowIndex
+                tx = AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ro.Cells(StringLookup.GetString(707897805)).Value).Ticks
                 If Not tx = -1 Then
                     AcademicsDS.Tables(StringLookup.GetString(707898647)).Rows(tx)(StringLookup.GetString(707911572)) = StringLookup.GetString(707870288)
                 End If

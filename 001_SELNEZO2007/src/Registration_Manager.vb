@@ -12,9 +12,9 @@ Public Class Registration_Manager
 #Region "FORM CONTROL"
     Private Sub Registration_Manager_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Txt_Code.Text = DeCode(CStr(Microsoft.Win32.Registry.GetValue(MainClass.REGISTER_ROOT, _
-                                MainClass.REGISTER_ID, String.Empty)), DRS, String.Empty).RValue
+                                MainClass.REGISTER_ID, String.Empty)), DRS, String.Empty).Key
         Txt_Challenge.Text = DeCode(CStr(Microsoft.Win32.Registry.GetValue(MainClass.REGISTER_ROOT, _
-                                    MainClass.REGISTER_CODE, String.Empty)), DRS, String.Empty).RValue
+                                    MainClass.REGISTER_CODE, String.Empty)), DRS, String.Empty).Key
         ' Mid is 1-based and shows Encrypt() minus its first 9 and last 4 characters. A
         ' 30-character result shows characters 10 to 26. Encrypt() must return at least 13
         ' characters, or the length is negative.
@@ -25,7 +25,7 @@ Public Class Registration_Manager
         Reg = Encrypt(Txt_Code.Text, Txt_Challenge.Text)
         If (Reg = Txt_Reg.Text) Then
             ' The registry keeps this derived value, not the code the user typed.
-            Reg = DeCode(Reg, REG_KEY, Encrypt()).RValue
+            Reg = DeCode(Reg, REG_KEY, Encrypt()).Key
             Microsoft.Win32.Registry.SetValue(MainClass.REGISTER_ROOT, MainClass.REGISTER_REGISTER, Reg, RegistryValueKind.String)
             Globals.App_Config.Register = True
             ' Set before Close so the FormClosing handler leaves Register as True.

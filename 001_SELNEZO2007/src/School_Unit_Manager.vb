@@ -85,7 +85,7 @@ Public Class School_Unit_Manager
             Exit Sub
         End If
 
-        If My.Forms.StartConfig.ClosingForms Then
+        If My.Forms.Activate_Items.ClosingForms Then
             Exit Sub
         End If
 
@@ -425,7 +425,7 @@ Public Class School_Unit_Manager
             Dim J As Integer = 0
             ' The parameter name must match the placeholder in every statement SetSqlCommand can
             ' hold.
-            Dim MyRecord As SqlParameter = New SqlParameter(":indexer", SqlDbType.Int)
+            Dim MyRecord As SqlParameter = New SqlParameter("@indexer", SqlDbType.Int)
 
             Do While (I < SchoolTable.Rows.Count)
                 If SchoolTable.Rows(I).Item("Field1") = Cmb_Unit.Text Then

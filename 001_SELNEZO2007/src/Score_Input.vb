@@ -78,7 +78,7 @@ Public Class Score_Input
                 In_Session = True
                 Current_Row("Total_Mark") = Main.Calc_Mark(Current_Row("Student_ID"), Current_Row("Subject_ID"), _
                 Current_Row("Student_ID"), Current_Row("Score_Type"), Current_Row("Score"))
-                Current_Row("Final_Grade") = Main.Calc_Grade(Current_Row("Total_Mark")).Pass
+                Current_Row("Final_Grade") = Main.Calc_Grade(Current_Row("Total_Mark")).Code
                 Main.UpdateProgressBar(0)
                 In_Session = False
             Catch
@@ -94,7 +94,7 @@ Public Class Score_Input
         Dim Student_RowPosition As Long = -1
         ' Runs on every keystroke; a query is sent only when the typed text matches a loaded
         ' Student_ID.
-        Student_RowPosition = dscore.Find("Student_Table", "Student_ID", "Student_ID", StudentIdTextBox.Text).Location
+        Student_RowPosition = dscore.Find("Student_Table", "Student_ID", "Student_ID", StudentIdTextBox.Text).Ticks
         If Student_RowPosition <> -1 Then
             With Score_Adapter2.SelectCommand
                 .CommandText = "SELECT * FROM View_Student_Subject WHERE Student_ID = @Student_ID ORDER BY Subject_Name ASC"
@@ -106,11 +106,11 @@ Public Class Score_Input
             Score_Adapter2.Fill(dscore.Tables("Student_Subject"))
             Dim LName As String = String.Empty
             Dim FName As String = String.Empty
-            FName = dscore.Find("Student_Table", "Student_ID", "Student_FName", StudentIdTextBox.Text).Cell
-            LName = dscore.Find("Student_Table", "Student_ID", "Student_LName", StudentIdTextBox.Text).Cell
+            FName = dscore.Find("Student_Table", "Student_ID", "Student_FName", StudentIdTextBox.Text).Label
+            LName = dscore.Find("Student_Table", "Student_ID", "Student_LName", StudentIdTextBox.Text).Label
             StudentFirstNameTextBox.Text = FName
             StudentLastNameTextBox.Text = LName
-            Dim strStatus As String = dscore.Find("Student_Table", "Student_ID", "Student_Status", StudentIdTextBox.Text).Cell
+            Dim strStatus As String = dscore.Find("Student_Table", "Student_ID", "Student_Status", StudentIdTextBox.Text).Label
 
             Try
                 ' Deleted and Completed students do not enable Edit here.
@@ -176,7 +176,7 @@ Public Class Score_Input
 
                 ' The row matched by Subject_ID supplies the weight (Subject_Mark) and the pass
                 ' line (Pass_Mark).
-                score_index = dscore.Find("Student_Table", "Subject_ID", "Subject_ID", dscore.Tables("Student_Subject").Rows(Score_Bind.Position).Item("Subject_ID")).Location
+                score_index = dscore.Find("Student_Table", "Subject_ID", "Subject_ID", dscore.Tables("Student_Subject").Rows(Score_Bind.Position).Item("Subject_ID")).Ticks
 
                 Value = dscore.Tables("Student_Table").Rows(score_index).Item("Subject_Mark")
                 With CType(Score_Bind.Current, DataRowView)
@@ -265,7 +265,7 @@ Public Class Score_Input
         Main.TimeStamp(e.Row.ToString, e.Row, e)
     End Sub
     Private Sub SubjectNameComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubjectNameComboBox.SelectedIndexChanged
-        If In_Session = False Then Score_Bind.CurrencyManager.Position = dscore.Find("Student_Subject", "Subject_Name", "Subject_ID", SubjectNameComboBox.Text).Location
+        If In_Session = False Then Score_Bind.CurrencyManager.Position = dscore.Find("Student_Subject", "Subject_Name", "Subject_ID", SubjectNameComboBox.Text).Ticks
     End Sub
     Private Sub SubjectNameComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubjectNameComboBox.TextChanged
     End Sub
@@ -360,6 +360,6 @@ Public Class Score_Input
     Private Sub ScoreTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScoreTextBox.TextChanged
     End Sub
     Private Sub TestScoreLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles TestScoreLinkLabel.LinkClicked
-        Test_Score_Summary.ShowDialog()
+        Test_Score.ShowDialog()
     End Sub
 End Class

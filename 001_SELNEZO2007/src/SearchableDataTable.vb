@@ -19,7 +19,7 @@ Public NotInheritable Class SearchableDataTable
     Public Function FindRowByColumn(ByVal Colcode As String, ByVal Colttl As String, ByVal Codval As String) As LookupResult
         Dim Recs As Int64 = 0
         Try
-            While Recs <= Me.Rows.Count
+            While Recs < Me.Rows.Count
                 If Me.Rows(Recs)(Colcode) = Codval Then
                     FindRowByColumn.Label = CStr(Me.Rows(Recs)(Colttl))
                     FindRowByColumn.Ticks = Recs

@@ -97,7 +97,7 @@ Public Class Selective_Transcript
         For Each Student_ID_Selection As String In Me.Lst_Student_ID.SelectedItems
 
             'First set up the query searching routine 
-            Query_Counter = DSet1.ReturnRow("TShell", "Student_ID", "Student_ID", Student_ID_Selection).Row_ID
+            Query_Counter = DSet1.ReturnRow("TShell", "Student_ID", "Student_ID", Student_ID_Selection).Ticks
 
             'second ensure the Query returns something or else quit
             If Query_Counter <> -1 Then

@@ -99,7 +99,7 @@ Public Class Structure_Editor
         SQL_Structure.Fill(DS.Tables("Role"))
 
         ' A row index of zero or more means a Role row matched, and that blocks the edit.
-        rowinx = DS.SearchRow("Role", "Name", "Heirachy", Txt_Heirachy.Text).RowIndex
+        rowinx = DS.SearchRow("Role", "Name", "Heirachy", Txt_Heirachy.Text).Ticks
         SQL_Structure.Dispose()
 
         If rowinx >= 0 Then
@@ -190,7 +190,7 @@ Public Class Structure_Editor
 
         SQL_Structure = New SqlClient.SqlDataAdapter("SELECT * From Role", SQLConn)
         SQL_Structure.Fill(DS.Tables("Role"))
-        rowinx = DS.SearchRow("Role", "Name", "Name", Txt_Heirachy.Text).RowIndex
+        rowinx = DS.SearchRow("Role", "Name", "Name", Txt_Heirachy.Text).Ticks
         SQL_Structure.Dispose()
 
         If rowinx >= 0 Then

@@ -53,7 +53,7 @@ Public Class Student_Subjects
             End If
         End If
         Dim GS_TERM As Object
-        GS_TERM = GS_DS.Find("Term", "Term_Name", "Term_ID", Student.CMB_Term.Text).Value
+        GS_TERM = GS_DS.Find("Term", "Term_Name", "Term_ID", Student.CMB_Term.Text).Label
         ' If CheckLoad returns True, the close is cancelled.
         If Main.CheckLoad(Me.StudentIdBox.Text, GetTerm, Student.CMB_Department.Text, GS_TERM) = True Then
             Dialogs.StandardMessage("Additions can only be made in the current session." & Chr(13) & Chr(10) & "Changing to Active Session.", 3, 0, False, DialogResult.OK)
@@ -68,7 +68,7 @@ Public Class Student_Subjects
                 ' including GetTerm(), which opens a new connection and fills a new dataset on
                 ' each call. Any exception here, such as a null column, is swallowed below and the
                 ' row counts as not matching.
-                If Me.GS_DS.Tables("Subject").Rows(DrCount)("Compulsory_status") = "Active" And Me.GS_DS.Tables("Subject").Rows(DrCount)("Term_ID") = GetTerm() And Me.GS_DS.Tables("Subject").Rows(DrCount)("Department_Name") = Student.CMB_Department.Text And Me.GS_DS.Tables("Subject").Rows(DrCount)("Offered_Term_ID") = Me.GS_DS.Find("Term", "Term_Name", "Term_ID", Student.CMB_Term.Text).Value Then
+                If Me.GS_DS.Tables("Subject").Rows(DrCount)("Compulsory_status") = "Active" And Me.GS_DS.Tables("Subject").Rows(DrCount)("Term_ID") = GetTerm() And Me.GS_DS.Tables("Subject").Rows(DrCount)("Department_Name") = Student.CMB_Department.Text And Me.GS_DS.Tables("Subject").Rows(DrCount)("Offered_Term_ID") = Me.GS_DS.Find("Term", "Term_Name", "Term_ID", Student.CMB_Term.Text).Label Then
                     StudentSubjectCount = 0
                     Do While StudentSubjectCount < Me.GS_DS.Tables("Student_Subject").Rows.Count
                         If Me.GS_DS.Tables("Student_Subject").Rows(StudentSubjectCount)("Subject_ID") = Me.GS_DS.Tables("Subject").Rows(DrCount)("Subject_ID") Then
@@ -175,8 +175,8 @@ GTSS:       DrCount = DrCount + 1
 
         ' Any lookup failure returns an empty string.
         Try
-            GS_SUBJECTID = Me.GS_DS.Find("Subject", "Subject_ID", "Offered_Term_ID", Subject_ID).Value
-            GS_SUBJECTNAME = Me.GS_DS.Find("Term", "Term_ID", "Term_Name", GS_SUBJECTID).Value
+            GS_SUBJECTID = Me.GS_DS.Find("Subject", "Subject_ID", "Offered_Term_ID", Subject_ID).Label
+            GS_SUBJECTNAME = Me.GS_DS.Find("Term", "Term_ID", "Term_Name", GS_SUBJECTID).Label
         Catch Err As Exception
             GS_SUBJECTNAME = String.Empty
         End Try
@@ -355,8 +355,8 @@ GTSS:       DrCount = DrCount + 1
         ' Latest academic session, and current session
         ' Only current session available for changes - done below
         Try
-            SYear = GS_DS.Find("Offering", "Session_Year", "Subject_Year", Student.CMB_Department.Text).Value
-            OffYear = GS_DS.Find("Offering", "Session_Year", "Subject_Year", Me.SubjectYearBox.Text).Value
+            SYear = GS_DS.Find("Offering", "Session_Year", "Subject_Year", Student.CMB_Department.Text).Label
+            OffYear = GS_DS.Find("Offering", "Session_Year", "Subject_Year", Me.SubjectYearBox.Text).Label
         Catch
             Dialogs.StandardMessage("Subject Not yet offered.", 3, 0, False, DialogResult.OK)
             Exit Sub
@@ -478,7 +478,7 @@ GTSS:       DrCount = DrCount + 1
     Public Function FindSubject(ByVal Subject_ID As String) As Boolean
         Dim SubjectNumber As Long
         ' A RowIndex of -1 is treated as "not found", and the boxes are left unchanged.
-        SubjectNumber = Me.GS_DS.Find("Subject", "Subject_ID", "Subject_ID", Subject_ID).RowIndex
+        SubjectNumber = Me.GS_DS.Find("Subject", "Subject_ID", "Subject_ID", Subject_ID).Ticks
         If SubjectNumber = -1 Then
             FindSubject = False
         Else
@@ -523,7 +523,7 @@ GTSS:       DrCount = DrCount + 1
 
     Public Function FindSubject2(ByVal Subject_Name As String) As Boolean
         Dim SubjectNumber As Long
-        SubjectNumber = Me.GS_DS.Find("Subject", "Subject_Name", "Subject_Name", Subject_Name).RowIndex
+        SubjectNumber = Me.GS_DS.Find("Subject", "Subject_Name", "Subject_Name", Subject_Name).Ticks
         If SubjectNumber = -1 Then
             FindSubject2 = False
         Else
@@ -576,7 +576,7 @@ GTSS:       DrCount = DrCount + 1
         Do While SubCount < Me.GS_DS.Tables("Subject").Rows.Count
             Try
                 ' Moet uit die department wees
-                If Me.GS_DS.Tables("Subject").Rows(SubCount)("Compulsory_status") = "Active" And Me.GS_DS.Tables("Subject").Rows(SubCount)("Term_ID") = GetTerm() And Me.GS_DS.Tables("Subject").Rows(SubCount)("Department_Name") = Student.CMB_Department.Text And Me.GS_DS.Tables("Subject").Rows(SubCount)("Offered_Term_ID") = Me.GS_DS.Find("Term", "Term_Name", "Term_ID", Student.CMB_Term.Text).Value Then
+                If Me.GS_DS.Tables("Subject").Rows(SubCount)("Compulsory_status") = "Active" And Me.GS_DS.Tables("Subject").Rows(SubCount)("Term_ID") = GetTerm() And Me.GS_DS.Tables("Subject").Rows(SubCount)("Department_Name") = Student.CMB_Department.Text And Me.GS_DS.Tables("Subject").Rows(SubCount)("Offered_Term_ID") = Me.GS_DS.Find("Term", "Term_Name", "Term_ID", Student.CMB_Term.Text).Label Then
                     Try
                         For StuCount = 0 To Me.GS_DS.Tables("Student_Subject").Rows.Count - 1
                             If Me.GS_DS.Tables("Subject").Rows(SubCount)("Subject_ID") = Me.GS_DS.Tables("Student_Subject").Rows(StuCount)("Subject_ID") Then

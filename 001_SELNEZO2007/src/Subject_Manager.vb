@@ -263,7 +263,7 @@ Public Class Subject_Manager
 
         ' The current name is looked up before the connection opens. If the lookup fails, no
         ' connection has been opened.
-        CurrentName = Main.Find("Subject", "UNIT_CODE", "UNIT", SubDataset.Tables("Subject").Rows(SubBind.CurrencyManager.Position)("Parent_Unit")).Label
+        CurrentName = SubDataset.Find("Subject", "UNIT_CODE", "UNIT", SubDataset.Tables("Subject").Rows(SubBind.CurrencyManager.Position)("Parent_Unit")).Label
 
         MyConnection.Open()
 
@@ -435,6 +435,17 @@ Public Class Subject_Manager
                 Handles Cmb_Select_Subjects.SelectedIndexChanged
         SubBind.Position = CInt(SubDataset.Find("Subject", "Name", "Name", Cmb_Select_Subjects.Text).Ticks)
 
+    End Sub
+
+    ''' <summary>
+    ''' Lists the Name of every subject the binding holds in the quick-select combo. The list is
+    ''' cleared first, so the calls after a load, a save and each list change do not repeat names.
+    ''' </summary>
+    Private Sub Populate_Quick_Select()
+        Cmb_Select_Subjects.Items.Clear()
+        For Each Subject As DataRowView In SubBind
+            Cmb_Select_Subjects.Items.Add(Subject("Name"))
+        Next
     End Sub
 
     Private Sub Binding_Changed(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) _

@@ -8,7 +8,7 @@ Public Class Terms
         Try
             Dim TermsFile As String = String.Empty
             TermsFile = Application.StartupPath & "\Terms.rtf"
-            If Not My.Services.FileSystem.FileExists(TermsFile) Then
+            If Not My.Computer.FileSystem.FileExists(TermsFile) Then
                 flm("Terms & Conditions file is not present ! Please Copy and reinstall SELNEZO2007, or the application will close automatically. Or You Can Create A Text File Which Contains Your Terms & Conditions At The StartUp Directory." & Application.StartupPath & "\terms.rtf", 0, 0, False, (DialogResult.OK))
                 My.Main2.ProSettingsStrc.TAccept = False
                 Me.Close()

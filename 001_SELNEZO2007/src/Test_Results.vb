@@ -23,7 +23,7 @@ Public Class Test_Results
     Private Sub Test_Results_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         My.Forms.Main.Report = CType(ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        My.Forms.Main.menu_edit.Enabled = True
+        My.Forms.Main.PasteMenuItem.Enabled = True
         My.Forms.Main.ViewMenuItem.Enabled = True
 
     End Sub
@@ -31,7 +31,7 @@ Public Class Test_Results
     Private Sub Test_Results_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
 
         My.Forms.Main.Report = CType(ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        My.Forms.Main.menu_edit.Enabled = False
+        My.Forms.Main.PasteMenuItem.Enabled = False
         My.Forms.Main.ViewMenuItem.Enabled = False
 
     End Sub

@@ -49,18 +49,18 @@ Public Class Test_Score
         Dim mevcutnot As Integer = 0
         Dim BaseNot As Integer = 200
         Try
-            mevcutnot = CInt(Main2.Dtl_Exam.Score_BS.Text)
+            mevcutnot = CInt(Score_Input.ScoreTextBox.Text)
         Catch
             mevcutnot = 0
         End Try
         ' An empty exam field fails CInt and leaves 0. Only then is the base 100. An exam field of
         ' "0" still averages over 200.
-        If mevcutnot = 0 And Main2.Dtl_Exam.Score_BS.Text = String.Empty Then BaseNot = 100
+        If mevcutnot = 0 And Score_Input.ScoreTextBox.Text = String.Empty Then BaseNot = 100
         ' Averages the test score with the exam score over a base of 200, e.g. exam 80 and test 60
         ' give (140 / 200) * 100 = 70. With base 100, the test score is taken as it stands.
         SonucNot = ((mevcutnot + Me.ScoreTextBox.Text) / BaseNot) * 100
-        Main2.Dtl_Exam.Score_BS.Text = SonucNot
-        Main2.FrmMain.InsertIntoBind(Main2.Dtl_Exam.Score_Bind.Current, "Test_Score", SonucNot)
+        Score_Input.ScoreTextBox.Text = SonucNot
+        Main2.InsertIntoBind(Score_Input.Score_Bind.Current, "Test_Score", SonucNot)
         Me.Close()
     End Sub
 

@@ -15,7 +15,7 @@ Namespace My
         End Sub
 
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.SELNEZO2007.SelnezoSplash
+            Me.MainForm = Global.SELNEZO2007.Main
         End Sub
     End Class
 End Namespace

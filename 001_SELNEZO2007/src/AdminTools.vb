@@ -1,0 +1,3 @@
+Public Class AdminTools
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CourseStd
+
+End Class

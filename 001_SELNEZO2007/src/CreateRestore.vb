@@ -1,0 +1,3 @@
+Public Class CreateRestore
+
+End Class

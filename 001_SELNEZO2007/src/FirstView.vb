@@ -1,0 +1,3 @@
+Public Class FirstView
+
+End Class

@@ -1,0 +1,3 @@
+Public Class MaintainData
+
+End Class

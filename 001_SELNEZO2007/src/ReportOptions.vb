@@ -1,0 +1,3 @@
+Public Class ReportOptions
+
+End Class

@@ -1,0 +1,3 @@
+Public Class SVConfig
+
+End Class

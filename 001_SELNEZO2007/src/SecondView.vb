@@ -1,0 +1,3 @@
+Public Class SecondView
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StartDialog
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Student
+
+End Class

@@ -1,0 +1,5 @@
+Public Module modConstants
+
+    Public Const Load_Data As String = "Loading data..."
+
+End Module

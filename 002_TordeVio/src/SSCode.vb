@@ -19,7 +19,7 @@ Public Class SSCode
             Dim rsa As SymmetricAlgorithm = New System.Security.Cryptography.RC2CryptoServiceProvider
             rsa.Key = Key
             rsa.IV = IV
-            rsa.Padding = PaddingMode.Zeros
+            rsa.Padding = PaddingMode.PKCS7
             Dim buffer((1000000) - 1) As Byte
             Dim currentpos As Long = 0
             Dim br As Integer = 0
@@ -81,7 +81,7 @@ Public Class SSCode
             Try
                 rsa.Key = Key
                 rsa.IV = IV
-                rsa.Padding = PaddingMode.Zeros
+                rsa.Padding = PaddingMode.PKCS7
                 Dim buffer((1000000) - 1) As Byte
                 Dim currentpos As Long = 0
                 Dim br As Integer = 0

@@ -40,7 +40,7 @@ Public Class SSData
     ''' <remarks>For example, Set SSCommon.Location = "DSN=AdvWorks" </remarks>
     Public Sub New(ByVal Location As String)
         Me.SSParameters = Me.SSCommand.Parameters
-        strConnectionString = "Data Source=" & Location & ";Async Processing=" & Me.Async
+        strConnectionString = "Data Source=" & Location
         SqlConnection.ConnectionString = strConnectionString
     End Sub
 
@@ -51,7 +51,7 @@ Public Class SSData
     ''' <remarks>For example, Set SSCommon.Location = "DSN=AdvWorks" </remarks>
     Public Sub New(ByVal Location As String, ByVal ASync As Boolean)
         Me.SSParameters = Me.SSCommand.Parameters
-        strConnectionString = "Data Source=" & Location & ";Async Processing=" & ASync
+        strConnectionString = "Data Source=" & Location
         SqlConnection.ConnectionString = strConnectionString
     End Sub
 
@@ -407,7 +407,7 @@ Public Class SSData
                 Me.SSErrors.HasErrors = False
                 Me.SSErrors.Description = String.Empty
                 Me.SSErrors.Message = String.Empty
-                Me.intRecordsReturned += Me.FetchLimitValues.RecordSize
+                Me.intRecordsReturned += Me.FetchLimitValues.StartRow + SSTable.Rows.Count
                 Me.intPreviousRecordReturnedCount = SSTable.Rows.Count
                 Me.FetchLimitValues.StartRow = Me.FetchLimitValues.StartRow + SSTable.Rows.Count
                 If Me.FetchLimitValues.StartRow > Me.Count Then
@@ -560,7 +560,7 @@ Public Class SSData
                             End Select
                             Select Case SSSubTreeReader.NodeType
                                 Case XmlNodeType.Element
-                                    strElementBuffer = Right(SSSubTreeReader.Name, Len(SSSubTreeReader.Name) - 1)
+                                    strElementBuffer = Right(SSSubTreeReader.Name, Len(SSSubTreeReader.Name) - Len("Column_"))
                                 Case XmlNodeType.Text
                                     strFieldBuffer = SSSubTreeReader.Value
                                 Case Else
@@ -576,6 +576,7 @@ Public Class SSData
                                         lngIncrement = 0
                                         ReDim Preserve lngByteStream(lngIncrement + lngTotalCount)
                                         lngReadCount = SSSubTreeReader.ReadContentAsBase64(lngByteStream, lngStartIndex, lngTotalCount)
+                                        ReDim Preserve lngByteStream(lngReadCount - 1)
                                         SSRow.Item(strElementBuffer) = lngByteStream
                                     Else
                                         SSRow.Item(strElementBuffer) = strFieldBuffer
@@ -830,7 +831,7 @@ Public Class SSData
             Try
                 SSEncryption.Key = Key
                 SSEncryption.IV = IV
-                SSEncryption.Padding = PaddingMode.Zeros
+                SSEncryption.Padding = PaddingMode.PKCS7
                 Dim SSData(999999) As Byte
                 Dim intCount, intReadCount As Integer
                 Dim intTotalCount As Long
@@ -884,7 +885,7 @@ Public Class SSData
         Dim SSEncryption As SymmetricAlgorithm = New RC2CryptoServiceProvider
         SSEncryption.Key = Key
         SSEncryption.IV = IV
-        SSEncryption.Padding = PaddingMode.Zeros
+        SSEncryption.Padding = PaddingMode.PKCS7
         Dim SSData(999999) As Byte
         Dim intCount, intReadCount As Integer
         Dim intTotalCount As Long
@@ -900,6 +901,7 @@ Public Class SSData
             intTotalCount += intCount
             System.Windows.Forms.Application.DoEvents()
         Loop
+        SSCryptoStream.Close()
         SSFileRead.Close()
         SSFileWrite.Close()
     End Sub
@@ -977,7 +979,7 @@ Public Class SSData
         SSFind.RowNumbers = New List(Of Integer)
         SSFind.Rows = New List(Of DataRow)
         Dim strFindString As String = String.Empty
-        strFindString = SearchColumn & "=" & """" & SearchValue & """"
+        strFindString = SearchColumn & "='" & Replace(SearchValue, "'", "''") & "'"
         Dim SSFoundRows() As DataRow
         Try
             SSFoundRows = SSTable.Select(strFindString)
@@ -1015,7 +1017,7 @@ Public Class SSData
         SSFind.RowNumbers = New List(Of Integer)
         SSFind.Rows = New List(Of DataRow)
         Dim strFindString As String = String.Empty
-        strFindString = SearchColumn & "=" & """" & SearchValue & """"
+        strFindString = SearchColumn & "='" & Replace(SearchValue, "'", "''") & "'"
         Dim SSFoundRows() As DataRow
         Try
             SSFoundRows = SSTable.Select(strFindString)

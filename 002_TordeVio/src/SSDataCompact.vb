@@ -319,7 +319,7 @@ Public Class SSDataCompact
                 SSError.HasErrors = False
                 SSError.Description = String.Empty
                 SSError.Message = String.Empty
-                SSRecordsReturned = SSRecordsReturned + SSResultLimits.RecordSize
+                SSRecordsReturned = SSRecordsReturned + SSResultLimits.StartRow + SSTable.Rows.Count
                 SSPreviousRecorReturnedCount = SSTable.Rows.Count
                 SSResultLimits.StartRow = SSResultLimits.StartRow + SSTable.Rows.Count
                 If SSResultLimits.StartRow > SSRecordCount Then
@@ -460,7 +460,7 @@ Public Class SSDataCompact
                                     bypassReadStart = True
                                 End If
                                 If subr.NodeType = XmlNodeType.Element Then
-                                    strNodeName = Microsoft.VisualBasic.Right(subr.Name, Len(subr.Name) - 1)
+                                    strNodeName = Microsoft.VisualBasic.Right(subr.Name, Len(subr.Name) - Len("ELEMENT"))
                                 ElseIf subr.NodeType = XmlNodeType.Text Then
                                     strNodeValue = subr.Value
                                 Else
@@ -476,6 +476,7 @@ Public Class SSDataCompact
                                             Dim Send As Integer = 0
                                             ReDim Preserve B(Send + Count)
                                             Send = subr.ReadContentAsBase64(B, Index, Count)
+                                            ReDim Preserve B(Send - 1)
                                             drRow.Item(strNodeName) = B
                                         Else
                                             drRow.Item(strNodeName) = strNodeValue
@@ -691,7 +692,7 @@ Public Class SSDataCompact
             Try
                 DES.Key = Key
                 DES.IV = IV
-                DES.Padding = PaddingMode.Zeros
+                DES.Padding = PaddingMode.PKCS7
                 Dim bin(999999) As Byte
                 Dim rdlen As Long = 0
                 Dim readCount As Integer = 0
@@ -737,7 +738,7 @@ Public Class SSDataCompact
         Dim DES As SymmetricAlgorithm = New RC2CryptoServiceProvider
         DES.Key = Key
         DES.IV = IV
-        DES.Padding = PaddingMode.Zeros
+        DES.Padding = PaddingMode.PKCS7
         Dim bin(999999) As Byte
         rdlen = 0
         Dim readCount As Integer = 0

@@ -103,13 +103,13 @@ Public Class SSLog
                                     LogEntries = True
                                     Exit For
                                 ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                 End If
                             Next
                         Else
-                            UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
+                            UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
                             UpdateBuilder.Append(Environment.NewLine)
                             LogEntries = True
                         End If
@@ -121,18 +121,18 @@ Public Class SSLog
                         If cd.Count > 0 Then
                             For Each exceptionCheck As String In cd
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": Exception")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
                                 ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                 End If
                             Next
                         Else
-                            UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
+                            UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
                             UpdateBuilder.Append(Environment.NewLine)
                             LogEntries = True
                         End If
@@ -142,18 +142,18 @@ Public Class SSLog
                         If cd.Count > 0 Then
                             For Each exceptionCheck As String In cd
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": Exception")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
                                 ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Current) & "' added.")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Current) & "' added.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                 End If
                             Next
                         Else
-                            UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Current) & "' added.")
+                            UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Current) & "' added.")
                             UpdateBuilder.Append(Environment.NewLine)
                             LogEntries = True
                         End If
@@ -235,13 +235,13 @@ Public Class SSLog
                                     LogEntries = True
                                     Exit For
                                 ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                 End If
                             Next
                         Else
-                            UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
+                            UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
                             UpdateBuilder.Append(Environment.NewLine)
                             LogEntries = True
                         End If
@@ -253,18 +253,18 @@ Public Class SSLog
                         If cd.Count > 0 Then
                             For Each exceptionCheck As String In cd
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": Exception")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
                                 ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                 End If
                             Next
                         Else
-                            UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
+                            UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
                             UpdateBuilder.Append(Environment.NewLine)
                             LogEntries = True
                         End If
@@ -272,18 +272,18 @@ Public Class SSLog
                         If cd.Count > 0 Then
                             For Each exceptionCheck As String In cd
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": Exception")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
                                 ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
-                                    UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Current) & "' added.")
+                                    UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Current) & "' added.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                 End If
                             Next
                         Else
-                            UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption, "MM/dd/yyyy") & ": '" & Row(i, DataRowVersion.Current) & "' added.")
+                            UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Current) & "' added.")
                             UpdateBuilder.Append(Environment.NewLine)
                             LogEntries = True
                         End If

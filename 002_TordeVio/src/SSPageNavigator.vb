@@ -207,6 +207,7 @@ Public Class SSPageNavigator
             If plimit.StartRow >= pdata.Count Then
                 plimit.StartRow = pdata.Count - pdata.FetchLimit.RecordSize
             End If
+            pdata.FetchLimit = plimit
             t = pdata.GetData(t, True)
             perrors.Description = String.Empty
             perrors.Message = String.Empty
@@ -324,6 +325,7 @@ Public Class SSPageNavigator
             If plimit.StartRow >= dcdata.Count Then
                 plimit.StartRow = dcdata.Count - dcdata.FetchLimit.RecordSize
             End If
+            dcdata.FetchLimit = plimit
             t = dcdata.GetData(t, True)
             perrors.Description = String.Empty
             perrors.Message = String.Empty

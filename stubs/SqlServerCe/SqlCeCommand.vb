@@ -74,7 +74,8 @@ Namespace System.Data.SqlServerCe
             End Get
             Set(ByVal value As SqlCeTransaction)
                 _transaction = value
-                Inner.Transaction = If(value Is Nothing, Nothing, value.Inner)
+                ' A committed or rolled back transaction, which SQLite has let go of, is handed on as none.
+                Inner.Transaction = If(value Is Nothing OrElse value.Inner.Connection Is Nothing, Nothing, value.Inner)
             End Set
         End Property
 

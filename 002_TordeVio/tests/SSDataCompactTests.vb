@@ -1,0 +1,235 @@
+Public Class SSDataCompactTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = NewFolder()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Folder, True)
+    End Sub
+
+    ''' <summary>
+    ''' 25 people, read 10 at a time from StartRow.
+    ''' </summary>
+    Private Function People(ByVal StartRow As Integer) As SSDataCompact
+        Dim data As New SSDataCompact(PeopleFile(Folder, 25))
+        data.SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"
+        data.FetchLimit = New SSResultLimitValues With {.StartRow = StartRow, .RecordSize = 10, .SourceTable = "People"}
+        Return data
+    End Function
+
+#Region "Reads and transactions"
+
+    <Fact>
+    Public Sub GetDataFetchNextAndRequeryWalkTheTableInBlocks()
+        Dim data As SSDataCompact = People(0)
+        Dim t As DataTable = data.GetData(New DataTable, True)
+        Assert.Equal(25L, data.Count)
+        Assert.Equal(10, t.Rows.Count)
+        Assert.False(data.EOF)
+        data.FetchNext(t)
+        Assert.Equal("P11", t.Rows(0)("Name"))
+        data.FetchNext(t)
+        Assert.Equal(5, t.Rows.Count)
+        Assert.True(data.EOF)
+        t = data.Requery(t)
+        Assert.Equal(New String() {"P21", "P22", "P23", "P24", "P25"}, Column(t, "Name"))
+    End Sub
+
+    <Fact>
+    Public Sub FetchNextFollowsABlockThatStartsPastRowZero()
+        Dim data As SSDataCompact = People(5)
+        Dim t As DataTable = data.GetData(New DataTable, True)
+        Assert.Equal("P6", t.Rows(0)("Name"))
+        data.FetchNext(t)
+        Assert.Equal("P16", t.Rows(0)("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub EndTransactionRollsBackOrCommits()
+        Dim data As SSDataCompact = People(0)
+        data.GetData(New DataTable)
+        data.BeginTransaction()
+        Run(data.Connection, "UPDATE People SET Name = 'X' WHERE Id = 1", data.Transaction)
+        data.EndTransaction(False)
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal("P1", data.GetData(New DataTable).Rows(0)("Name"))
+        data.BeginTransaction()
+        Run(data.Connection, "UPDATE People SET Name = 'X' WHERE Id = 1", data.Transaction)
+        data.EndTransaction(True)
+        Assert.Equal("X", data.GetData(New DataTable).Rows(0)("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub SetTransactionReadsInsideTheCallersTransaction()
+        Dim data As SSDataCompact = People(0)
+        Dim connection As New SqlCeConnection(data.ConnectionString)
+        connection.Open()
+        Dim transaction As SqlCeTransaction = connection.BeginTransaction()
+        Run(connection, "INSERT INTO People (Id, Name) VALUES (26, 'P26')", transaction)
+        data.Transaction = transaction
+        data.SetTransaction(connection)
+        Assert.Equal(26, data.GetData(New DataTable).Rows.Count)
+        transaction.Rollback()
+        connection.Close()
+        data.ReleaseTransaction()
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal(25, data.GetData(New DataTable).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub GetDataWithoutSelectCommandSetsErrors()
+        Dim data As New SSDataCompact(PeopleFile(Folder, 1))
+        Assert.Equal(0, data.GetData(New DataTable).Rows.Count)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub GetDataWithLimitButNoFetchLimitSetsErrors()
+        Dim data As New SSDataCompact(PeopleFile(Folder, 1))
+        data.SelectCommand = "SELECT * FROM People"
+        Assert.Equal(0, data.GetData(New DataTable, True).Rows.Count)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub GetDataOnAMissingTableSetsErrors()
+        Dim data As New SSDataCompact(PeopleFile(Folder, 1))
+        data.SelectCommand = "SELECT * FROM Nobody"
+        Assert.Equal(0, data.GetData(New DataTable).Rows.Count)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub FetchNextBeforeGetDataSetsErrors()
+        Dim t As New DataTable
+        Dim data As SSDataCompact = People(0)
+        data.FetchNext(t)
+        Assert.Null(t)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub EndTransactionWithoutBeginSetsErrors()
+        Dim data As SSDataCompact = People(0)
+        data.EndTransaction()
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+#End Region
+
+#Region "XML"
+
+    <Fact>
+    Public Sub TableWrittenToXmlReadsBack()
+        Dim data As New SSDataCompact
+        Dim file As String = Path.Combine(Folder, "ages.xml")
+        data.WriteTableToXMLFile(file, AgeTable(), "Person")
+        Dim back As DataTable = data.ReadTableFromXMLFile(AgeTable().Clone(), file, "Person")
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal(New String() {"Ann", "Bob", "Cy"}, Column(back, "Name"))
+        Assert.Equal(New String() {"30", "40", "40"}, Column(back, "Age"))
+    End Sub
+
+    <Fact>
+    Public Sub StreamedXmlWriterReadsBack()
+        Dim data As New SSDataCompact
+        Dim file As String = Path.Combine(Folder, "ages.xml")
+        data.BeginWriteTableToXML(file, "Person")
+        data.WriteNext(AgeTable())
+        data.WriteNext(AgeTable())
+        data.EndWriteTableToXML()
+        Dim back As DataTable = data.ReadTableFromXMLFile(AgeTable().Clone(), file, "Person")
+        Assert.Equal(New String() {"Ann", "Bob", "Cy", "Ann", "Bob", "Cy"}, Column(back, "Name"))
+    End Sub
+
+    <Fact>
+    Public Sub BlobReadFromXmlKeepsItsBytes()
+        Dim data As New SSDataCompact
+        Dim file As String = Path.Combine(Folder, "ages.xml")
+        data.WriteTableToXMLFile(file, AgeTable(), "Person")
+        Dim back As DataTable = data.ReadTableFromXMLFile(AgeTable().Clone(), file, "Person")
+        Assert.Equal(New Byte() {1, 2, 3, 4, 5}, back.Rows(0)("Photo"))
+    End Sub
+
+    <Fact>
+    Public Sub XmlElementWithoutAColumnSetsErrors()
+        Dim data As New SSDataCompact
+        Dim file As String = Path.Combine(Folder, "ages.xml")
+        data.WriteTableToXMLFile(file, AgeTable(), "Person")
+        Dim narrow As New DataTable
+        narrow.Columns.Add("Name")
+        Assert.Equal(0, data.ReadTableFromXMLFile(narrow, file, "Person").Rows.Count)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+#End Region
+
+#Region "BLOBs and encryption"
+
+    <Fact>
+    Public Sub BlobGoesFromFileToRowAndBack()
+        Dim data As New SSDataCompact
+        Dim file As String = Path.Combine(Folder, "photo.bin")
+        IO.File.WriteAllBytes(file, New Byte() {0, 1, 2, 255})
+        Dim row As DataRow = AgeTable().NewRow()
+        Assert.False(data.SaveBLOB(row, "Photo", file).HasErrors)
+        Dim back As Stream = New MemoryStream
+        data.ReadBLOB(row, "Photo", back)
+        Assert.Equal(New Byte() {0, 1, 2, 255}, CType(back, MemoryStream).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub SaveBlobOfAMissingFileReturnsErrors()
+        Dim row As DataRow = AgeTable().NewRow()
+        Assert.True(New SSDataCompact().SaveBLOB(row, "Photo", Path.Combine(Folder, "none.bin")).HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub EncryptedFileDecryptsToTheSameBytes()
+        Dim data As New SSDataCompact
+        Dim key() As Byte = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16}
+        Dim iv() As Byte = {8, 7, 6, 5, 4, 3, 2, 1}
+        Dim plain As String = Path.Combine(Folder, "plain.txt")
+        IO.File.WriteAllText(plain, "hello world")
+        data.EncryptFile(plain, Path.Combine(Folder, "secret.bin"), iv, key)
+        Assert.NotEqual(IO.File.ReadAllBytes(plain), IO.File.ReadAllBytes(Path.Combine(Folder, "secret.bin")))
+        data.DecryptFile(Path.Combine(Folder, "secret.bin"), key, Path.Combine(Folder, "back.txt"), iv)
+        Assert.Equal(IO.File.ReadAllBytes(plain), IO.File.ReadAllBytes(Path.Combine(Folder, "back.txt")))
+    End Sub
+
+#End Region
+
+#Region "Find"
+
+    <Fact>
+    Public Sub FindSingleReturnsTheFirstMatch()
+        Dim found As SSFind = New SSDataCompact().FindSingle(AgeTable(), "Age", "Name", "40")
+        Assert.Equal("Bob", found.ReturnValue)
+        Assert.Equal(New Integer() {1}, found.RowNumbers)
+    End Sub
+
+    <Fact>
+    Public Sub FindSingleWithNoMatchReturnsNothing()
+        Dim found As SSFind = New SSDataCompact().FindSingle(AgeTable(), "Name", "Age", "Dan")
+        Assert.Null(found.ReturnValue)
+        Assert.Null(found.RowNumbers)
+    End Sub
+
+    <Fact>
+    Public Sub FindMultipleReturnsEveryMatch()
+        Dim t As DataTable = AgeTable()
+        Dim found As SSFind = New SSDataCompact().FindMultiple(t, "Age", "40")
+        Assert.Equal(New Integer() {1, 2}, found.RowNumbers)
+        Assert.Equal(New DataRow() {t.Rows(1), t.Rows(2)}, found.Rows)
+    End Sub
+
+    <Fact>
+    Public Sub FindOnAnUnknownColumnSetsErrors()
+        Dim data As New SSDataCompact
+        data.FindMultiple(AgeTable(), "Height", "40")
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+#End Region
+
+End Class

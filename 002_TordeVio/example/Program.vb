@@ -1,26 +1,71 @@
 ''' <summary>
-''' Runs the jobs T3-T12 of TordeVio on data it makes in a temp folder, and prints what came back.
-''' T1, T2 and the SSData half of T4 need a SQL Server and come with its stand-in.
+''' Runs the jobs T1-T12 of TordeVio on data it makes in a temp folder, and prints what came back.
+''' T1, T2 and the SSData half of T4 run on the SQL Server stand-in, which Main starts and stops.
 ''' </summary>
 Module Program
 
     Private ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "TordeVio.Example." & Path.GetRandomFileName())).FullName
     Private ReadOnly Key() As Byte = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16}
     Private ReadOnly IV() As Byte = {8, 7, 6, 5, 4, 3, 2, 1}
+    ' The setting SqlServer (App.config) with the port of the stand-in filled in.
+    Private Server As String
 
     Sub Main()
-        Dim people As String = PeopleFile(25)
-        T3(people)
-        T4(people)
-        T5()
-        T6()
-        T7()
-        T8()
-        T9(people)
-        T10()
-        T11()
-        T12()
+        Dim standIn As Process = StartStandIn()
+        Try
+            ServerPeople(25)
+            T1()
+            T2()
+            Dim people As String = PeopleFile(25)
+            T3(people)
+            T4(people)
+            T5()
+            T6()
+            T7()
+            T8()
+            T9(people)
+            T10()
+            T11()
+            T12()
+        Finally
+            standIn.Kill()
+            standIn.WaitForExit()
+        End Try
         Directory.Delete(Folder, True)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the SQL Server stand-in on a free loopback port with its data in Folder, and sets Server.
+    ''' </summary>
+    Function StartStandIn() As Process
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        listener.Stop()
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServerStandIn.exe")
+        Dim standIn As Process = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", exe, port, Folder)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        ' It prints its first line once it takes connections.
+        Console.WriteLine(standIn.StandardOutput.ReadLine())
+        Server = String.Format(ConfigurationManager.AppSettings("SqlServer"), port)
+        Return standIn
+    End Function
+
+    ''' <summary>
+    ''' The table People in the stand-in's database, made through SqlClient: Id 1 to Count, LogId "L1".. and Name "P1"...
+    ''' </summary>
+    Sub ServerPeople(ByVal Count As Integer)
+        Dim connection As New SqlConnection(Server)
+        connection.Open()
+        Run(connection, Nothing, "CREATE TABLE People (Id INTEGER PRIMARY KEY, LogId NVARCHAR(10), Name NVARCHAR(50))")
+        For i As Integer = 1 To Count
+            Run(connection, Nothing, "INSERT INTO People (Id, LogId, Name) VALUES (" & i & ", 'L" & i & "', 'P" & i & "')")
+        Next
+        connection.Close()
+    End Sub
+
+    Sub Run(ByVal Connection As SqlConnection, ByVal Transaction As SqlTransaction, ByVal Sql As String)
+        Dim command As New SqlCommand With {.Connection = Connection, .Transaction = Transaction, .CommandText = Sql}
+        command.ExecuteNonQuery()
     End Sub
 
     ''' <summary>
@@ -65,6 +110,47 @@ Module Program
         Return String.Join(" ", list)
     End Function
 
+    Sub T1()
+        Console.WriteLine("T1 SSData paged reads from SQL Server")
+        Dim data As New SSData With {.ConnectionString = Server, .SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"}
+        data.FetchLimit = New SSResultLimitValues With {.StartRow = 0, .RecordSize = 10, .SourceTable = "People"}
+        Dim t As DataTable = data.GetData(New DataTable, True)
+        Console.WriteLine("  GetData: {0} rows, {1}, Count {2}, EOF {3}", t.Rows.Count, Names(t), data.Count, data.EOF)
+        Do Until data.EOF
+            data.FetchNext(t)
+            Console.WriteLine("  FetchNext: {0} rows, {1}, EOF {2}", t.Rows.Count, Names(t), data.EOF)
+        Loop
+        t = data.Requery(t)
+        Console.WriteLine("  Requery: {0}", Names(t))
+    End Sub
+
+    Sub T2()
+        Console.WriteLine("T2 SSData transactions")
+        Dim data As New SSData With {.ConnectionString = Server, .SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"}
+        data.BeginTransaction()
+        Run(data.Connection, data.Transaction, "UPDATE People SET Name = 'RolledBack' WHERE Id = 1")
+        data.EndTransaction(False)
+        Console.WriteLine("  EndTransaction(False) after setting Id 1 to RolledBack: errors {0}", data.Errors.HasErrors)
+        data.BeginTransaction()
+        Run(data.Connection, data.Transaction, "UPDATE People SET Name = 'Committed' WHERE Id = 2")
+        data.EndTransaction(True)
+        Console.WriteLine("  EndTransaction(True) after setting Id 2 to Committed: errors {0}", data.Errors.HasErrors)
+        Dim t As DataTable = data.GetData(New DataTable)
+        Console.WriteLine("  read back: {0} rows, Id 1 {1}, Id 2 {2}, Id 3 {3}", t.Rows.Count, t.Rows(0)("Name"), t.Rows(1)("Name"), t.Rows(2)("Name"))
+
+        Dim connection As New SqlConnection(Server)
+        connection.Open()
+        Dim transaction As SqlTransaction = connection.BeginTransaction()
+        Run(connection, transaction, "DELETE FROM People WHERE Id = 25")
+        data.Transaction = transaction
+        data.SetTransaction(connection)
+        Console.WriteLine("  SetTransaction, a delete not yet rolled back: {0} rows, errors {1}", data.GetData(New DataTable).Rows.Count, data.Errors.HasErrors)
+        transaction.Rollback()
+        connection.Close()
+        data.ReleaseTransaction()
+        Console.WriteLine("  ReleaseTransaction after roll back: {0} rows, errors {1}", data.GetData(New DataTable).Rows.Count, data.Errors.HasErrors)
+    End Sub
+
     Sub T3(ByVal People As String)
         Console.WriteLine("T3 SSDataCompact reads and transactions")
         Dim data As New SSDataCompact(People)
@@ -103,7 +189,7 @@ Module Program
 
     Sub T4(ByVal People As String)
         Console.WriteLine("T4 SSPageNavigator over SSDataCompact (links First Previous Next Last)")
-        Dim data As New SSDataCompact(People)
+        Dim data As Object = New SSDataCompact(People)
         data.SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"
         data.FetchLimit = New SSResultLimitValues With {.RecordSize = 10, .SourceTable = "People"}
         Dim navigator As New SSPageNavigator
@@ -118,7 +204,15 @@ Module Program
         show("LastPage", navigator.LastPage(data))
         show("NextPage past the end", navigator.NextPage(data))
         show("PreviousPage", navigator.PreviousPage(data))
-        ' The SSData half of T4 comes here with the SQL Server stand-in.
+        ' The SSData half: the same pages from the People table on the SQL Server stand-in.
+        Console.WriteLine("T4 SSPageNavigator over SSData (links First Previous Next Last)")
+        data = New SSData With {.ConnectionString = Server, .SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"}
+        data.FetchLimit = New SSResultLimitValues With {.RecordSize = 10, .SourceTable = "People"}
+        show("FirstPage", navigator.FirstPage(data))
+        show("NextPage", navigator.NextPage(data))
+        show("LastPage", navigator.LastPage(data))
+        show("NextPage past the end", navigator.NextPage(data))
+        show("PreviousPage", navigator.PreviousPage(data))
     End Sub
 
     ' SSData and SSDataCompact have the same members for T5 to T8, so each is called on both.

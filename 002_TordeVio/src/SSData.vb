@@ -289,6 +289,7 @@ Public Class SSData
                 Me.SSAdapt.SelectCommand.CommandText = Me.SelectCommand
                 Me.SSAdapt.SelectCommand.Connection = Me.SqlConnection
             End Try
+            Me.SSAdapt.SelectCommand.Transaction = Me.SqlTransaction
             ssCommandBuilder = New SqlCommandBuilder(Me.SSAdapt)
             With Me.SSAdapt
                 .UpdateCommand = ssCommandBuilder.GetUpdateCommand

@@ -1,15 +1,30 @@
 ''' <summary>
-''' The parts of SSData that need no SQL Server: the connection string, XML, BLOBs, encryption and
-''' find.
+''' SSData: the connection string, reads and transactions on the SQL Server stand-in, XML, BLOBs,
+''' encryption and find.
 ''' </summary>
+<Collection("SQL Server")>
 Public Class SSDataTests
     Implements IDisposable
 
     Private ReadOnly Folder As String = NewFolder()
+    Private ReadOnly Server As SqlServerFixture
+
+    Public Sub New(ByVal Server As SqlServerFixture)
+        Me.Server = Server
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Folder, True)
     End Sub
+
+    ''' <summary>
+    ''' 25 people on the stand-in, read 10 at a time from StartRow.
+    ''' </summary>
+    Private Function People(ByVal StartRow As Integer) As SSData
+        Dim data As New SSData With {.ConnectionString = Server.People(25), .SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"}
+        data.FetchLimit = New SSResultLimitValues With {.StartRow = StartRow, .RecordSize = 10, .SourceTable = "People"}
+        Return data
+    End Function
 
     <Fact>
     Public Sub LocationGivesAConnectionStringSqlClientTakes()
@@ -23,6 +38,115 @@ Public Class SSDataTests
         Assert.Equal(0, data.GetData(New DataTable).Rows.Count)
         Assert.True(data.Errors.HasErrors)
     End Sub
+
+#Region "Reads and transactions"
+
+    <Fact>
+    Public Sub GetDataFetchNextAndRequeryWalkTheTableInBlocks()
+        Dim data As SSData = People(0)
+        Dim t As DataTable = data.GetData(New DataTable, True)
+        Assert.Equal(25L, data.Count)
+        Assert.Equal(10, t.Rows.Count)
+        Assert.False(data.EOF)
+        data.FetchNext(t)
+        Assert.Equal("P11", t.Rows(0)("Name"))
+        data.FetchNext(t)
+        Assert.Equal(5, t.Rows.Count)
+        Assert.True(data.EOF)
+        t = data.Requery(t)
+        Assert.Equal(New String() {"P21", "P22", "P23", "P24", "P25"}, Column(t, "Name"))
+    End Sub
+
+    <Fact>
+    Public Sub FetchNextFollowsABlockThatStartsPastRowZero()
+        Dim data As SSData = People(5)
+        Dim t As DataTable = data.GetData(New DataTable, True)
+        Assert.Equal("P6", t.Rows(0)("Name"))
+        data.FetchNext(t)
+        Assert.Equal("P16", t.Rows(0)("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub GetDataHandsTheParametersToTheSelect()
+        Dim data As SSData = People(0)
+        data.SelectCommand = "SELECT Id, Name FROM People WHERE Id <= @Last ORDER BY Id"
+        data.Parameters.AddWithValue("@Last", 3)
+        Assert.Equal(New String() {"P1", "P2", "P3"}, Column(data.GetData(New DataTable), "Name"))
+        Assert.Equal(3L, data.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EndTransactionRollsBackOrCommits()
+        Dim data As SSData = People(0)
+        data.GetData(New DataTable)
+        data.BeginTransaction()
+        Run(data.Connection, "UPDATE People SET Name = 'X' WHERE Id = 1", data.Transaction)
+        data.EndTransaction(False)
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal("P1", data.GetData(New DataTable).Rows(0)("Name"))
+        data.BeginTransaction()
+        Run(data.Connection, "UPDATE People SET Name = 'X' WHERE Id = 1", data.Transaction)
+        data.EndTransaction(True)
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal("X", data.GetData(New DataTable).Rows(0)("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub SetTransactionReadsInsideTheCallersTransaction()
+        Dim data As SSData = People(0)
+        Dim connection As New SqlConnection(data.ConnectionString)
+        connection.Open()
+        Dim transaction As SqlTransaction = connection.BeginTransaction()
+        Run(connection, "INSERT INTO People (Id, Name) VALUES (26, 'P26')", transaction)
+        data.Transaction = transaction
+        data.SetTransaction(connection)
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal(26, data.GetData(New DataTable).Rows.Count)
+        transaction.Rollback()
+        connection.Close()
+        data.ReleaseTransaction()
+        Assert.False(data.Errors.HasErrors)
+        Assert.Equal(25, data.GetData(New DataTable).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub GetDataWithLimitButNoFetchLimitSetsErrors()
+        Dim data As New SSData With {.ConnectionString = Server.People(1), .SelectCommand = "SELECT * FROM People"}
+        Assert.Equal(0, data.GetData(New DataTable, True).Rows.Count)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub GetDataOnAMissingTableSetsErrors()
+        Dim data As New SSData With {.ConnectionString = Server.People(1), .SelectCommand = "SELECT * FROM Nobody"}
+        Assert.Equal(0, data.GetData(New DataTable).Rows.Count)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub FetchNextBeforeGetDataSetsErrors()
+        Dim t As New DataTable
+        Dim data As SSData = People(0)
+        data.FetchNext(t)
+        Assert.Null(t)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub BeginTransactionOnAMissingTableSetsErrors()
+        Dim data As New SSData With {.ConnectionString = Server.People(1), .SelectCommand = "SELECT * FROM Nobody"}
+        data.BeginTransaction()
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
+    Public Sub EndTransactionWithoutBeginSetsErrors()
+        Dim data As SSData = People(0)
+        data.EndTransaction()
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+#End Region
 
 #Region "XML"
 

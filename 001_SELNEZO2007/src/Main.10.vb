@@ -53,17 +53,53 @@ Partial Public Class Main
     Public Sub SetSessionButtons()
         Dim ds As New BackupDataSet(GetFilePath)
         Dim max As Integer = 0
-        Dim Current As String
-        Dim da As New SqlDataAdapter("SELECT * FROM ViableStep", CStr(ConnectionSource))
-        da.Fill(ds.Tables("ViableStep"))
-        da.SelectCommand.CommandText = "SELECT * FROM Step"
-        da.Fill(ds.Tables("Step"))
-        For Each dr As DataRow In ds.Tables("Step").Rows
-            If dr.Item("StepID") > max Then max = dr.Item("StepID")
-        Next
-        Current = Convert.ToString(ds.Tables("ViableStep").Rows(7).Item("DEFTestID"))
+        Dim Current As String = String.Empty
+        Try
+            Dim da As New SqlDataAdapter("SELECT * FROM ViableStep", CStr(ConnectionSource))
+            da.Fill(ds.Tables("ViableStep"))
+            da.SelectCommand.CommandText = "SELECT * FROM Step"
+            da.Fill(ds.Tables("Step"))
+            For Each dr As DataRow In ds.Tables("Step").Rows
+                If dr.Item("StepID") > max Then max = dr.Item("StepID")
+            Next
+            Current = Convert.ToString(ds.Tables("ViableStep").Rows(7).Item("DEFTestID"))
+        Catch
+            ' No database open: no term is current.
+        End Try
         Me.FourteenthMenuItem.Enabled = Current <> String.Empty AndAlso Current = ds.CheckSchedule("Step", "StepID", "TestID", max).Label
         Me.ThirteenthMenuItem.Enabled = Current <> String.Empty AndAlso Not Me.FourteenthMenuItem.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' The start: the trial and licence check (RegisterApp), once the window is up, so that the
+    ''' program can end from it. An evaluation copy or a registered one runs, and a registered one
+    ''' needs the registration items no more; anything else (an expired evaluation, a declined
+    ''' agreement, an unregistered copy) ends the program.
+    ''' </summary>
+    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.BeginInvoke(New MethodInvoker(AddressOf CheckRegistration))
+    End Sub
+
+    Private Sub CheckRegistration()
+        Dim Result As String = RegisterApp()
+        If Result = My.Resources.Language.APPLICATION_REGISTERED Then
+            ThirtyFirstMenuItem.Enabled = False
+            LicenseMenuItem.Enabled = False
+        ElseIf Result <> My.Resources.Language.EVALUATION_COPY Then
+            If Result <> My.Resources.Language.LICENSE_NOT_ACCEPTED Then MessageDialogs.DisplayError(Result, MessageDialogs.ErrorTypes.Stop)
+            If Not Me.IsDisposed Then Me.Close()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The window does not close while an action is running: as the other forms do, the action is
+    ''' asked to stop instead.
+    ''' </summary>
+    Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If CheckState() Then
+            e.Cancel = True
+            StopLoop = True
+        End If
     End Sub
 
     ''' <summary>

@@ -222,7 +222,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub RefreshSessionButtons(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshSessionButtons(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         SetSessionButtons()
     End Sub
 

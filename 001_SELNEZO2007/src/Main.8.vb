@@ -149,7 +149,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub OpenRegistrationDialog(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenRegistrationDialog(ByVal sender As Object, ByVal e As EventArgs) Handles LicenseMenuItem.Click, ThirtyFirstMenuItem.Click
         Try
             Registration_Manager.ShowDialog()
             ' Register is read after the dialog closes. Success disables both menu items.

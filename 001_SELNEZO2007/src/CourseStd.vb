@@ -1,3 +1,8 @@
 Public Class CourseStd
+    Inherits PlainDialog
+
+    Public Sub New()
+        Me.Text = "Course Std"
+    End Sub
 
 End Class

@@ -1,3 +1,8 @@
 Public Class CreateRestore
+    Inherits PlainDialog
+
+    Public Sub New()
+        Me.Text = "Create Restore"
+    End Sub
 
 End Class

@@ -19,9 +19,9 @@ Public NotInheritable Class SELNEZOAbout
 
         ' GetValue returns the String.Empty default when the value is missing, but Nothing when
         ' the key is missing; CStr turns both into an empty string.
-        Me.Lbl_Install.Text = "Primary Installation ID: " & CStr(Decode(CStr(Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Bluefin Works\SELNEZO", "111", String.Empty)), "<CRYPT_KEY>", "").Key)
+        Me.Lbl_Install.Text = "Primary Installation ID: " & CStr(Decode(CStr(Registry.GetValue(My.Resources.Language.REGISTEREDTEXTLOCATION1, My.Resources.Language.REGISTEREDTEXTKEY1, String.Empty)), "<CRYPT_KEY>", "").Key)
 
-        Me.Lbl_Challenge.Text = "Challenge Phrase:    " & CStr(Decode(CStr(Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Bluefin Works\SELNEZO", "112", String.Empty)), "<CRYPT_KEY>", "").Key)
+        Me.Lbl_Challenge.Text = "Challenge Phrase:    " & CStr(Decode(CStr(Registry.GetValue(My.Resources.Language.REGISTEREDTEXTLOCATION1, My.Resources.Language.REGISTEREDTEXTKEY2, String.Empty)), "<CRYPT_KEY>", "").Key)
 
         ' Mid is 1-based, so this drops the first 9 and last 4 characters: a 20-character serial
         ' gives characters 10 to 16. A serial shorter than 13 characters makes the length negative

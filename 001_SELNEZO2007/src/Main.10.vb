@@ -169,7 +169,7 @@ Partial Public Class Main
     ''' Opens the form that activates and deactivates records (Activate_Items) as a child window;
     ''' Student_Subjects calls it from its make-inactive link.
     ''' </summary>
-    Public Sub MakeInactiveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub MakeInactiveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MakeInactiveMenuItem.Click, ManageItemStatusToolStripMenuItem.Click
         If CheckState() Then Return
 
         Try
@@ -177,6 +177,157 @@ Partial Public Class Main
             My.Forms.Activate_Items.Show()
         Catch
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The action menu that Main.vb declares and InitializeComponent does not build: the declared
+    ''' items whose names name a form or a handler of Main, captioned from their names. The role
+    ''' structure form and Main's maintenance commands, which no declared item names, follow,
+    ''' captioned from the form or handler they run.
+    ''' </summary>
+    Private Sub CreateActionMenu()
+        ActionToolStripMenuItem = New ToolStripMenuItem("Action")
+        StudentManagerToolStripMenuItem = New ToolStripMenuItem("Student Manager")
+        CreateStudentSubjectsToolStripMenuItem = New ToolStripMenuItem("Create Student Subjects")
+        SubjectManagerToolStripMenuItem = New ToolStripMenuItem("Subject Manager")
+        GradesToolStripMenuItem = New ToolStripMenuItem("Grades")
+        GPAClassesToolStripMenuItem = New ToolStripMenuItem("GPA Classes")
+        LevelsToolStripMenuItem = New ToolStripMenuItem("Levels")
+        SchoolUnitManagerToolStripMenuItem = New ToolStripMenuItem("School Unit Manager")
+        ManageUnitTypesToolStripMenuItem = New ToolStripMenuItem("Manage Unit Types")
+        TermManagementToolStripMenuItem = New ToolStripMenuItem("Term Management")
+        ManageItemStatusToolStripMenuItem = New ToolStripMenuItem("Manage Item Status")
+        RecordScoreToolStripMenuItem = New ToolStripMenuItem("Record Score")
+        UserManagerToolStripMenuItem = New ToolStripMenuItem("User Manager")
+        SecurityToolStripMenuItem = New ToolStripMenuItem("Security")
+        GeneralSettingsToolStripMenuItem = New ToolStripMenuItem("General Settings")
+        ReportsToolStripMenuItem = New ToolStripMenuItem("Reports")
+        StudentTestResultsToolStripMenuItem = New ToolStripMenuItem("Student Test Results")
+        StudentExamResultsToolStripMenuItem = New ToolStripMenuItem("Student Exam Results")
+        Mnu_Combined_Result = New ToolStripMenuItem("Combined Result")
+        ReportBuliderToolStripMenuItem = New ToolStripMenuItem("Report Builder")
+        IndividualToolStripMenuItem = New ToolStripMenuItem("Individual")
+        AllToolStripMenuItem = New ToolStripMenuItem("All")
+        SelectedToolStripMenuItem = New ToolStripMenuItem("Selected")
+        ImportToolStripMenuItem = New ToolStripMenuItem("Import")
+        ExportDataToolStripMenuItem = New ToolStripMenuItem("Export Data")
+        ArchiveMenuItem = New ToolStripMenuItem("Archive")
+        CreateArchiveToolStripMenuItem = New ToolStripMenuItem("Create Archive")
+        LoadArchiveToolStripMenuItem = New ToolStripMenuItem("Load Archive")
+        Mnu_Properties = New ToolStripMenuItem("Properties")
+
+        ReportsToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {StudentTestResultsToolStripMenuItem, StudentExamResultsToolStripMenuItem, Mnu_Combined_Result, ReportBuliderToolStripMenuItem, New ToolStripSeparator, IndividualToolStripMenuItem, AllToolStripMenuItem, SelectedToolStripMenuItem})
+        ArchiveMenuItem.DropDownItems.AddRange(New ToolStripItem() {CreateArchiveToolStripMenuItem, LoadArchiveToolStripMenuItem})
+        ActionToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {StudentManagerToolStripMenuItem, CreateStudentSubjectsToolStripMenuItem, SubjectManagerToolStripMenuItem, _
+            GradesToolStripMenuItem, GPAClassesToolStripMenuItem, LevelsToolStripMenuItem, SchoolUnitManagerToolStripMenuItem, ManageUnitTypesToolStripMenuItem, _
+            TermManagementToolStripMenuItem, New ToolStripMenuItem("Structure Editor", Nothing, AddressOf OpenStructureEditor), ManageItemStatusToolStripMenuItem, _
+            RecordScoreToolStripMenuItem, UserManagerToolStripMenuItem, SecurityToolStripMenuItem, GeneralSettingsToolStripMenuItem, New ToolStripSeparator, _
+            ReportsToolStripMenuItem, ImportToolStripMenuItem, ExportDataToolStripMenuItem, ArchiveMenuItem, Mnu_Properties, New ToolStripSeparator, _
+            New ToolStripMenuItem("Clear Table Rows", Nothing, AddressOf ClearTableRows), _
+            New ToolStripMenuItem("Delete Data Directory", Nothing, AddressOf DeleteDataDirectory), _
+            New ToolStripMenuItem("Create Restore", Nothing, AddressOf OpenMainDialog), _
+            New ToolStripMenuItem("Admin Tools", Nothing, AddressOf ShowAdminDialog), _
+            New ToolStripMenuItem("Maintain Data", Nothing, AddressOf OpenSettingsDialog), _
+            New ToolStripMenuItem("Report Options", Nothing, AddressOf OpenReportOptions), _
+            New ToolStripMenuItem("Course Std", Nothing, AddressOf OpenReportViewer), _
+            New ToolStripMenuItem("Start Dialog", Nothing, AddressOf HandleStartClick), _
+            New ToolStripMenuItem("First View", Nothing, AddressOf HandleOpenFirstViewClick), _
+            New ToolStripMenuItem("Second View", Nothing, AddressOf HandleOpenSecondViewClick)})
+        MainMenuStrip.Items.Insert(MainMenuStrip.Items.IndexOf(FourthMenuItem) + 1, ActionToolStripMenuItem)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the action menu's form windows inside the main window, each the form's default
+    ''' instance (the forms read one another's default instances), as the other openers do. A form
+    ''' that cannot be made (its tables come with an open database) stops the command with its
+    ''' exception, as in OpenTestResults.
+    ''' </summary>
+    Private Sub OpenChildWindow(ByVal sender As Object, ByVal e As EventArgs) Handles StudentManagerToolStripMenuItem.Click, _
+        CreateStudentSubjectsToolStripMenuItem.Click, SubjectManagerToolStripMenuItem.Click, GradesToolStripMenuItem.Click, GPAClassesToolStripMenuItem.Click, _
+        LevelsToolStripMenuItem.Click, SchoolUnitManagerToolStripMenuItem.Click, TermManagementToolStripMenuItem.Click, RecordScoreToolStripMenuItem.Click, _
+        UserManagerToolStripMenuItem.Click, GeneralSettingsToolStripMenuItem.Click, ImportToolStripMenuItem.Click, ExportDataToolStripMenuItem.Click
+        If CheckState() Then Return
+
+        Dim Child As Form
+        If sender Is StudentManagerToolStripMenuItem Then
+            Child = My.Forms.Student_Manager
+        ElseIf sender Is CreateStudentSubjectsToolStripMenuItem Then
+            Child = My.Forms.Student_Subjects
+        ElseIf sender Is SubjectManagerToolStripMenuItem Then
+            Child = My.Forms.Subject_Manager
+        ElseIf sender Is GradesToolStripMenuItem Then
+            Child = My.Forms.Grades
+        ElseIf sender Is GPAClassesToolStripMenuItem Then
+            Child = My.Forms.GPA_Class
+        ElseIf sender Is LevelsToolStripMenuItem Then
+            Child = My.Forms.School_Levels
+        ElseIf sender Is SchoolUnitManagerToolStripMenuItem Then
+            Child = My.Forms.School_Unit_Manager
+        ElseIf sender Is TermManagementToolStripMenuItem Then
+            Child = My.Forms.Term_Manager
+        ElseIf sender Is RecordScoreToolStripMenuItem Then
+            Child = My.Forms.Score_Input
+        ElseIf sender Is UserManagerToolStripMenuItem Then
+            Child = My.Forms.User_Manager
+        ElseIf sender Is GeneralSettingsToolStripMenuItem Then
+            Child = My.Forms.New_Info
+        ElseIf sender Is ImportToolStripMenuItem Then
+            Child = My.Forms.Import_Manager
+        Else
+            Child = My.Forms.Export_Manager
+        End If
+        ShowChildWindow(Child)
+    End Sub
+
+    Private Sub OpenStructureEditor(ByVal sender As Object, ByVal e As EventArgs)
+        If CheckState() Then Return
+        ShowChildWindow(My.Forms.Structure_Editor)
+    End Sub
+
+    ''' <summary>
+    ''' The log of this database, or (from the archived-log item) a log file the viewer asks for.
+    ''' </summary>
+    Private Sub OpenLogViewer(ByVal sender As Object, ByVal e As EventArgs) Handles SeventeenthMenuItem.Click, EighteenthMenuItem.Click
+        If CheckState() Then Return
+        If sender Is EighteenthMenuItem Then My.Forms.LogViewer.Mode = xxstring.str004
+        ShowChildWindow(My.Forms.LogViewer)
+    End Sub
+
+    Private Sub ShowChildWindow(ByVal Child As Form)
+        Try
+            Child.MdiParent = Me
+            Child.Show()
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the dialogs of the action and help menus, each the form's default instance, disposed
+    ''' when it closes so that the next one starts afresh.
+    ''' </summary>
+    Private Sub OpenDialogWindow(ByVal sender As Object, ByVal e As EventArgs) Handles ManageUnitTypesToolStripMenuItem.Click, _
+        SecurityToolStripMenuItem.Click, CreateArchiveToolStripMenuItem.Click, IndividualToolStripMenuItem.Click, SelectedToolStripMenuItem.Click, AboutMenuItem.Click
+        If CheckState() Then Return
+
+        Dim Dialog As Form
+        If sender Is ManageUnitTypesToolStripMenuItem Then
+            Dialog = My.Forms.Unit_Type_Manager
+        ElseIf sender Is SecurityToolStripMenuItem Then
+            Dialog = My.Forms.Security
+        ElseIf sender Is CreateArchiveToolStripMenuItem Then
+            Dialog = My.Forms.Archive
+        ElseIf sender Is IndividualToolStripMenuItem Then
+            Dialog = My.Forms.Individual_transcript
+        ElseIf sender Is SelectedToolStripMenuItem Then
+            Dialog = My.Forms.Selective_Transcript
+        Else
+            Dialog = My.Forms.SELNEZOAbout
+        End If
+        Try
+            Dialog.ShowDialog()
+        Catch
+        End Try
+        Dialog.Dispose()
     End Sub
 
 End Class

@@ -18,7 +18,7 @@ Partial Public Class Main
 
     Private Sub OnCreateDatabase( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles SettingsMenuItem.Click, PrintButton.Click
 
         ' A True result from CheckState ends the command before anything is closed or changed.
         If CheckState() Then
@@ -273,7 +273,7 @@ Partial Public Class Main
 
     Private Sub OnOpenDatabase( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles HelpMenuItem.Click, HelpButton.Click
 
         If CheckState() Then
 
@@ -534,7 +534,7 @@ Partial Public Class Main
 
     Private Sub OnExitClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles NewButton.Click
 
         Me.Close()
 
@@ -542,7 +542,7 @@ Partial Public Class Main
 
     Private Sub OnCutClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles CutMenuItem.Click, HelpTopicMenuItem.Click
 
         Try
             Dim MTxtBx As TextBox
@@ -601,7 +601,7 @@ Partial Public Class Main
 
     Private Sub OnCopyClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles PageSetupMenuItem.Click, WindowMenuItem.Click
 
         Try
 
@@ -638,7 +638,7 @@ Partial Public Class Main
 
     Private Sub OnPasteClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles RecentMenuItem.Click, NinthMenuItem.Click
 
         Try
 
@@ -684,7 +684,7 @@ Partial Public Class Main
 
     Private Sub OnToolbarToggled( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles ToggleMenuItem.Click
 
         ' The toolbar's visibility always follows the menu item's check mark.
         Me.MainToolStrip.Visible = Me.ToggleMenuItem.Checked
@@ -693,7 +693,7 @@ Partial Public Class Main
 
     Private Sub OnStatusBarToggled( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles RedoMenuItem.Click
 
         ' The status strip's visibility follows RedoMenuItem's check mark.
         StatusStrip.Visible = _
@@ -703,7 +703,7 @@ Partial Public Class Main
 
     Private Sub OnCascadeClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles NineteenthMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.Cascade)
 
@@ -711,7 +711,7 @@ Partial Public Class Main
 
     Private Sub OnTileVerticalClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles TwentyFirstMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.TileVertical)
 
@@ -719,7 +719,7 @@ Partial Public Class Main
 
     Private Sub OnTileHorizontalClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles TwentiethMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.TileHorizontal)
 
@@ -727,7 +727,7 @@ Partial Public Class Main
 
     Private Sub OnArrangeIconsClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles TwentyThirdMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.ArrangeIcons)
 
@@ -735,7 +735,7 @@ Partial Public Class Main
 
     Private Sub OnCloseAllClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs)
+        ByVal e As EventArgs) Handles TwentySecondMenuItem.Click
 
         Dim frmActive As Form
 

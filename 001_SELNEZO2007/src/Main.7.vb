@@ -10,7 +10,7 @@ Partial Public Class Main
 #Region "Session Events"
 
 
-    Private Sub SynchronizeRecordNumbers(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub SynchronizeRecordNumbers(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles ThirteenthMenuItem.Click
         If Me.CheckState Then Exit Sub
 
 
@@ -133,7 +133,7 @@ Partial Public Class Main
         End Try
         Me.BusyState = False
     End Sub
-    Private Sub OpenTestResults(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub OpenTestResults(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles StudentExamResultsToolStripMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim ResetScreen As New Test_Results
@@ -145,7 +145,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub OpenTestResultsByType(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub OpenTestResultsByType(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles Mnu_Combined_Result.Click
         If Me.CheckState Then Exit Sub
 
         Dim ResetScreen As New Test_Results
@@ -159,7 +159,7 @@ Partial Public Class Main
         Me.BusyState = False
     End Sub
 
-    Private Sub OpenMiscReports(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub OpenMiscReports(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles ReportBuliderToolStripMenuItem.Click
 
         If Me.CheckState Then Exit Sub
 
@@ -175,7 +175,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub PrintReport(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub PrintReport(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles ViewMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim result As DialogResult
@@ -228,7 +228,7 @@ Partial Public Class Main
 
 #End Region
 
-    Private Sub OpenTestResultsSummary(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenTestResultsSummary(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudentTestResultsToolStripMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim specialTestResultsWindow As New Test_Results
@@ -250,7 +250,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub OpenStudentTranscript(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenStudentTranscript(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllToolStripMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim window As New Student_Transcript
@@ -315,7 +315,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub RestoreDatabase(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreDatabase(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadArchiveToolStripMenuItem.Click
 
         If Me.CheckState Then Exit Sub
 

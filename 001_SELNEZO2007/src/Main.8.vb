@@ -246,7 +246,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub OpenHelpFile(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenHelpFile(ByVal sender As Object, ByVal e As EventArgs) Handles OpenMenuItem.Click, PrimaryMenuItem.Click, EditButton.Click
         Try
             Process.Start(Application.StartupPath & "\Documentation\Index.html")
         Catch ex As Exception
@@ -390,7 +390,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub ShowDatabaseInfo(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowDatabaseInfo(ByVal sender As Object, ByVal e As EventArgs) Handles Mnu_Properties.Click
         Dim _Created As String
         Dim _DatabaseInfo As FileInfo
         Dim _VersionInfo As String = String.Empty
@@ -430,7 +430,7 @@ Partial Public Class Main
     ''' Every OnVideoMenuItem handler passes the clicked item's text, so renaming a menu item
     ''' changes which video it finds.
     ''' </summary>
-    Private Sub OnVideoMenuItem1(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem1(ByVal sender As Object, ByVal e As EventArgs) Handles ThirtyEighthMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
@@ -499,107 +499,107 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub OnVideoMenuItem2(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem2(ByVal sender As Object, ByVal e As EventArgs) Handles ThirtyNinthMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem3(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem3(ByVal sender As Object, ByVal e As EventArgs) Handles FortyThirdMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem4(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem4(ByVal sender As Object, ByVal e As EventArgs) Handles FortyFourthMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem5(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem5(ByVal sender As Object, ByVal e As EventArgs) Handles FortySecondMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem6(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem6(ByVal sender As Object, ByVal e As EventArgs) Handles GeneralSettingsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem7(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem7(ByVal sender As Object, ByVal e As EventArgs) Handles CreateSubjectsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem8(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem8(ByVal sender As Object, ByVal e As EventArgs) Handles CreateTermsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem9(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem9(ByVal sender As Object, ByVal e As EventArgs) Handles CreateSchoolUnitsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem10(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem10(ByVal sender As Object, ByVal e As EventArgs) Handles CreateUnitTypeMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem11(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem11(ByVal sender As Object, ByVal e As EventArgs) Handles CreateLevelsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem12(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem12(ByVal sender As Object, ByVal e As EventArgs) Handles CreateGradesMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem13(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem13(ByVal sender As Object, ByVal e As EventArgs) Handles CreateStudentSubjectsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem14(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem14(ByVal sender As Object, ByVal e As EventArgs) Handles ThirtySeventhMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem15(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem15(ByVal sender As Object, ByVal e As EventArgs) Handles OptionsMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem16(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem16(ByVal sender As Object, ByVal e As EventArgs) Handles ImportMenuItem2.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem17(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem17(ByVal sender As Object, ByVal e As EventArgs) Handles EndSessionMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem18(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem18(ByVal sender As Object, ByVal e As EventArgs) Handles ForceGraduationMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem19(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem19(ByVal sender As Object, ByVal e As EventArgs) Handles RecordScoreMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem20(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem20(ByVal sender As Object, ByVal e As EventArgs) Handles CreateUserMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem21(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem21(ByVal sender As Object, ByVal e As EventArgs) Handles BackupMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub
 
-    Private Sub OnVideoMenuItem22(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVideoMenuItem22(ByVal sender As Object, ByVal e As EventArgs) Handles RestoreMenuItem.Click
         Dim _VideoItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         PlayVideo(_VideoItem.Text)
     End Sub

@@ -266,6 +266,7 @@ Partial Public Class Main
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        CreateActionMenu()
     End Sub
 
     ''' <summary>

@@ -62,7 +62,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub HandleCloseAllClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandleCloseAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles FourteenthMenuItem.Click
         If CheckState() Then Return
 
         ' This requires CanSave, which is separate from the CanEmail check used by the start

@@ -1,0 +1,284 @@
+Imports System.Drawing
+Imports System.Reflection
+
+' Each run starts the program, which allows one instance at a time: the runs go one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Jobs 3-36: each menu item and toolbar button of the main window, clicked on a fresh install with no
+''' database open, brings up its job's window or runs its action as far as its code goes without one
+''' (most windows stop in their construction, which needs the database's tables).
+''' </summary>
+Public Class MenuTests
+    Implements IClassFixture(Of MenuTests.Outcomes)
+
+    ''' <summary>What each item brought up, from one run of each scenario.</summary>
+    Public Class Outcomes
+        Public ReadOnly Seen As New Dictionary(Of String, String)
+        Public Sub New()
+            Dim Fresh As New Install
+            For Each Line As String In (Fresh.Run(GetType(MenuTests), "ClickingEachItem") & vbLf & Fresh.Run(GetType(MenuTests), "ArrangingAndEditing")).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                Seen(Line.Substring(0, Line.IndexOf("="c))) = Line.Substring(Line.IndexOf("="c) + 1)
+            Next
+        End Sub
+    End Class
+
+    Private ReadOnly Run_ As Outcomes
+
+    Public Sub New(ByVal Run_ As Outcomes)
+        Me.Run_ = Run_
+    End Sub
+
+    <Theory>
+    <InlineData(3, "SettingsMenuItem", "stopped in Main.OnCreateDatabase")>
+    <InlineData(3, "PrintButton", "stopped in Main.OnCreateDatabase")>
+    <InlineData(4, "HelpMenuItem", "stopped in Main.OnOpenDatabase")>
+    <InlineData(4, "HelpButton", "stopped in Main.OnOpenDatabase")>
+    <InlineData(5, "NewButton", "ended")>
+    <InlineData(6, "ViewMenuItem", "message: Operation not allowed")>
+    <InlineData(7, "SixthMenuItem", "message: " & Language.ACCESS_DENIED)>
+    <InlineData(7, "SeventhMenuItem", "message: " & Language.ACCESS_DENIED)>
+    <InlineData(8, "Cut", "text: ; clipboard: cut me")>
+    <InlineData(8, "Copy", "text: copy me; clipboard: copy me")>
+    <InlineData(8, "Paste", "text: copy me; clipboard: copy me")>
+    <InlineData(8, "Edit menu", "cut: ; paste: edit me; copy: edit copy")>
+    <InlineData(9, "MakeInactiveMenuItem", "Activate_Items")>
+    <InlineData(10, "Tile Vertical", "side by side")>
+    <InlineData(10, "Tile Horizontal", "one above the other")>
+    <InlineData(10, "Cascade", "cascaded")>
+    <InlineData(10, "Arrange Icons", "icon back in its row")>
+    <InlineData(10, "Close All", "0 windows")>
+    <InlineData(11, "Toolbar", "toolbar False, status bar True")>
+    <InlineData(11, "Status Bar", "toolbar False, status bar False")>
+    <InlineData(12, "ThirteenthMenuItem", "message: Operation not allowed")>
+    <InlineData(12, "FourteenthMenuItem", "message: Access Denied! you do not have sufficient privileges")>
+    <InlineData(13, "SeventeenthMenuItem", "stopped in LogViewer..ctor")>
+    <InlineData(13, "EighteenthMenuItem", "stopped in LogViewer..ctor")>
+    <InlineData(14, "OpenMenuItem", "message: Unable to Launch Help File")>
+    <InlineData(14, "PrimaryMenuItem", "message: Unable to Launch Help File")>
+    <InlineData(15, "ThirtyEighthMenuItem", "message: Unable to start video.")>
+    <InlineData(15, "RestoreMenuItem", "message: Unable to start video.")>
+    <InlineData(16, "AboutMenuItem", "SELNEZOAbout")>
+    <InlineData(17, "StudentManagerToolStripMenuItem", "stopped in Student_Manager..ctor")>
+    <InlineData(18, "CreateStudentSubjectsToolStripMenuItem", "stopped in Student_Subjects..ctor")>
+    <InlineData(19, "SubjectManagerToolStripMenuItem", "stopped in Subject_Manager..ctor")>
+    <InlineData(20, "GradesToolStripMenuItem", "stopped in Grades..ctor")>
+    <InlineData(20, "GPAClassesToolStripMenuItem", "stopped in GPA_Class..ctor")>
+    <InlineData(20, "LevelsToolStripMenuItem", "stopped in School_Levels..ctor")>
+    <InlineData(21, "SchoolUnitManagerToolStripMenuItem", "stopped in School_Unit_Manager..ctor")>
+    <InlineData(21, "ManageUnitTypesToolStripMenuItem", "Unit_Type_Manager")>
+    <InlineData(22, "TermManagementToolStripMenuItem", "stopped in Term_Manager..ctor")>
+    <InlineData(23, "Structure Editor", "stopped in Structure_Editor..ctor")>
+    <InlineData(24, "ManageItemStatusToolStripMenuItem", "Activate_Items")>
+    <InlineData(25, "RecordScoreToolStripMenuItem", "stopped in Score_Input..ctor")>
+    <InlineData(26, "UserManagerToolStripMenuItem", "stopped in User_Manager..ctor")>
+    <InlineData(26, "SecurityToolStripMenuItem", "| Security")>
+    <InlineData(27, "GeneralSettingsToolStripMenuItem", "New_Info")>
+    <InlineData(28, "StudentTestResultsToolStripMenuItem", "Test_Results")>
+    <InlineData(28, "StudentExamResultsToolStripMenuItem", "Test_Results")>
+    <InlineData(28, "Mnu_Combined_Result", "Test_Results")>
+    <InlineData(29, "ReportBuliderToolStripMenuItem", "Misc_Reports")>
+    <InlineData(30, "IndividualToolStripMenuItem", "Individual_transcript")>
+    <InlineData(30, "AllToolStripMenuItem", "message: Operation not allowed")>
+    <InlineData(30, "SelectedToolStripMenuItem", "Selective_Transcript")>
+    <InlineData(31, "ImportToolStripMenuItem", "Import_Manager")>
+    <InlineData(32, "ExportDataToolStripMenuItem", "stopped in Export_Manager..ctor")>
+    <InlineData(33, "CreateArchiveToolStripMenuItem", "Archive")>
+    <InlineData(33, "LoadArchiveToolStripMenuItem", "message: Operation not allowed")>
+    <InlineData(34, "Mnu_Properties", "stopped in Main.ShowDatabaseInfo")>
+    <InlineData(35, "Clear Table Rows", "message: Access denied")>
+    <InlineData(35, "Delete Data Directory", "message: Access denied")>
+    <InlineData(36, "Create Restore", "message: Operation not allowed")>
+    <InlineData(36, "Admin Tools", "message: Operation not allowed")>
+    <InlineData(36, "Maintain Data", "MaintainData")>
+    <InlineData(36, "Report Options", "message: Access denied")>
+    <InlineData(36, "Course Std", "message: Operation not allowed")>
+    <InlineData(36, "Start Dialog", "message: Access Denied! you do not have sufficient privileges")>
+    <InlineData(36, "First View", "FirstView")>
+    <InlineData(36, "Second View", "SecondView")>
+    Public Sub EachItemRunsItsJob(ByVal Job As Integer, ByVal Item As String, ByVal Expected As String)
+        Assert.True(Run_.Seen.ContainsKey(Item), "job " & Job & ": " & Item & " was clicked")
+        Assert.Contains(Expected, Run_.Seen(Item))
+    End Sub
+
+    ''' <summary>The items in the order clicked; Exit comes last, as it ends the program.</summary>
+    Private Shared Function Items(ByVal W As Main) As List(Of ToolStripItem)
+        Dim List As New List(Of ToolStripItem) From {W.SettingsMenuItem, W.PrintButton, W.HelpMenuItem, W.HelpButton, W.ViewMenuItem,
+            W.SixthMenuItem, W.SeventhMenuItem, W.MakeInactiveMenuItem, W.ThirteenthMenuItem, W.FourteenthMenuItem, W.SeventeenthMenuItem,
+            W.EighteenthMenuItem, W.OpenMenuItem, W.PrimaryMenuItem, W.ThirtyEighthMenuItem, W.RestoreMenuItem, W.AboutMenuItem}
+        For Each Item As ToolStripItem In W.ActionToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Concat(
+                W.ReportsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)()).Concat(W.ArchiveMenuItem.DropDownItems.Cast(Of ToolStripItem)())
+            If TypeOf Item Is ToolStripMenuItem AndAlso Not CType(Item, ToolStripMenuItem).HasDropDownItems Then List.Add(Item)
+        Next
+        List.Add(W.NewButton)
+        Return List
+    End Function
+
+    ''' <summary>The name of the main window's field that holds the item, or else its caption.</summary>
+    Private Shared Function Key(ByVal W As Main, ByVal Item As ToolStripItem) As String
+        Dim Field As PropertyInfo = GetType(Main).GetProperties(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).FirstOrDefault(
+            Function(p) GetType(ToolStripItem).IsAssignableFrom(p.PropertyType) AndAlso p.GetIndexParameters().Length = 0 AndAlso p.GetValue(W) Is Item)
+        Return If(Field Is Nothing, Item.Text, Field.Name)
+    End Function
+
+    ''' <summary>
+    ''' Clicks each item in turn, enabled for the click, and notes what comes up: windows (a message box
+    ''' by its text), each closed again, and where the program's code stopped on an exception.
+    ''' </summary>
+    Public Shared Function ClickingEachItem() As String
+        Dim Log As New System.Text.StringBuilder
+        Dim Queue As List(Of ToolStripItem) = Nothing
+        Dim Index As Integer = -1
+        Dim Came As String = String.Empty
+        Dim Idle As Integer = 0
+        Dim Tried As New HashSet(Of Form)
+        ' As .NET's exception dialog lets it, the program goes on after an exception a window's code throws.
+        AddHandler Application.ThreadException, Sub(s, e) Came &= " | " & StoppedIn(e.Exception)
+        Run(Sub()
+                If Queue Is Nothing Then
+                    If OpenForm(Of Terms)() IsNot Nothing Then
+                        Click(OpenForm(Of Terms)().AcceptButton)
+                        Exit Sub
+                    End If
+                    CloseMessageBoxes()
+                    If MainWindow() Is Nothing Then Exit Sub
+                    Queue = Items(MainWindow())
+                End If
+                Dim Window As Main = OpenForm(Of Main)()
+                If Window Is Nothing Then Exit Sub
+                If Index = Queue.Count - 1 Then
+                    ' Exit was clicked: the program ends, or else it is closed here after two seconds.
+                    Idle += 1
+                    If Idle = 20 Then Window.Close()
+                    Exit Sub
+                End If
+                Dim Others As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Main).ToList()
+                For Each Other As Form In Others
+                    If Tried.Add(Other) Then
+                        Came &= " | " & Describe(Other)
+                    Else
+                        ' A window whose own check keeps it open (an empty field) is closed regardless.
+                        AddHandler Other.FormClosing, Sub(s, e) e.Cancel = False
+                    End If
+                    Other.Close()
+                    Idle = 0
+                Next
+                Idle += 1
+                If Index >= 0 AndAlso Idle < If(Came = String.Empty, 10, 3) Then Exit Sub
+                If Index >= 0 Then Log.Append(Key(Window, Queue(Index)) & "=" & Came & vbLf)
+                Index += 1
+                Came = String.Empty
+                Idle = 0
+                Dim Item As ToolStripItem = Queue(Index)
+                Item.Enabled = True
+                Window.BeginInvoke(New MethodInvoker(
+                    Sub()
+                        Try
+                            Item.PerformClick()
+                        Catch ex As Exception
+                            Came &= " | " & StoppedIn(ex)
+                        End Try
+                    End Sub))
+            End Sub)
+        If Queue IsNot Nothing AndAlso Index = Queue.Count - 1 Then Log.Append("NewButton=" & If(Idle < 20, "ended", "still open") & vbLf)
+        Return Log.ToString()
+    End Function
+
+    ''' <summary>
+    ''' With two windows of text boxes inside the main window: the Edit items on their text, then the
+    ''' View items on their places, the Style items on the bars, and Close All.
+    ''' </summary>
+    Public Shared Function ArrangingAndEditing() As String
+        Dim Log As New System.Text.StringBuilder
+        Dim Children As New List(Of Form)
+        Dim Box As New TextBox
+        Dim Step_ As Integer = 0
+        Dim Place As Func(Of Integer, Point) = Function(i) Children(i).Location
+        Run(Sub()
+                If OpenForm(Of Terms)() IsNot Nothing Then
+                    If Step_ = 0 Then Click(OpenForm(Of Terms)().AcceptButton)
+                    Step_ = 1
+                    Exit Sub
+                End If
+                If CloseMessageBoxes() Then Exit Sub
+                Dim W As Main = If(Step_ < 2, MainWindow(), OpenForm(Of Main)())
+                If W Is Nothing Then Exit Sub
+                Step_ += 1
+                Select Case Step_
+                    Case 2
+                        For i As Integer = 0 To 1
+                            Children.Add(New Form With {.MdiParent = W, .Size = New Size(200, 150)})
+                            Children(i).Show()
+                        Next
+                        Children(1).Controls.Add(Box)
+                        Children(1).Activate()
+                        Children(1).ActiveControl = Box
+                    Case 3
+                        Box.Text = "cut me"
+                        Box.SelectAll()
+                        W.CutMenuItem.PerformClick()
+                        Log.Append("Cut=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
+                        Box.Text = "copy me"
+                        Box.SelectAll()
+                        W.PageSetupMenuItem.PerformClick()
+                        Log.Append("Copy=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
+                        Box.Text = String.Empty
+                        W.RecentMenuItem.PerformClick()
+                        Log.Append("Paste=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
+                    Case 4
+                        Box.Text = "edit me"
+                        Box.SelectAll()
+                        W.HelpTopicMenuItem.PerformClick()
+                        Log.Append("Edit menu=cut: " & Box.Text)
+                        W.NinthMenuItem.PerformClick()
+                        Log.Append("; paste: " & Box.Text)
+                        Box.Text = "edit copy"
+                        Box.SelectAll()
+                        W.WindowMenuItem.PerformClick()
+                        Log.Append("; copy: " & Clipboard.GetText() & vbLf)
+                    Case 5
+                        W.TwentyFirstMenuItem.PerformClick()
+                        Log.Append("Tile Vertical=" & If(Place(0).Y = Place(1).Y AndAlso Place(0).X <> Place(1).X, "side by side", Place(0).ToString() & Place(1).ToString()) & vbLf)
+                        W.TwentiethMenuItem.PerformClick()
+                        Log.Append("Tile Horizontal=" & If(Place(0).X = Place(1).X AndAlso Place(0).Y <> Place(1).Y, "one above the other", Place(0).ToString() & Place(1).ToString()) & vbLf)
+                        W.NineteenthMenuItem.PerformClick()
+                        Log.Append("Cascade=" & If(Place(0).X <> Place(1).X AndAlso Place(0).Y <> Place(1).Y, "cascaded", Place(0).ToString() & Place(1).ToString()) & vbLf)
+                        For Each Child As Form In Children
+                            Child.WindowState = FormWindowState.Minimized
+                        Next
+                    Case 6
+                        ' Mono keeps a minimized window's place as its window manager's IconicBounds: one is moved out of the row.
+                        Dim Manager As Object = GetType(Form).GetField("window_manager", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Children(0))
+                        Dim Icon As PropertyInfo = Manager.GetType().GetProperty("IconicBounds", BindingFlags.Instance Or BindingFlags.NonPublic)
+                        Icon.SetValue(Manager, New Rectangle(300, 100, 160, 20))
+                        W.TwentyThirdMenuItem.PerformClick()
+                        Log.Append("Arrange Icons=" & If(CType(Icon.GetValue(Manager), Rectangle).Y <> 100, "icon back in its row", Icon.GetValue(Manager).ToString()) & vbLf)
+                        W.TwentySecondMenuItem.PerformClick()
+                    Case 7
+                        Log.Append("Close All=" & W.MdiChildren.Length & " windows" & vbLf)
+                        W.ToggleMenuItem.PerformClick()
+                        Log.Append("Toolbar=toolbar " & W.MainToolStrip.Visible & ", status bar " & W.StatusStrip.Visible & vbLf)
+                        W.RedoMenuItem.PerformClick()
+                        Log.Append("Status Bar=toolbar " & W.MainToolStrip.Visible & ", status bar " & W.StatusStrip.Visible & vbLf)
+                        W.Close()
+                End Select
+            End Sub)
+        Return Log.ToString()
+    End Function
+
+    ''' <summary>Where in the program's own code an exception stopped it, and which exception.</summary>
+    Private Shared Function StoppedIn(ByVal Ex As Exception) As String
+        Do While Ex.InnerException IsNot Nothing
+            Ex = Ex.InnerException
+        Loop
+        Dim Method As MethodBase = New StackTrace(Ex).GetFrames().Select(Function(f) f.GetMethod()).FirstOrDefault(
+            Function(m) m IsNot Nothing AndAlso m.DeclaringType IsNot Nothing AndAlso m.DeclaringType.Assembly Is GetType(Main).Assembly)
+        Return "stopped in " & If(Method Is Nothing, "?", Method.DeclaringType.Name & "." & Method.Name) & " (" & Ex.GetType().Name & ")"
+    End Function
+
+    Private Shared Function Describe(ByVal Window As Form) As String
+        If Window.GetType().Name <> "MessageBoxForm" Then Return Window.GetType().Name
+        Return "message: " & CStr(Window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Window)).Replace(vbCr, "").Replace(vbLf, " ")
+    End Function
+
+End Class

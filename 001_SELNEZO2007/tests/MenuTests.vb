@@ -1,9 +1,6 @@
 Imports System.Drawing
 Imports System.Reflection
 
-' Each run starts the program, which allows one instance at a time: the runs go one after another.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Jobs 3-36: each menu item and toolbar button of the main window, clicked on a fresh install with no
 ''' database open, brings up its job's window or runs its action as far as its code goes without one
@@ -136,10 +133,7 @@ Public Class MenuTests
         AddHandler Application.ThreadException, Sub(s, e) Came &= " | " & StoppedIn(e.Exception)
         Run(Sub()
                 If Queue Is Nothing Then
-                    If OpenForm(Of Terms)() IsNot Nothing Then
-                        Click(OpenForm(Of Terms)().AcceptButton)
-                        Exit Sub
-                    End If
+                    If AcceptingAgreement() Then Exit Sub
                     CloseMessageBoxes()
                     If MainWindow() Is Nothing Then Exit Sub
                     Queue = Items(MainWindow())
@@ -192,14 +186,10 @@ Public Class MenuTests
         Dim Log As New System.Text.StringBuilder
         Dim Children As New List(Of Form)
         Dim Box As New TextBox
-        Dim Step_ As Integer = 0
+        Dim Step_ As Integer = 1
         Dim Place As Func(Of Integer, Point) = Function(i) Children(i).Location
         Run(Sub()
-                If OpenForm(Of Terms)() IsNot Nothing Then
-                    If Step_ = 0 Then Click(OpenForm(Of Terms)().AcceptButton)
-                    Step_ = 1
-                    Exit Sub
-                End If
+                If AcceptingAgreement() Then Exit Sub
                 If CloseMessageBoxes() Then Exit Sub
                 Dim W As Main = If(Step_ < 2, MainWindow(), OpenForm(Of Main)())
                 If W Is Nothing Then Exit Sub

@@ -1,3 +1,6 @@
+' Each run starts the program, which allows one instance at a time: the runs go one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs SELNEZO2007 as a user starts it, on a fresh install: a program folder of its own (a copy of
 ''' this folder, where the program keeps its evaluation file and finds Terms.rtf) and a registry of
@@ -45,6 +48,7 @@ Public Module ProgramRun
     ''' </summary>
     Public Sub Run(ByVal Act As Action)
         QuietTicks = 0
+        Accepted = False
         Using Ticker As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler Ticker.Tick, Sub() Act()
             Ticker.Start()
@@ -67,6 +71,17 @@ Public Module ProgramRun
         Dim Window As Main = OpenForm(Of Main)()
         If Window IsNot Nothing AndAlso Window.Visible AndAlso Application.OpenForms.Count = 1 Then QuietTicks += 1 Else QuietTicks = 0
         Return If(QuietTicks >= 5, Window, Nothing)
+    End Function
+
+    Private Accepted As Boolean
+
+    ''' <summary>On a first start: accepts the licence agreement, once. True while it is open.</summary>
+    Public Function AcceptingAgreement() As Boolean
+        Dim Agreement As Terms = OpenForm(Of Terms)()
+        If Agreement Is Nothing Then Return False
+        If Not Accepted Then Click(Agreement.AcceptButton)
+        Accepted = True
+        Return True
     End Function
 
     ''' <summary>

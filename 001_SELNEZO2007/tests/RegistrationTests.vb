@@ -8,14 +8,10 @@ Public Class RegistrationTests
     ''' product's and registers; then reports whether the program counts itself registered.
     ''' </summary>
     Public Shared Function RegisteringAWrongCode() As String
-        Dim Step_ As Integer = 0
+        Dim Step_ As Integer = 1
         Dim Registered As String = String.Empty
         Run(Sub()
-                If OpenForm(Of Terms)() IsNot Nothing Then
-                    If Step_ = 0 Then Click(OpenForm(Of Terms)().AcceptButton)
-                    Step_ = 1
-                    Exit Sub
-                End If
+                If AcceptingAgreement() Then Exit Sub
                 If CloseMessageBoxes() Then Exit Sub
                 Dim Dialog As Registration_Manager = OpenForm(Of Registration_Manager)()
                 If Dialog IsNot Nothing AndAlso Step_ = 2 Then

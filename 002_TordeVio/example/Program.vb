@@ -56,15 +56,15 @@ Module Program
     Sub ServerPeople(ByVal Count As Integer)
         Dim connection As New SqlConnection(Server)
         connection.Open()
-        Run(connection, Nothing, "CREATE TABLE People (Id INTEGER PRIMARY KEY, LogId NVARCHAR(10), Name NVARCHAR(50))")
+        Run(connection, "CREATE TABLE People (Id INTEGER PRIMARY KEY, LogId NVARCHAR(10), Name NVARCHAR(50))")
         For i As Integer = 1 To Count
-            Run(connection, Nothing, "INSERT INTO People (Id, LogId, Name) VALUES (" & i & ", 'L" & i & "', 'P" & i & "')")
+            Run(connection, "INSERT INTO People (Id, LogId, Name) VALUES (" & i & ", 'L" & i & "', 'P" & i & "')")
         Next
         connection.Close()
     End Sub
 
-    Sub Run(ByVal Connection As SqlConnection, ByVal Transaction As SqlTransaction, ByVal Sql As String)
-        Dim command As New SqlCommand With {.Connection = Connection, .Transaction = Transaction, .CommandText = Sql}
+    Sub Run(ByVal Connection As SqlConnection, ByVal Sql As String)
+        Dim command As New SqlCommand With {.Connection = Connection, .CommandText = Sql}
         command.ExecuteNonQuery()
     End Sub
 
@@ -75,16 +75,16 @@ Module Program
         Dim file As String = Path.Combine(Folder, "people.sdf")
         Dim connection As New SqlCeConnection("Data Source=" & file)
         connection.Open()
-        Run(connection, Nothing, "CREATE TABLE People (Id INTEGER PRIMARY KEY, LogId NVARCHAR(10), Name NVARCHAR(50))")
+        Run(connection, "CREATE TABLE People (Id INTEGER PRIMARY KEY, LogId NVARCHAR(10), Name NVARCHAR(50))")
         For i As Integer = 1 To Count
-            Run(connection, Nothing, "INSERT INTO People (Id, LogId, Name) VALUES (" & i & ", 'L" & i & "', 'P" & i & "')")
+            Run(connection, "INSERT INTO People (Id, LogId, Name) VALUES (" & i & ", 'L" & i & "', 'P" & i & "')")
         Next
         connection.Close()
         Return file
     End Function
 
-    Sub Run(ByVal Connection As SqlCeConnection, ByVal Transaction As SqlCeTransaction, ByVal Sql As String)
-        Dim command As New SqlCeCommand With {.Connection = Connection, .Transaction = Transaction, .CommandText = Sql}
+    Sub Run(ByVal Connection As SqlCeConnection, ByVal Sql As String)
+        Dim command As New SqlCeCommand With {.Connection = Connection, .CommandText = Sql}
         command.ExecuteNonQuery()
     End Sub
 
@@ -127,23 +127,30 @@ Module Program
     Sub T2()
         Console.WriteLine("T2 SSData transactions")
         Dim data As New SSData With {.ConnectionString = Server, .SelectCommand = "SELECT Id, Name FROM People ORDER BY Id"}
-        data.BeginTransaction()
-        Run(data.Connection, data.Transaction, "UPDATE People SET Name = 'RolledBack' WHERE Id = 1")
-        data.EndTransaction(False)
-        Console.WriteLine("  EndTransaction(False) after setting Id 1 to RolledBack: errors {0}", data.Errors.HasErrors)
-        data.BeginTransaction()
-        Run(data.Connection, data.Transaction, "UPDATE People SET Name = 'Committed' WHERE Id = 2")
-        data.EndTransaction(True)
-        Console.WriteLine("  EndTransaction(True) after setting Id 2 to Committed: errors {0}", data.Errors.HasErrors)
+        AddHandler data.BeforeUpdate, Sub(sender As Object, e As SqlRowUpdatingEventArgs) Console.WriteLine("  BeforeUpdate: {0} of Id {1}", e.StatementType, e.Row("Id", DataRowVersion.Original))
+        AddHandler data.AfterUpdate, Sub(sender As Object, e As SqlRowUpdatedEventArgs) Console.WriteLine("  AfterUpdate: {0} row", e.RecordsAffected)
         Dim t As DataTable = data.GetData(New DataTable)
+        t.Rows(0)("Name") = "RolledBack"
+        data.BeginTransaction()
+        data.Update(t)
+        data.EndTransaction(False)
+        Console.WriteLine("  Update, EndTransaction(False) after setting Id 1 to RolledBack: errors {0}", data.Errors.HasErrors)
+        t = data.GetData(New DataTable)
+        t.Rows(1)("Name") = "Committed"
+        data.BeginTransaction()
+        data.Update(t)
+        data.EndTransaction(True)
+        Console.WriteLine("  Update, EndTransaction(True) after setting Id 2 to Committed: errors {0}", data.Errors.HasErrors)
+        t = data.GetData(New DataTable)
         Console.WriteLine("  read back: {0} rows, Id 1 {1}, Id 2 {2}, Id 3 {3}", t.Rows.Count, t.Rows(0)("Name"), t.Rows(1)("Name"), t.Rows(2)("Name"))
 
         Dim connection As New SqlConnection(Server)
         connection.Open()
         Dim transaction As SqlTransaction = connection.BeginTransaction()
-        Run(connection, transaction, "DELETE FROM People WHERE Id = 25")
         data.Transaction = transaction
         data.SetTransaction(connection)
+        t.Rows(24).Delete()
+        data.Update(t)
         Console.WriteLine("  SetTransaction, a delete not yet rolled back: {0} rows, errors {1}", data.GetData(New DataTable).Rows.Count, data.Errors.HasErrors)
         transaction.Rollback()
         connection.Close()
@@ -165,21 +172,27 @@ Module Program
         t = data.Requery(t)
         Console.WriteLine("  Requery: {0}", Names(t))
 
+        AddHandler data.BeforeUpdate, Sub(sender As Object, e As SqlCeRowUpdatingEventArgs) Console.WriteLine("  BeforeUpdate: {0} of Id {1}", e.StatementType, e.Row("Id", DataRowVersion.Original))
+        t = data.GetData(New DataTable)
+        t.Rows(0)("Name") = "RolledBack"
         data.BeginTransaction()
-        Run(data.Connection, data.Transaction, "UPDATE People SET Name = 'RolledBack' WHERE Id = 1")
+        data.Update(t)
         data.EndTransaction(False)
+        t = data.GetData(New DataTable)
+        t.Rows(1)("Name") = "Committed"
         data.BeginTransaction()
-        Run(data.Connection, data.Transaction, "UPDATE People SET Name = 'Committed' WHERE Id = 2")
+        data.Update(t)
         data.EndTransaction(True)
         t = data.GetData(New DataTable)
-        Console.WriteLine("  EndTransaction roll back, commit: {0} {1}", t.Rows(0)("Name"), t.Rows(1)("Name"))
+        Console.WriteLine("  Update, EndTransaction roll back, commit: {0} {1}", t.Rows(0)("Name"), t.Rows(1)("Name"))
 
         Dim connection As New SqlCeConnection(data.ConnectionString)
         connection.Open()
         Dim transaction As SqlCeTransaction = connection.BeginTransaction()
-        Run(connection, transaction, "DELETE FROM People WHERE Id = 25")
         data.Transaction = transaction
         data.SetTransaction(connection)
+        t.Rows(24).Delete()
+        data.Update(t)
         Console.WriteLine("  SetTransaction, a delete not yet rolled back: {0} rows", data.GetData(New DataTable).Rows.Count)
         transaction.Rollback()
         connection.Close()
@@ -224,8 +237,6 @@ Module Program
             data.WriteTableToXMLFile(file, Ages(), "Person")
             Dim back As DataTable = data.ReadTableFromXMLFile(Ages().Clone(), file, "Person")
             Console.WriteLine("  {0} file: {1}, Ann's photo {2} bytes", data.GetType().Name, Names(back), back.Rows(0)("Photo").Length)
-            ' ReadTableFromXMLFile leaves its reader open, so the streamed writer writes to another file.
-            file = Path.Combine(Folder, data.GetType().Name & ".stream.xml")
             data.BeginWriteTableToXML(file, "Person")
             data.WriteNext(Ages())
             data.WriteNext(Ages())
@@ -287,18 +298,21 @@ Module Program
         For Each name As String In {"LogId", "TableName", "LogType", "UsernameUpdated", "DateUpdated", "RowId", "LogEntry"}
             logTable.Columns.Add(name)
         Next
-        ' SSDataCompact raises BeforeUpdate from its adapter, but it exposes no adapter and no Update,
-        ' so the SqlServerCe event comes here from an adapter of the example's own on the same file.
-        Dim adapter As New SqlCeDataAdapter With {.SelectCommand = New SqlCeCommand With {.Connection = New SqlCeConnection("Data Source=" & People), .CommandText = "SELECT * FROM People"}}
-        Dim builder As New SqlCeCommandBuilder(adapter)
-        AddHandler adapter.RowUpdating, Sub(sender As Object, e As SqlCeRowUpdatingEventArgs) log.PerformLog(e.Row, e, "ann", "People", logTable)
-        Dim t As New DataTable
-        adapter.Fill(t)
+        ' Each class hands its BeforeUpdate arguments to SSLog while Update writes a changed name back.
+        Dim compact As New SSDataCompact(People) With {.SelectCommand = "SELECT * FROM People"}
+        AddHandler compact.BeforeUpdate, Sub(sender As Object, e As SqlCeRowUpdatingEventArgs) log.PerformLog(e.Row, e, "ann", "People", logTable)
+        Dim t As DataTable = compact.GetData(New DataTable)
         t.Rows(2)("Name") = "Changed"
-        adapter.Update(t)
-        ' The SqlClient overload, fed with event arguments made here.
+        compact.BeginTransaction()
+        compact.Update(t)
+        compact.EndTransaction(True)
+        Dim data As New SSData With {.ConnectionString = Server, .SelectCommand = "SELECT * FROM People"}
+        AddHandler data.BeforeUpdate, Sub(sender As Object, e As SqlRowUpdatingEventArgs) log.PerformLog(e.Row, e, "bob", "People", logTable)
+        t = data.GetData(New DataTable)
         t.Rows(3)("Name") = "Changed too"
-        log.PerformLog(t.Rows(3), New SqlClient.SqlRowUpdatingEventArgs(t.Rows(3), Nothing, StatementType.Update, New Common.DataTableMapping), "bob", "People", logTable)
+        data.BeginTransaction()
+        data.Update(t)
+        data.EndTransaction(True)
         For Each row As DataRow In logTable.Rows
             Console.WriteLine("  {0} {1} by {2} of row {3}: {4}", row("TableName"), row("LogType"), row("UsernameUpdated"), row("RowId"), row("LogEntry").ToString().Trim())
         Next

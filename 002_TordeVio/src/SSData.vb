@@ -238,6 +238,25 @@ Public Class SSData
         Me.SSErrors.Message = String.Empty
     End Sub
 
+    ''' <summary>
+    ''' Writes the changed rows of a table read through GetData back to the source table, raising BeforeUpdate and AfterUpdate for each row.
+    ''' </summary>
+    ''' <param name="SSTable">The DataTable returned by GetData or FetchNext.</param>
+    ''' <remarks>BeginTransaction or SetTransaction builds the Update, Insert and Delete commands and must be called first.</remarks>
+    Public Sub Update(ByVal SSTable As DataTable)
+        Try
+            Me.SSAdapt.Update(SSTable)
+        Catch ex As Exception
+            Me.SSErrors.HasErrors = True
+            Me.SSErrors.Description = "Update has failed."
+            Me.SSErrors.Message = ex.Message
+            Exit Sub
+        End Try
+        Me.SSErrors.HasErrors = False
+        Me.SSErrors.Description = String.Empty
+        Me.SSErrors.Message = String.Empty
+    End Sub
+
     Public ReadOnly Property Connection()
         Get
             Return Me.SqlConnection
@@ -459,6 +478,9 @@ Public Class SSData
         Dim SSErrors As New SSErrors
         Dim strFilePath As String = String.Empty
         Dim intIndex As Integer = 0
+        SSErrors.HasErrors = False
+        SSErrors.Description = String.Empty
+        SSErrors.Message = String.Empty
         For Each strFilePath In SourceLocations
             Try
                 Dim SSTextFile As String = strFilePath
@@ -478,9 +500,6 @@ Public Class SSData
             System.Windows.Forms.Application.DoEvents()
             intIndex += 1
         Next
-        SSErrors.HasErrors = False
-        SSErrors.Description = String.Empty
-        SSErrors.Message = String.Empty
         Me.SSErrors = SSErrors
     End Sub
 
@@ -494,9 +513,9 @@ Public Class SSData
     Public Function ReadTableFromXMLFile(ByVal OutputTable As DataTable, ByVal SourceFile As String, ByVal TableName As String) As DataTable
 
         OutputTable.Rows.Clear()
+        Dim SSXMLReader As XmlReader
         Try
             Dim SSXMLReaderSettings As New XmlReaderSettings
-            Dim SSXMLReader As XmlReader
             Dim strElementBuffer, strFieldBuffer As String
             Dim bolFirstRow, bolHasFound, bolTableHasBeenFound As Boolean
             bolFirstRow = True
@@ -630,6 +649,8 @@ Public Class SSData
             Me.SSErrors.Message = ex.Message
             Me.SSErrors.HasErrors = True
             Return New DataTable
+        Finally
+            If SSXMLReader IsNot Nothing Then SSXMLReader.Close()
         End Try
         Me.intRecordsReturned = OutputTable.Rows.Count
         Me.SSErrors.Description = String.Empty

@@ -164,6 +164,19 @@ Public Class SSDataCompact
         SSError.Description = String.Empty
         SSError.Message = String.Empty
     End Sub
+    Public Sub Update(ByVal SSTable As DataTable)
+        Try
+            SSAdapt.Update(SSTable)
+        Catch ex As Exception
+            SSError.HasErrors = True
+            SSError.Description = "The following error has occurred attempting to Update the Source."
+            SSError.Message = ex.Message()
+            Return
+        End Try
+        SSError.HasErrors = False
+        SSError.Description = String.Empty
+        SSError.Message = String.Empty
+    End Sub
     Private SSUsingTrans As Boolean = False
     Public ReadOnly Property Connection()
         Get
@@ -373,6 +386,9 @@ Public Class SSDataCompact
         Dim ssBLOB As New SSErrors
         Dim loc As String = String.Empty
         Dim I As Integer
+        ssBLOB.HasErrors = False
+        ssBLOB.Description = String.Empty
+        ssBLOB.Message = String.Empty
         For Each itm As String In SourceLocations
             Try
                 loc = itm
@@ -392,19 +408,16 @@ Public Class SSDataCompact
             Application.DoEvents()
             I += 1
         Next
-        ssBLOB.HasErrors = False
-        ssBLOB.Description = String.Empty
-        ssBLOB.Message = String.Empty
         SSError = ssBLOB
     End Sub
 #End Region
 #Region "Read Table from XML"
     Public Function ReadTableFromXMLFile(ByVal OutputTable As DataTable, ByVal SourceFile As String, ByVal TableName As String) As DataTable
         OutputTable.Rows.Clear()
+        Dim x As XmlReader
         Try
             Dim settings As New XmlReaderSettings
             Dim firstrec As Boolean = True
-            Dim x As XmlReader
             With settings
                 .IgnoreWhitespace = True
                 .IgnoreProcessingInstructions = True
@@ -530,6 +543,8 @@ Public Class SSDataCompact
             SSError.Message = e.Message()
             SSError.HasErrors = True
             Return New DataTable
+        Finally
+            If x IsNot Nothing Then x.Close()
         End Try
         SSRecordsReturned = OutputTable.Rows.Count
         SSError.Description = String.Empty

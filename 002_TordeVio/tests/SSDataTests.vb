@@ -92,6 +92,39 @@ Public Class SSDataTests
     End Sub
 
     <Fact>
+    Public Sub UpdateWritesOnCommitOnlyAndBeforeUpdateFeedsTheLog()
+        Dim data As SSData = New SSData With {.ConnectionString = Server.People(3), .SelectCommand = "SELECT * FROM People ORDER BY Id"}
+        Dim log As New SSLog
+        Dim logTable As DataTable = TestData.LogTable()
+        AddHandler data.BeforeUpdate, Sub(sender As Object, e As SqlRowUpdatingEventArgs) log.PerformLog(e.Row, e, "ann", "People", logTable)
+        Dim t As DataTable = data.GetData(New DataTable)
+        t.Rows(0)("Name") = "X"
+        data.BeginTransaction()
+        data.Update(t)
+        data.EndTransaction(False)
+        Assert.Equal("P1", data.GetData(New DataTable).Rows(0)("Name"))
+        t = data.GetData(New DataTable)
+        t.Rows(1)("Name") = "Y"
+        data.BeginTransaction()
+        data.Update(t)
+        Assert.False(data.Errors.HasErrors)
+        data.EndTransaction(True)
+        Assert.Equal(New String() {"P1", "Y", "P3"}, Column(data.GetData(New DataTable), "Name"))
+        Assert.Equal(2, logTable.Rows.Count)
+        Assert.Equal("L2", logTable.Rows(1)("RowId"))
+        Assert.Equal("Name: From 'P2' to 'Y'." & Environment.NewLine, logTable.Rows(1)("LogEntry"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateBeforeBeginTransactionSetsErrors()
+        Dim data As SSData = People(0)
+        Dim t As DataTable = data.GetData(New DataTable)
+        t.Rows(0)("Name") = "X"
+        data.Update(t)
+        Assert.True(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
     Public Sub SetTransactionReadsInsideTheCallersTransaction()
         Dim data As SSData = People(0)
         Dim connection As New SqlConnection(data.ConnectionString)
@@ -162,6 +195,16 @@ Public Class SSDataTests
     End Sub
 
     <Fact>
+    Public Sub XmlFileReadBackCanBeWrittenAgain()
+        Dim data As New SSData
+        Dim file As String = Path.Combine(Folder, "ages.xml")
+        data.WriteTableToXMLFile(file, AgeTable(), "Person")
+        data.ReadTableFromXMLFile(AgeTable().Clone(), file, "Person")
+        data.WriteTableToXMLFile(file, AgeTable(), "Person")
+        Assert.False(data.Errors.HasErrors)
+    End Sub
+
+    <Fact>
     Public Sub StreamedXmlWriterReadsBack()
         Dim data As New SSData
         Dim file As String = Path.Combine(Folder, "ages.xml")
@@ -203,6 +246,17 @@ Public Class SSDataTests
         Dim back As Stream = New MemoryStream
         data.ReadBLOB(row, "Photo", back)
         Assert.Equal(New Byte() {0, 1, 2, 255}, CType(back, MemoryStream).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub SaveBlobListWithAMissingSecondFileSetsErrors()
+        Dim data As New SSData
+        Dim file As String = Path.Combine(Folder, "photo.bin")
+        IO.File.WriteAllBytes(file, New Byte() {7})
+        Dim t As DataTable = AgeTable()
+        data.SaveBLOB(New List(Of DataRow) From {t.Rows(1), t.Rows(2)}, "Photo", New List(Of String) From {file, Path.Combine(Folder, "none.bin")})
+        Assert.True(data.Errors.HasErrors)
+        Assert.Equal(New Byte() {7}, t.Rows(1)("Photo"))
     End Sub
 
     <Fact>

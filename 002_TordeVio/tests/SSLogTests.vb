@@ -1,23 +1,7 @@
 Public Class SSLogTests
-    Implements IDisposable
 
-    Private ReadOnly Folder As String = NewFolder()
     Private ReadOnly Log As New SSLog
-    Private LogTable As New DataTable
-
-    Public Sub New()
-        LogTable.Columns.Add("LogId", GetType(Guid))
-        LogTable.Columns.Add("TableName")
-        LogTable.Columns.Add("LogType")
-        LogTable.Columns.Add("UsernameUpdated")
-        LogTable.Columns.Add("DateUpdated", GetType(Date))
-        LogTable.Columns.Add("RowId")
-        LogTable.Columns.Add("LogEntry")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(Folder, True)
-    End Sub
+    Private ReadOnly LogTable As DataTable = TestData.LogTable()
 
     ''' <summary>
     ''' A saved row LogId L1, Name P1.
@@ -34,32 +18,6 @@ Public Class SSLogTests
     Private Function CeArgs(ByVal Row As DataRow, ByVal Type As StatementType) As SqlCeRowUpdatingEventArgs
         Return New SqlCeRowUpdatingEventArgs(Row, Nothing, Type, New Common.DataTableMapping)
     End Function
-
-    <Fact>
-    Public Sub UpdateEventOfSqlServerCeAddsAnAuditRow()
-        Dim connection As New SqlCeConnection("Data Source=" & PeopleFile(Folder, 2))
-        Dim adapter As New SqlCeDataAdapter With {.SelectCommand = New SqlCeCommand With {.Connection = connection, .CommandText = "SELECT * FROM People"}}
-        Dim builder As New SqlCeCommandBuilder(adapter)
-        Dim people As New DataTable
-        adapter.Fill(people)
-        AddHandler adapter.RowUpdating, Sub(sender As Object, e As SqlCeRowUpdatingEventArgs) Log.PerformLog(e.Row, e, "ann", "People", LogTable)
-        people.Rows(1)("Name") = "X"
-        adapter.Update(people)
-        Assert.Equal(1, LogTable.Rows.Count)
-        With LogTable.Rows(0)
-            Assert.Equal("People Update ann L2", .Item("TableName") & " " & .Item("LogType") & " " & .Item("UsernameUpdated") & " " & .Item("RowId"))
-            Assert.Equal("Name: From 'P2' to 'X'." & Environment.NewLine, .Item("LogEntry"))
-        End With
-    End Sub
-
-    <Fact>
-    Public Sub UpdateEventOfSqlClientAddsAnAuditRow()
-        Dim row As DataRow = SavedRow()
-        row("Name") = "X"
-        Log.PerformLog(row, New SqlClient.SqlRowUpdatingEventArgs(row, Nothing, StatementType.Update, New Common.DataTableMapping), "ann", "People", LogTable)
-        Assert.Equal("Name: From 'P1' to 'X'." & Environment.NewLine, LogTable.Rows(0)("LogEntry"))
-        Assert.Equal("L1", LogTable.Rows(0)("RowId"))
-    End Sub
 
     <Fact>
     Public Sub ExceptionColumnsAreLoggedByNameOnly()

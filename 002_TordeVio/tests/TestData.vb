@@ -49,6 +49,21 @@ Public Module TestData
         Return t
     End Function
 
+    ''' <summary>
+    ''' An empty table with the columns SSLog.PerformLog fills.
+    ''' </summary>
+    Public Function LogTable() As DataTable
+        Dim t As New DataTable
+        t.Columns.Add("LogId", GetType(Guid))
+        t.Columns.Add("TableName")
+        t.Columns.Add("LogType")
+        t.Columns.Add("UsernameUpdated")
+        t.Columns.Add("DateUpdated", GetType(Date))
+        t.Columns.Add("RowId")
+        t.Columns.Add("LogEntry")
+        Return t
+    End Function
+
     Public Function Column(ByVal Table As DataTable, ByVal Name As String) As List(Of String)
         Dim values As New List(Of String)
         For Each row As DataRow In Table.Rows

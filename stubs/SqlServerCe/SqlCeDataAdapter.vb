@@ -102,7 +102,9 @@ Namespace System.Data.SqlServerCe
             Return DirectCast(MyBase.GetDeleteCommand(), SqlCeCommand)
         End Function
 
+        ' The builder hands its parameters on from command to command: the type follows each new value.
         Protected Overrides Sub ApplyParameterInfo(ByVal parameter As DbParameter, ByVal row As DataRow, ByVal statementType As StatementType, ByVal whereClause As Boolean)
+            parameter.ResetDbType()
         End Sub
 
         Protected Overrides Function GetParameterName(ByVal parameterOrdinal As Integer) As String

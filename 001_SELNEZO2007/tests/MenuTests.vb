@@ -98,6 +98,13 @@ Public Class MenuTests
         Assert.Contains(Expected, Run_.Seen(Item))
     End Sub
 
+    ''' <summary>Job 14: the build puts the page that OpenHelpFile opens where its path names it, beside the program.</summary>
+    <Fact>
+    Public Sub HelpContentsPageStandsBesideTheProgram()
+        Dim ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
+        Assert.True(File.Exists((ProgramFolder & "\Documentation\Index.html").Replace("\", "/")))
+    End Sub
+
     ''' <summary>The items in the order clicked; Exit comes last, as it ends the program.</summary>
     Private Shared Function Items(ByVal W As Main) As List(Of ToolStripItem)
         Dim List As New List(Of ToolStripItem) From {W.SettingsMenuItem, W.PrintButton, W.HelpMenuItem, W.HelpButton, W.ViewMenuItem,

@@ -93,7 +93,7 @@ Public Class SSDataTests
 
     <Fact>
     Public Sub UpdateWritesOnCommitOnlyAndBeforeUpdateFeedsTheLog()
-        Dim data As SSData = New SSData With {.ConnectionString = Server.People(3), .SelectCommand = "SELECT * FROM People ORDER BY Id"}
+        Dim data As New SSData With {.ConnectionString = Server.People(3), .SelectCommand = "SELECT * FROM People ORDER BY Id"}
         Dim log As New SSLog
         Dim logTable As DataTable = TestData.LogTable()
         AddHandler data.BeforeUpdate, Sub(sender As Object, e As SqlRowUpdatingEventArgs) log.PerformLog(e.Row, e, "ann", "People", logTable)
@@ -111,8 +111,10 @@ Public Class SSDataTests
         data.EndTransaction(True)
         Assert.Equal(New String() {"P1", "Y", "P3"}, Column(data.GetData(New DataTable), "Name"))
         Assert.Equal(2, logTable.Rows.Count)
-        Assert.Equal("L2", logTable.Rows(1)("RowId"))
-        Assert.Equal("Name: From 'P2' to 'Y'." & Environment.NewLine, logTable.Rows(1)("LogEntry"))
+        With logTable.Rows(1)
+            Assert.Equal("People Update ann L2", .Item("TableName") & " " & .Item("LogType") & " " & .Item("UsernameUpdated") & " " & .Item("RowId"))
+            Assert.Equal("Name: From 'P2' to 'Y'." & Environment.NewLine, .Item("LogEntry"))
+        End With
     End Sub
 
     <Fact>

@@ -178,7 +178,7 @@ Public Class Activate_Items
                     ' The class is matched by the selected row's IDCol as Year and its Class_Col.
                     ' Any enrolment still marked "False" stops the change before any row is
                     ' edited.
-                    If ItemSelect = "Student_Class_Table" And Btn_Enable.Text = "ACTIVATE" Then
+                    If ItemSelect = "Student_Class_Table" And Btn_Enable.Text = "Deactivate" Then
                         Dim SearchCommand As New SqlClient.SqlCommand("Select * FROM Student_Class_Table WHERE Year = @Year AND Class = @Class", bnk_con)
                         SearchCommand.Parameters.AddWithValue("@Year", Convert.ToString(Me.DataGridView1.CurrentRow.Cells("IDCol").Value))
                         SearchCommand.Parameters.AddWithValue("@Class", Convert.ToString(Me.DataGridView1.CurrentRow.Cells("Class_Col").Value))
@@ -195,6 +195,7 @@ Public Class Activate_Items
                             End While
                         ElseIf Me.DataGridView1.SelectedRows.Count > 1 Then
                             MessageDialogs.ShowMessageBox("Currently more than one item has been selected. Please select only one item, and only one allocated class.", 3, 0, False, DialogResult.OK)
+                            bnk_con.Close()
                             Exit Do
 
                         End If
@@ -246,13 +247,17 @@ Public Class Activate_Items
                     Catch
                         ' On the first failure the table is reloaded from the database and the
                         ' whole pass runs again, permission checks included. SharingProblem stops
-                        ' a second retry, and a second failure is not reported.
+                        ' a second retry, and a second failure is reported and the edit undone.
                         If SharingProblem = False Then
                             My.Main2.Main.SetStatusMessage("Please Wait ....Sharing Conflict... Retrying...")
                             ActiveAdapter.Fill(g_DataSet.Tables(ItemSelect))
                             My.Main2.Main.ClearStatusMessage()
                             SharingProblem = True
                             Continue Do
+                        Else
+                            g_DataSet.Tables(ItemSelect).RejectChanges()
+                            MessageDialogs.ShowMessageBox("The change could not be saved. Please try again.", 3, 0, False, DialogResult.OK)
+                            Exit Do
                         End If
                     End Try
                     ' The button is flipped to match the saved value, so the next click reverses
@@ -266,6 +271,7 @@ Public Class Activate_Items
                     End If
                 End If
             Catch
+                MessageDialogs.ShowMessageBox("The change could not be saved. Please try again.", 3, 0, False, DialogResult.OK)
             End Try
 
 
@@ -387,6 +393,7 @@ Public Class Activate_Items
 
             End If
         Catch
+            MessageDialogs.ShowMessageBox("The selected table could not be loaded. Please try again.", 3, 0, False, DialogResult.OK)
         End Try
 
         My.Main2.Main.ClearStatusMessage()

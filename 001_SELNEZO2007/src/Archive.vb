@@ -152,7 +152,15 @@ BackupDatabase:
                     aVCC(Rcd_Index - 1).Caption = StringLookup.GetString(707896037) & R(StringLookup.GetString(707897805)) & StringLookup.GetString(707895853)
                     aVCC(Rcd_Index - 1).Value = StringLookup.GetString(707898660)
                 Catch ex As Exception
+                    Dialogs.ShowMessage(ex.Message, 3, 0, False, DialogResult.OK)
+                    Main.ResetProgressBar()
+                    Main.ClearStatusMessage()
+                    Btn_Close.Enabled = True
 
+                    DS.Dispose()
+
+                    Main.BusyState = False
+                    Exit Sub
                 End Try
 
                 Rcd_Index = Rcd_Index + 1
@@ -322,6 +330,7 @@ BackupDatabase:
             Dim FilePath As String = String.Empty
             Dim DT As New DataTable(StringLookup.GetString(707895672))
             Dim FLen As Long = 0
+            Dim Archived As New System.Collections.Generic.List(Of String)
 
             DS.Tables(StringLookup.GetString(707895672)).Clear()
             For Each R As DataRow In DS.Tables(StringLookup.GetString(707898647)).Rows
@@ -358,6 +367,7 @@ BackupDatabase:
 
                     DT.Rows.Add(DR)
                     FLen = FLen + 1
+                    Archived.Add(FilePath)
 
 
                 Catch
@@ -489,8 +499,18 @@ SaveArchive:
             'create commands and transaction
             Try
                 MainConnection.Open()
-            Catch
+            Catch ex As Exception
+                Dialogs.ShowMessage(ex.Message, 3, 0, False, DialogResult.OK)
+                cmdDelete.Dispose()
+                cmdInsert.Dispose()
 
+                Btn_Close.Enabled = True
+
+                Main.ResetProgressBar()
+                Main.ClearStatusMessage()
+                Main.BusyState = False
+
+                Exit Sub
             End Try
 
             myTrans = MainConnection.BeginTransaction
@@ -519,6 +539,10 @@ SaveArchive:
             Catch
                 Dialogs.ShowMessage(StringLookup.GetString(707902929), 3, 0, False, DialogResult.OK)
                 myTrans.Rollback()
+                myTrans.Dispose()
+                cmdDelete.Dispose()
+                cmdInsert.Dispose()
+                MainConnection.Close()
 
                 Dialogs.ShowMessage(StringLookup.GetString(707902796), 3, 0, False, DialogResult.OK)
 
@@ -530,16 +554,22 @@ SaveArchive:
 
                 Exit Sub
             End Try
+            myTrans.Commit()
+            myTrans.Dispose()
+            cmdDelete.Dispose()
+            cmdInsert.Dispose()
+            MainConnection.Close()
+
             For Each FName As String In FF
                 Try
-                    My.Computer.FileSystem.DeleteFile(FName)
+                    If Archived.Contains(FName) Then
+                        My.Computer.FileSystem.DeleteFile(FName)
+                    End If
 
                 Catch
 
                 End Try
             Next
-
-            myTrans.Commit()
 
             Dialogs.ShowMessage(StringLookup.GetString(707902819), 3, 0, False, DialogResult.OK)
             Main.ResetProgressBar()

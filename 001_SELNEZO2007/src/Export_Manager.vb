@@ -30,6 +30,7 @@ Public Class Export_Manager
         If Main.CheckState() = True Then
             MessageDialogs.ShowMessage("Mouse Scroll in Progress. Please Wait.", 3, 0, False, DialogResult.OK)
             Main.StopLoop = True
+            e.Cancel = True
             Exit Sub
         End If
     End Sub
@@ -174,7 +175,7 @@ Public Class Export_Manager
                 If DestinationComboBox.Text = "None" Or DestinationComboBox.Text = String.Empty Then
                     Selected_Items(k).Caption = "SELECT * FROM tbl_Criteria_Source WHERE " & ColumnName & "'"
                 Else
-                    Selected_Items(k).Caption = "SELECT * FROM tbl_Criteria_Source WHERE " & ColumnName & " <> 'NULL' AND Project_ID = '" & DestinationComboBox.Text & "'"
+                    Selected_Items(k).Caption = "SELECT * FROM tbl_Criteria_Source WHERE " & ColumnName & " <> 'NULL' AND Project_ID = '" & DestinationComboBox.Text.Replace("'", "''") & "'"
                 End If
                 Selected_Items(k).Value = "tbl_Criteria_Source"
                 k += 1
@@ -229,6 +230,7 @@ Public Class Export_Manager
                     Main.ResetProgressBar()
                     Main.ClearStatusMessage()
                     Export_Data.Dispose()
+                    Main.BusyState = False
                     Main.StopLoop = False
                     Exit Sub
                 End If
@@ -321,6 +323,7 @@ Public Class Export_Manager
             'Exporting Wage Values into Datatable
             Dim sqlSource2 As New SchemaLoadedDataSet(CStr(Main.GetFilePath))
             Dim Wage_Items(0) As Main.LabelPair
+            Dim Wage_List As New List(Of String)
 
             ' setting temp selection
             sqlAdapter_dest.SelectCommand.CommandText = ExportTemporary
@@ -335,10 +338,11 @@ Public Class Export_Manager
             For Each Row As DataRow In Export_Data.Tables("tbl_Budget_Master").Rows
                 Try
                     If Row("Budget_ID") <> String.Empty Then
-                        If Not Project_List1.Contains(Row("Budget_ID")) Then
+                        If Not Wage_List.Contains(Row("Budget_ID")) Then
                             ReDim Preserve Wage_Items(i)
                             Wage_Items(i).Caption = "SELECT * FROM tbl_Wages_Values WHERE Wage_ID = '" & Row("Budget_ID") & "'"
                             Wage_Items(i).Value = "tbl_Budget_Master"
+                            Wage_List.Add(Row("Budget_ID"))
                             i += 1
                         End If
                     End If
@@ -386,6 +390,11 @@ Public Class Export_Manager
                     img_count += 1
 
                 Catch
+                Finally
+                    If br IsNot Nothing Then br.Close()
+                    If fs IsNot Nothing Then fs.Close()
+                    br = Nothing
+                    fs = Nothing
                 End Try
 
                 Main.UpdateProgressBar(0)
@@ -423,6 +432,7 @@ Public Class Export_Manager
                     MessageDialogs.ShowMessage("Unable to Export Data. Please Check Source Directory.", 3, 0, False, DialogResult.OK)
                     Main.ClearStatusMessage() ' clearing status bar text
                     Main.ResetProgressBar() ' reset progress bar 
+                    Main.BusyState = False
                     Exit Sub
                 End Try
             Else
@@ -493,6 +503,7 @@ Project: ' PROJECT CRITERIA EXPORT ROUTINE
                 Main.ResetProgressBar()
                 Main.ClearStatusMessage()
                 Export_Data.Dispose()
+                Main.BusyState = False
                 Main.StopLoop = False
                 Exit Sub
             End If

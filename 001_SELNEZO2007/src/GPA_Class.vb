@@ -31,9 +31,12 @@ Public Class GPA_Class
         ' pending.
         If EditButton.Text = "&Save" Then
             Dialogs.msgbox("Save new changes?", 2, 0, True, response)
-            If response = DialogResult.No Then     'Stop the closing process if user pressed "No"
-                e.Cancel = True
-                Exit Sub
+            If response = DialogResult.Yes Then
+                EditButton_Click(EditButton, EventArgs.Empty)
+                If EditButton.Text = "&Save" Then     'Stop the closing process if the save did not go through
+                    e.Cancel = True
+                    Exit Sub
+                End If
             End If
         End If
     End Sub
@@ -69,6 +72,10 @@ Public Class GPA_Class
         If EditButton.Text = "&Edit" Then     'Edit... 
         Else                                    'Save...
             num = 0 : num1 = 0               'Initialize to 0.
+            If String.IsNullOrWhiteSpace(UpperLimitTextBox.Text) Or String.IsNullOrWhiteSpace(LowerLimitTextBox.Text) Then
+                Dialogs.msgbox("Please enter both Upper and Lower limits.", 3, 0, False, DialogResult.OK)
+                Exit Sub
+            End If
             num = CSng(UpperLimitTextBox.Text)
             num1 = CSng(LowerLimitTextBox.Text)
 
@@ -114,20 +121,24 @@ Public Class GPA_Class
                 End While
                 ReDim Preserve count(i - 1), UBound(i - 1), notation(i - 1)
 
+                Dim curRow As DataRow = CType(GPA_Class_BS.Current, DataRowView).Row
+                Dim skipNotation As String = NotationTextBox.Text
+                If curRow.HasVersion(DataRowVersion.Original) Then skipNotation = curRow("Notation", DataRowVersion.Original).ToString
+
                 'Verifies if the limits specified is within 
                 Try
-                    For n = 0 To i
+                    For n = 0 To i - 1
                         ' Column names are swapped in the arrays: count holds each row's upper
-                        ' bound and UBound its lower bound. A row whose notation matches the box
-                        ' is skipped, so an edited record is not compared with its own stored
+                        ' bound and UBound its lower bound. A row whose notation matches the record's
+                        ' saved notation (the box, for a new record) is skipped, so an edited record is not compared with its own stored
                         ' copy. Example: saving 85 to 75 against a stored 90 to 80 hits the last
                         ' clause (75 < 80 and 85 >= 80), and 95 to 70 hits the first (95 > 90 and
                         ' 70 <= 90).
                         If ((CDbl(UpperLimitTextBox.Text) > count(n) And CDbl(LowerLimitTextBox.Text) <= count(n)) _
                             Or (CDbl(UpperLimitTextBox.Text) < count(n) And CDbl(LowerLimitTextBox.Text) > UBound(n)) _
-                            Or (CDbl(LowerLimitTextBox.Text) > UBound(n) And CDbl(UpperLimitTextBox.Text) < count(n)) _
+                            Or (CDbl(LowerLimitTextBox.Text) >= UBound(n) And CDbl(UpperLimitTextBox.Text) <= count(n)) _
                             Or (CDbl(LowerLimitTextBox.Text) < UBound(n) And CDbl(UpperLimitTextBox.Text) >= UBound(n))) _
-                            AndAlso notation(n) <> NotationTextBox.Text Then
+                            AndAlso notation(n) <> skipNotation Then
                             Dialogs.msgbox("Your limits overlap with another classification.", 3, 0, False, DialogResult.OK)
                             con.Close()
                             Exit Sub
@@ -224,11 +235,13 @@ Public Class GPA_Class
             Dialogs.msgbox("Are you sure you wish to delete this record?", 3, 0, True, response)
             If response = DialogResult.No Then Exit Sub
 
+            Dim DelRow As DataRowView = CType(GPA_Class_BS.Current, DataRowView)
             Try
                 GPA_Class_BS.RemoveCurrent()
                 ' The delete is sent to the database at once, not held until a later save.
                 GPA_Class_Adapter.Update(GPA_Class_DS.Tables("GPA_Class"))
             Catch ex As Exception
+                DelRow.Row.RejectChanges()
                 Dialogs.msgbox("Delete action failed due to a system error.", 3, 0, False, DialogResult.OK)
             End Try
         Else

@@ -58,10 +58,14 @@ Public Class Grades
             'Saving the record being edited.
             Ceiling = 0
             Floor = 0
-            ' These conversions sit outside any Try, so limit text that won't convert to Integer
-            ' raises an exception from this handler.
-            Ceiling = CType(UpperLimitBox.Text, Integer)
-            Floor = CType(LowerLimitBox.Text, Integer)
+            ' Limit text that won't convert to Integer shows a message and the save stops.
+            Try
+                Ceiling = CType(UpperLimitBox.Text, Integer)
+                Floor = CType(LowerLimitBox.Text, Integer)
+            Catch
+                msg("Err: Enter a numeric value for both limits.", 3, 0, False, DialogResult.OK)
+                Exit Sub
+            End Try
             If Ceiling < Floor Then
                 msg("Err: Grade declared is Out of Bounds. " & vbCrLf & "Trace - Grades_Bindingsource Navigation", 3, 0, False, DialogResult.OK)
                 Exit Sub
@@ -99,19 +103,23 @@ Public Class Grades
                         ReDim Preserve MaxRank(I), MinRank(I), Notation(I)
                     End While
                     ReDim Preserve MaxRank(I - 1), MinRank(I - 1), Notation(I - 1)
+                    Dim CurrentRow As DataRow = CType(Grades_BindingSource.Current, DataRowView).Row
+                    Dim SavedNotation As String = NotationBox.Text
+                    If CurrentRow.HasVersion(DataRowVersion.Original) Then SavedNotation = CurrentRow("Grade_Notation", DataRowVersion.Original).ToString
                     Try
                         For x As Integer = 0 To I - 1
                             ' Shared bounds count as overlap. New 50-70 against stored 30-50
                             ' passes the first clause, since 70 > 50 and 50 <= 50. New 40-60
                             ' against stored 50-70 passes the last clause, since 40 < 50 and 60 >=
                             ' 50.
-                            If (CType(UpperLimitBox.Text, Double) > MaxRank(x) And CType(LowerLimitBox.Text, Double) <= MaxRank(x)) Or
-                                (CType(UpperLimitBox.Text, Double) < MaxRank(x) And CType(LowerLimitBox.Text, Double) > MinRank(x)) Or
-                                (CType(LowerLimitBox.Text, Double) > MinRank(x) And CType(UpperLimitBox.Text, Double) < MaxRank(x)) Or
-                                (CType(LowerLimitBox.Text, Double) < MinRank(x) And CType(UpperLimitBox.Text, Double) >= MinRank(x)) Then
-                                ' A stored row with the same notation is not a clash, so an edited
-                                ' grade is not tested against its own saved range.
-                                If (Notation(x) <> NotationBox.Text) Then
+                            If (CType(UpperLimitBox.Text, Double) >= MaxRank(x) And CType(LowerLimitBox.Text, Double) <= MaxRank(x)) Or
+                                (CType(UpperLimitBox.Text, Double) <= MaxRank(x) And CType(LowerLimitBox.Text, Double) >= MinRank(x)) Or
+                                (CType(LowerLimitBox.Text, Double) >= MinRank(x) And CType(UpperLimitBox.Text, Double) <= MaxRank(x)) Or
+                                (CType(LowerLimitBox.Text, Double) <= MinRank(x) And CType(UpperLimitBox.Text, Double) >= MinRank(x)) Then
+                                ' A stored row with the grade's saved notation (the box, for a new
+                                ' grade) is not a clash, so an edited grade is not tested against its
+                                ' own saved range.
+                                If (Notation(x) <> SavedNotation) Then
                                     msg(cmsggficli, 3, 0, False, DialogResult.OK)
                                     myConnection.Close()
                                     Exit Sub
@@ -227,12 +235,14 @@ Public Class Grades
             Answer = DialogResult.No
             msg(cmsgcdr, 3, 0, True, Answer)
             If Answer = DialogResult.No Then Exit Sub
+            Dim DelRow As DataRowView = CType(Grades_BindingSource.Current, DataRowView)
             Try
                 ' RemoveCurrent marks the row deleted, and Update then sends the delete to the
                 ' table.
                 Grades_BindingSource.RemoveCurrent()
                 Grades_Adapter.Update(Grades_DataSet.Tables("Grades"))
             Catch ex As Exception
+                DelRow.Row.RejectChanges()
                 msg(cmsgdcfe, 3, 0, False, DialogResult.OK)
             End Try
 

@@ -360,8 +360,11 @@ Public Class Import_Manager
             Next
 
         Catch
+            If Not Brief Then Dialogs.MessageBox("Error Checking Overwrites - Cancelling Operation", 3, 0, False, DialogResult.OK)
             Main.ResetProgressBar()
             Main.ClearStatusMessage()
+            Main.BusyState = False
+            Exit Sub
         End Try
 Edit_State:
         If ucOverwritesShown Then
@@ -593,7 +596,7 @@ Edit_State:
                         Try
                             File_Type = SELNEZOTable.Search_Table(Customer_Table, Test_Customer_Field, Test_Customer_Field, ChildRow.Item(Main_Files_List))
                             If File_Type.Ticks = -1 Then
-                                IF_Table = ImportTable.Search_Table(Master_Details, MasterFileID, MasterFileID, ChildRow.Item(MasterFileID)).Ticks
+                                IF_Table = ImportTable_View.Find(MasterFileID, ChildRow.Item(MasterFileID))
                                 If IF_Table <> LastLineNumber And IF_Table <> -1 And Len(ImportGrid.Rows(IF_Table).ErrorText) < 45 And ChildRow.Item(Main_Files_List) <> String.Empty Then
                                     DG_Row_Has_Error = True
                                     ImportGrid.Rows(IF_Table).ErrorText += ent_Referencing_file_not_used
@@ -740,7 +743,7 @@ Continue_Check:         'Regardless of whether the row has an error or not the p
                 If FilterCombo.Text = None_Given Then
                     ImportTable_View.Filter = String.Empty
                 Else
-                    ImportTable_View.Filter = "[" & CodeField & "] = '" & FilterCombo.Text & singleqote
+                    ImportTable_View.Filter = "[" & CodeField & "] = '" & FilterCombo.Text.Replace("'", "''") & singleqote
                 End If
             Else
                 ImportTable_View.Filter = String.Empty
@@ -819,6 +822,7 @@ Continue_Check:         'Regardless of whether the row has an error or not the p
             'Reset Search Characteristic Variables
             Dim DiffCharacteristicDB As String = String.Empty
             Dim DiffCharacteristicImport As String = String.Empty
+            Try
             If OverwriteCheck.CheckState = CheckState.Unchecked Then
                 SearchQuestion_adp.Fill(Search_values.Tables(Master_Details_DBSide))
                 SearchQuestion_adp.SelectCommand.CommandText = "SELECT * FROM " & DataCombo.Text
@@ -880,6 +884,10 @@ Continue_Row:       If Main.StopLoop Then
                     ClearRow.ErrorText = String.Empty
                 Next
             End If
+            Catch
+                Dialogs.MessageBox("Error Accessing Table - Cancelling Operation", 3, 0, False, DialogResult.OK)
+                Main.ResetProgressBar()
+            End Try
         End If
         Main.BusyState = False
     End Sub

@@ -14,7 +14,8 @@ Public Class MenuTests
         Public ReadOnly Seen As New Dictionary(Of String, String)
         Public Sub New()
             Dim Fresh As New Install
-            For Each Line As String In (Fresh.Run(GetType(MenuTests), "ClickingEachItem") & vbLf & Fresh.Run(GetType(MenuTests), "ArrangingAndEditing")).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            For Each Line As String In (Fresh.Run(GetType(MenuTests), "ClickingEachItem") & vbLf & Fresh.Run(GetType(MenuTests), "ArrangingAndEditing") &
+                    vbLf & Fresh.Run(GetType(MenuTests), "UntickingDoNotOverwrite")).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
                 Seen(Line.Substring(0, Line.IndexOf("="c))) = Line.Substring(Line.IndexOf("="c) + 1)
             Next
         End Sub
@@ -79,6 +80,7 @@ Public Class MenuTests
     <InlineData(30, "AllToolStripMenuItem", "message: Operation not allowed")>
     <InlineData(30, "SelectedToolStripMenuItem", "Selective_Transcript")>
     <InlineData(31, "ImportToolStripMenuItem", "Import_Manager")>
+    <InlineData(31, "Do NOT Overwrite", "message: Error Accessing Table - Cancelling Operation; busy False")>
     <InlineData(32, "ExportDataToolStripMenuItem", "stopped in Export_Manager..ctor")>
     <InlineData(33, "CreateArchiveToolStripMenuItem", "Archive")>
     <InlineData(33, "LoadArchiveToolStripMenuItem", "message: Operation not allowed")>
@@ -261,6 +263,47 @@ Public Class MenuTests
                 End Select
             End Sub)
         Return Log.ToString()
+    End Function
+
+    ''' <summary>
+    ''' On the Import window: ticking Do NOT Overwrite, then unticking it, which checks the import against
+    ''' the database's table; with no database that check fails.
+    ''' </summary>
+    Public Shared Function UntickingDoNotOverwrite() As String
+        Dim Came As String = String.Empty
+        Dim Seen As String = Nothing
+        Dim Sent As Boolean = False
+        Run(Sub()
+                If AcceptingAgreement() Then Exit Sub
+                Dim W As Main = OpenForm(Of Main)()
+                Dim Import As Import_Manager = OpenForm(Of Import_Manager)()
+                Dim Box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                If Box IsNot Nothing Then
+                    If Sent AndAlso Seen Is Nothing Then Came &= Describe(Box)
+                    Box.Close()
+                ElseIf Seen IsNot Nothing Then
+                    ' A busy program refuses to close: the flag is cleared so that this run ends.
+                    W.BusyState = False
+                    W.Close()
+                ElseIf Came <> String.Empty Then
+                    Seen = Came & "; busy " & W.BusyState
+                ElseIf Import IsNot Nothing AndAlso Not Sent Then
+                    Sent = True
+                    ' As a click does (Mono raises CheckStateChanged for CheckState, not for Checked).
+                    Import.OverwriteCheck.CheckState = CheckState.Checked
+                    W.BeginInvoke(New MethodInvoker(
+                        Sub()
+                            Try
+                                Import.OverwriteCheck.CheckState = CheckState.Unchecked
+                            Catch ex As Exception
+                                Came &= StoppedIn(ex)
+                            End Try
+                        End Sub))
+                ElseIf MainWindow() IsNot Nothing Then
+                    W.ImportToolStripMenuItem.PerformClick()
+                End If
+            End Sub)
+        Return "Do NOT Overwrite=" & Seen & vbLf
     End Function
 
     ''' <summary>Where in the program's own code an exception stopped it, and which exception.</summary>

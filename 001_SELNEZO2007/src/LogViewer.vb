@@ -34,7 +34,7 @@ Public Class LogViewer
                     .EditMode = DataGridViewEditMode.EditProgrammatically
                 End With
             Catch ex As Exception
-
+                MessageDialogs.Main_MsgBox(ex.Message, 3, 0, False, Windows.Forms.DialogResult.OK)
             End Try
             Exit Sub
         End If
@@ -148,8 +148,8 @@ Public Class LogViewer
         Dim Clean_log As DataRow = DSCleanLog.Tables(xxstring.str021).NewRow
         Dim SqlCmdBCleanLog As New SqlCommandBuilder(SqlAdpCleanLog)
 
-        SqlAdpCleanLog.Fill(DS.Tables(xxstring.str021))
         Try
+            SqlAdpCleanLog.Fill(DSCleanLog.Tables(xxstring.str021))
             Clean_log(xxstring.str015) = xxstring.str021
             Clean_log(xxstring.str016) = xxstring.str023
 
@@ -205,7 +205,8 @@ Public Class LogViewer
             SqlAdpPageMapDB.Fill(DSPageMapDB.Tables(ResultGrid.CurrentRow.Cells(xxstring.str015).Value))
 
         Catch ex As Exception
-
+            MessageDialogs.Main_MsgBox(ex.Message, 3, 0, False, Windows.Forms.DialogResult.OK)
+            Exit Sub
         End Try
         bindtype = ResultGrid.CurrentRow.Cells(xxstring.str015).Value
         If DSPageMapDB.Tables(bindtype).Rows.Count = 0 Then
@@ -231,6 +232,7 @@ Public Class LogViewer
             BSPageMapDB.Position = count2
         Next
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Sub OnError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
     End Sub

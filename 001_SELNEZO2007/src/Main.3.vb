@@ -389,7 +389,7 @@ LoopAgain:
         Dim MyGPA_5 As String = " AND GPA_LOWEST <="
         Dim MyGPA_6 As String = " AND GPA_HIGHEST >= "
         Dim MyGPA_4 As String = " AND IsActive=true"
-        Dim MySQLStatement As String = MyGPA & MyCALC_GPA.ToString & MyGPA_Highest & MyCALC_GPA.ToString & MyGPA_5 & MyCALC_GPA.ToString & MyGPA_6 & MyCALC_GPA.ToString & MyGPA_4
+        Dim MySQLStatement As String = MyGPA & MyCALC_GPA.ToString(System.Globalization.CultureInfo.InvariantCulture) & MyGPA_Highest & MyCALC_GPA.ToString(System.Globalization.CultureInfo.InvariantCulture) & MyGPA_5 & MyCALC_GPA.ToString(System.Globalization.CultureInfo.InvariantCulture) & MyGPA_6 & MyCALC_GPA.ToString(System.Globalization.CultureInfo.InvariantCulture) & MyGPA_4
         MyHelpAdapter_3 = New SqlDataAdapter(MySQLStatement, MyConnection)
         MyHelpAdapter_3.Fill(MyHelpSRMdb.Tables("Stbl_GPA"))
         Record_Count = MyHelpSRMdb.Tables("Stbl_GPA").Rows.Count

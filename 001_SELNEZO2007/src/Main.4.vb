@@ -85,9 +85,11 @@ Partial Public Class Main
 
                 Next
 
-                CheckGpaCredit = GetCredits(Student_ID)
-                SumCredits = SumCredits + CheckGpaCredit.Used
-                SumPoints = SumPoints + CheckGpaCredit.Earned
+                If (ThisClass Is PrgStudent.Rows(0)) Then
+                    CheckGpaCredit = GetCredits(Student_ID)
+                    SumCredits = SumCredits + CheckGpaCredit.Used
+                    SumPoints = SumPoints + CheckGpaCredit.Earned
+                End If
 
                 ' With zero credits the division is skipped, so Gpa keeps the value from the
                 ' previous year, or 0.
@@ -160,8 +162,8 @@ Partial Public Class Main
             ' user name containing ':' would split in the wrong place.
             For Loader = 1 To Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"))
                 If (Mid(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), Loader, 1) = ":") Then
-                    ' Both times are compared as text, not as dates.
-                    If (Strings.Right(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment")) - Loader) > (GetLogInTime) And Strings.Left(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), (Loader - 1)) = GetCurrentUserName) Then
+                    ' Both times are compared as dates, not as text.
+                    If (CDate(Strings.Right(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment")) - Loader)) > CDate(GetLogInTime) And Strings.Left(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), (Loader - 1)) = GetCurrentUserName) Then
                         Return True
                     End If
                     Return False

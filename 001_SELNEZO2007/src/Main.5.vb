@@ -125,9 +125,12 @@ Partial Public Class Main
 
                 ' CreateSubKey opens the key if it already exists, so the chosen path overwrites
                 ' the stored value rather than adding a second one.
-                With Registry.CurrentUser.CreateSubKey(StringTable.GetWord(707918471))
+                Using rootKey As RegistryKey = Registry.CurrentUser.CreateSubKey(StringTable.GetWord(707918471))
+                With rootKey
 
-                    With .CreateSubKey(StringTable.GetWord(707918499))
+                    Using subKey As RegistryKey = .CreateSubKey(StringTable.GetWord(707918499))
+                    With subKey
+                        Dim strConn As SqlConnection = Nothing
                         Try
 
                             strMDBFileLocation = Me.SaveFileDialog.FileName
@@ -142,7 +145,7 @@ Partial Public Class Main
 
                             ' The chosen file path is placed between two fixed connection string
                             ' parts.
-                            Dim strConn As New SqlConnection(StringTable.GetWord(707918572) & strMDBFileLocation & StringTable.GetWord(707918367))
+                            strConn = New SqlConnection(StringTable.GetWord(707918572) & strMDBFileLocation & StringTable.GetWord(707918367))
                             strConn.Open()
 
                             Dim DataAdapterObject As New SqlDataAdapter(StringTable.GetWord(707918421), strConn)
@@ -203,9 +206,17 @@ Partial Public Class Main
                             Me.CreateDump()
                             Exit Sub
 
+                        Finally
+
+                            If strConn IsNot Nothing Then
+                                strConn.Dispose()
+                            End If
+
                         End Try
                     End With
+                    End Using
                 End With
+                End Using
 
                 ' This is reached only when the copy, the connection and the validation have all
                 ' succeeded.
@@ -285,7 +296,7 @@ Partial Public Class Main
 
         Dim X As Form
         ' The active child is closed again and again until none is left. A failed Close is
-        ' reported and the loop tries once more.
+        ' reported, and a failed or cancelled Close ends the command.
         Do
             X = Me.ActiveMdiChild
             If X Is Nothing Then
@@ -307,6 +318,13 @@ Partial Public Class Main
                 Me.ClearStatusMessage()
 
             End Try
+
+            If Me.ActiveMdiChild Is X Then
+
+                Me.ClearStatusMessage()
+                Exit Sub
+
+            End If
         Loop
 
         Dim mstrMDBFileLocationText As String = _
@@ -338,9 +356,12 @@ Partial Public Class Main
 
         SetStatusMessage(StringTable.GetWord(707917802))
 
-        With Registry.CurrentUser.CreateSubKey(StringTable.GetWord(707918471))
+        Using rootKey As RegistryKey = Registry.CurrentUser.CreateSubKey(StringTable.GetWord(707918471))
+        With rootKey
 
-            With .CreateSubKey(StringTable.GetWord(707918499))
+            Using subKey As RegistryKey = .CreateSubKey(StringTable.GetWord(707918499))
+            With subKey
+                Dim strConn As SqlConnection = Nothing
                 Try
 
                     Dim Response As Windows.Forms.DialogResult
@@ -352,7 +373,7 @@ Partial Public Class Main
 
                     SetStatusMessage(StringTable.GetWord(707918528))
 
-                    Dim strConn As New SqlConnection(StringTable.GetWord(707918572) & mstrMDBFileLocationText & StringTable.GetWord(707918367))
+                    strConn = New SqlConnection(StringTable.GetWord(707918572) & mstrMDBFileLocationText & StringTable.GetWord(707918367))
                     strConn.Open()
 
                     Dim DataAdapterObject As New SqlDataAdapter(StringTable.GetWord(707918421), strConn)
@@ -516,11 +537,19 @@ Partial Public Class Main
                     CreateDump()
                     Exit Sub
 
+                Finally
+
+                    If strConn IsNot Nothing Then
+                        strConn.Dispose()
+                    End If
+
                 End Try
 
             End With
+            End Using
 
         End With
+        End Using
 
         Me.ClearStatusMessage()
 
@@ -554,8 +583,8 @@ Partial Public Class Main
 
             Try
 
-                ' This clears the control's whole text, not only the selected part.
-                Me.ActiveMdiChild.ActiveControl.Text = String.Empty
+                ' This removes only the selected part of the text.
+                MTxtBx.SelectedText = String.Empty
 
             Catch
             End Try
@@ -575,7 +604,7 @@ Partial Public Class Main
 
                 Try
 
-                    Me.ActiveMdiChild.ActiveControl.Text = String.Empty
+                    MComBox.SelectedText = String.Empty
 
                 Catch
                 End Try
@@ -664,9 +693,13 @@ Partial Public Class Main
 
             Try
 
-                ' The pasted text replaces the control's whole text rather than being inserted at
-                ' the caret.
-                Me.ActiveMdiChild.ActiveControl.Text = My.Computer.Clipboard.GetText()
+                ' In a text box the pasted text is inserted at the caret; in a combo box it
+                ' replaces the control's whole text.
+                If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
+                    CType(Me.ActiveMdiChild.ActiveControl, TextBox).SelectedText = My.Computer.Clipboard.GetText()
+                Else
+                    Me.ActiveMdiChild.ActiveControl.Text = My.Computer.Clipboard.GetText()
+                End If
 
             Catch ex As Exception
 

@@ -39,6 +39,8 @@ Public Class MenuTests
     <InlineData(8, "Cut", "text: ; clipboard: cut me")>
     <InlineData(8, "Copy", "text: copy me; clipboard: copy me")>
     <InlineData(8, "Paste", "text: copy me; clipboard: copy me")>
+    <InlineData(8, "Cut part", "text: keep ; clipboard: cut")>
+    <InlineData(8, "Paste at caret", "text: keep cut")>
     <InlineData(8, "Edit menu", "cut: ; paste: edit me; copy: edit copy")>
     <InlineData(9, "MakeInactiveMenuItem", "Activate_Items")>
     <InlineData(10, "Tile Vertical", "side by side")>
@@ -224,6 +226,13 @@ Public Class MenuTests
                         Box.Text = String.Empty
                         W.RecentMenuItem.PerformClick()
                         Log.Append("Paste=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
+                        Box.Text = "keep cut"
+                        Box.Select(5, 3)
+                        W.CutMenuItem.PerformClick()
+                        Log.Append("Cut part=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
+                        Box.Select(Box.TextLength, 0)
+                        W.RecentMenuItem.PerformClick()
+                        Log.Append("Paste at caret=text: " & Box.Text & vbLf)
                     Case 4
                         Box.Text = "edit me"
                         Box.SelectAll()

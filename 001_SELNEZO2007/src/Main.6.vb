@@ -128,12 +128,14 @@ Partial Public Class Main
             Catch
                 MessageDialogs.DisplayError(My.Resources.Language.UNKNOWN_DB_ERROR, MessageDialogs.ErrorTypes.Information)
             End Try
+            C3.Close()
             Me.ClearStatusMessage()
             Me.ProgressBar.Visible = False
             Exit Sub
         End Try
 
         tr.Commit()
+        C3.Close()
         Me.SetStatusMessage(My.Resources.Language.CREATING_PICTURES)
         Me.CreatePictures(da, ds)
         MessageDialogs.DisplayError(My.Resources.Language.DATABASE_RESTORE_COMPLETED, MessageDialogs.ErrorTypes.Information)
@@ -196,7 +198,7 @@ Retry:
                         BuffLen = readLen
                     End If
                     encStr.Write(bin, 0, BuffLen)
-                    rdlen = rdlen + bin.Length
+                    rdlen = rdlen + readLen
                     Application.DoEvents()
                 Loop
                 encStr.Close()
@@ -212,7 +214,9 @@ Retry:
                 fout.Dispose()
 
             Catch
-
+                fin.Dispose()
+                fout.Dispose()
+                Throw
             End Try
 
 
@@ -494,41 +498,48 @@ Retry:
               My.Computer.FileSystem.DeleteFile(OutFile)
 
         Dim fin As New FileStream(InFile, FileMode.Open, FileAccess.Read)
+        Dim fout As FileStream = Nothing
+        Try
+            If IO.Directory.Exists(Me.GetDirectory & My.Resources.Language.DUMP_DIR) = False Then
+                Directory.CreateDirectory(Me.GetDirectory & My.Resources.Language.DUMP_DIR)
 
-        If IO.Directory.Exists(Me.GetDirectory & My.Resources.Language.DUMP_DIR) = False Then
-            Directory.CreateDirectory(Me.GetDirectory & My.Resources.Language.DUMP_DIR)
-
-        End If
-
-        Dim fout As New FileStream(OutFile, FileMode.OpenOrCreate, FileAccess.Write)
-        Dim alg As SymmetricAlgorithm = New RC2CryptoServiceProvider
-
-        alg.Key = Key
-        alg.IV = IV
-        alg.Padding = PaddingMode.Zeros
-
-        ' Create variables to help with read and write.
-        Dim bin(999999) As Byte ' This is intermediate storage for the encryption.
-        Dim rdlen As Long = 0 ' This is the total number of bytes written.
-        Dim readLen As Integer = 0 ' This is the number of bytes to be written at a time.
-        Dim encstream As ICryptoTransform = alg.CreateDecryptor
-        ' Create the the CryptoStream and the variables needed to write the file.
-        Dim encStr As New CryptoStream(fout, _
-            encstream, CryptoStreamMode.Write)
-        Dim BuffLen As Integer = 1000000
-
-        Do While rdlen < fin.Length
-            ' Read from the input file, then write to the output file.
-            readLen = fin.Read(bin, 0, BuffLen)
-            If readLen <> BuffLen Then
-                BuffLen = readLen
             End If
-            encStr.Write(bin, 0, BuffLen)
-            rdlen = rdlen + BuffLen
-            Application.DoEvents()
-        Loop
-        fin.Close()
-        fout.Close()
+
+            fout = New FileStream(OutFile, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim alg As SymmetricAlgorithm = New RC2CryptoServiceProvider
+
+            alg.Key = Key
+            alg.IV = IV
+            alg.Padding = PaddingMode.Zeros
+
+            ' Create variables to help with read and write.
+            Dim bin(999999) As Byte ' This is intermediate storage for the encryption.
+            Dim rdlen As Long = 0 ' This is the total number of bytes written.
+            Dim readLen As Integer = 0 ' This is the number of bytes to be written at a time.
+            Dim encstream As ICryptoTransform = alg.CreateDecryptor
+            ' Create the the CryptoStream and the variables needed to write the file.
+            Dim encStr As New CryptoStream(fout, _
+                encstream, CryptoStreamMode.Write)
+            Dim BuffLen As Integer = 1000000
+
+            Do While rdlen < fin.Length
+                ' Read from the input file, then write to the output file.
+                readLen = fin.Read(bin, 0, BuffLen)
+                If readLen <> BuffLen Then
+                    BuffLen = readLen
+                End If
+                encStr.Write(bin, 0, BuffLen)
+                rdlen = rdlen + BuffLen
+                Application.DoEvents()
+            Loop
+            encStr.Close()
+            fin.Close()
+            fout.Close()
+        Catch
+            fin.Dispose()
+            If fout IsNot Nothing Then fout.Dispose()
+            Throw
+        End Try
 
         Return OutputFile
     End Function

@@ -197,6 +197,7 @@ Partial Public Class Main
 
                 oPrintSettings = Nothing
             Catch ex As Exception
+                Dialogs.DisplayMessage("Error printing report", 3, 0, False, DialogResult.OK)
             End Try
         End If
     End Sub
@@ -207,18 +208,21 @@ Partial Public Class Main
             Exit Sub
         End If
         Dim oPrintSettings As System.Drawing.Printing.PrinterSettings
+        Dim result As DialogResult = DialogResult.Cancel
 
         Try
-            _printDialog.ShowDialog()
+            result = _printDialog.ShowDialog()
         Catch
 
         End Try
+        If result <> DialogResult.OK Then Exit Sub
         Try
             oPrintSettings = _printDialog.PrinterSettings
             _reportDocument.PrintToPrinter(oPrintSettings.Copies, oPrintSettings.Duplex, oPrintSettings.FromPage, oPrintSettings.ToPage)
 
             oPrintSettings = Nothing
         Catch ex As Exception
+            Dialogs.DisplayMessage("Error printing report", 3, 0, False, DialogResult.OK)
         End Try
     End Sub
 
@@ -435,13 +439,16 @@ LoopPoint:
             cnMaster = New SqlConnection("Server=.\MICROSQL;Database=master;Integrated Security=SSPI;AttachDbFilename=" & DatabaseFile & ";")
 
             cnMaster.Open()
+            Try
 
-            Dim SQLStatement As String = "USE master ALTER DATABASE DATABASE SET OFFLINE WITH ROLLBACK IMMEDIATE"
-            Dim AdaptorMaster As SqlClient.SqlDataAdapter = New SqlDataAdapter(SQLStatement, cnMaster)
-            Dim dsStore As BackupDataSet = New BackupDataSet(Me._backupFilePath)
-            AdaptorMaster.Fill(dsStore.Tables("ViableStep"))
+                Dim SQLStatement As String = "USE master ALTER DATABASE DATABASE SET OFFLINE WITH ROLLBACK IMMEDIATE"
+                Dim AdaptorMaster As SqlClient.SqlDataAdapter = New SqlDataAdapter(SQLStatement, cnMaster)
+                Dim dsStore As BackupDataSet = New BackupDataSet(Me._backupFilePath)
+                AdaptorMaster.Fill(dsStore.Tables("ViableStep"))
 
-            cnMaster.Close()
+            Finally
+                cnMaster.Close()
+            End Try
             Me.UpdateProgressBar(40)
             Me._connectionString = cnMaster.ConnectionString
 
@@ -531,12 +538,15 @@ LoopPoint:
         Catch x As Exception
             Dialogs.DisplayMessage("Error opening backup file" & System.Environment.NewLine & "Operation not performed", 3, 0, False, DialogResult.OK)
             tr.Rollback()
+            conSrc.Close()
+            cn.Close()
             Me.ClearStatusMessage()
             Me.ResetProgressBar()
             Exit Sub
         End Try
         tr.Commit()
         conSrc.Close()
+        cn.Close()
         Me.CreatePictures(da, ds)
         StatusMessage = "Database Restored." & System.Environment.NewLine & "Restart program to load changes."
         Dialogs.DisplayMessage(StatusMessage, 3, 0, False, DialogResult.OK)

@@ -277,7 +277,7 @@ Partial Public Class Main
         If CheckState() Then Exit Sub
         BusyState = True
         Dim _SqlConnection As New SqlConnection(ConnectionSource)
-        Dim _DataAdapter As New SqlDataAdapter("SELECT * From tblSystem", _SqlConnection)
+        Dim _DataAdapter As New SqlDataAdapter("SELECT * From tblAssessment", _SqlConnection)
         Dim _DataDriveSet As New SchemaLoadedDataSet(GetFilePath)
 
         Dim _ReportNum As String = String.Empty
@@ -342,7 +342,7 @@ Partial Public Class Main
             End With
 
             Dim _ReportViewer As New CrystalDecisions.Windows.Forms.CrystalReportViewer()
-            Dim _Report As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            Dim _Report As CrystalDecisions.CrystalReports.Engine.ReportDocument
             _Report = New FiveSectionReport
             With _ReportViewer
                 .Dock = Windows.Forms.DockStyle.Fill
@@ -377,6 +377,9 @@ Partial Public Class Main
             ' ShowDialog blocks until the preview is closed, so BusyState stays True for the whole
             ' time the preview is open.
             _NewFrm.ShowDialog()
+            _NewFrm.Dispose()
+            _Report.Close()
+            _Report.Dispose()
 
         Catch ex As Exception
             AddLog("Failed to generate Report", 2)

@@ -31,6 +31,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
         ''' <summary>There is no renderer, so nothing is sent to a printer.</summary>
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
         End Sub
+
+        ''' <summary>Lets go of the data handed to the report.</summary>
+        Public Sub Close()
+            _dataSource = Nothing
+        End Sub
     End Class
 
     Public Class ReportClass

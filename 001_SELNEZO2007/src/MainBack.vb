@@ -48,7 +48,8 @@ Partial Public Class Main
         Try
             My.Forms.FirstView.MdiParent = Me
             My.Forms.FirstView.Show()
-        Catch
+        Catch ex As Exception
+            Dialogs.DisplayInformationMessage(ex.Message, 3, 0, False, Windows.Forms.DialogResult.OK)
         End Try
     End Sub
 
@@ -58,7 +59,8 @@ Partial Public Class Main
         Try
             My.Forms.SecondView.MdiParent = Me
             My.Forms.SecondView.Show()
-        Catch
+        Catch ex As Exception
+            Dialogs.DisplayInformationMessage(ex.Message, 3, 0, False, Windows.Forms.DialogResult.OK)
         End Try
     End Sub
 
@@ -168,6 +170,7 @@ Partial Public Class Main
         Try
             For Each StudentRow As DataRow In Data.Tables(StringLookup.GetString(707898647)).Rows
                 ProgressAdapter.SelectCommand.CommandText = StringLookup.GetString(707903781) & EscapeQuotes(StudentRow(StringLookup.GetString(707897805))) & StringLookup.GetString(707903852) & EscapeQuotes(StudentRow(StringLookup.GetString(707897805))) & StringLookup.GetString(707919862)
+                Data.Tables(StringLookup.GetString(707898660)).Rows.Clear()
                 ProgressAdapter.Fill(Data.Tables(StringLookup.GetString(707898660)))
 
                 Try
@@ -179,6 +182,7 @@ Partial Public Class Main
                     Dialogs.DisplayInformationMessage(StringLookup.GetString(707903664) & StudentRow(StringLookup.GetString(707897805)) & StringLookup.GetString(707903717), 1, 0, False, Windows.Forms.DialogResult.OK)
                     ResetProgressBar()
                     ClearStatusMessage()
+                    IsGraduating = False
                     BusyState = False
                     Return
                 End Try
@@ -219,6 +223,7 @@ Partial Public Class Main
                         ProgressIndex = 0
 
                         PrerequisiteAdapter = New SqlDataAdapter(StringLookup.GetString(707911646) & EscapeQuotes(Data.FindValue(StringLookup.GetString(707898832), StringLookup.GetString(707895595), StringLookup.GetString(707895714), CStr(StudentRow(StringLookup.GetString(707889726)))).Label) & StringLookup.GetString(707911478) & EscapeQuotes(Data.FindValue(StringLookup.GetString(707898832), StringLookup.GetString(707895595), StringLookup.GetString(707895714), CStr(StudentRow(StringLookup.GetString(707889726)))).Label) & StringLookup.GetString(707911309), Connection)
+                        Data.Tables(StringLookup.GetString(707898626)).Rows.Clear()
                         PrerequisiteAdapter.Fill(Data.Tables(StringLookup.GetString(707898626)))
 
                         ' For each prerequisite unit, a completed progress row for that unit skips
@@ -393,6 +398,7 @@ NextStudent:
             Dialogs.DisplayInformationMessage(StringLookup.GetString(707910787), 3, 0, False, Windows.Forms.DialogResult.OK)
             ClearStatusMessage()
             ResetProgressBar()
+            IsGraduating = False
             BusyState = False
             Return
         End Try

@@ -65,31 +65,38 @@ Public Class Misc_Report_Preview
       ' Any unmatched Table value, including Nothing, falls to the fee-detail report.
       Select Case myTable
          Case "StudentCredits"
-            ' A binding error is swallowed, leaving the viewer without a report source.
+            ' A binding error is reported to the user, leaving the viewer without a report source.
             Try
                getCredit.SetDataSource(myInfo)
                CRMisc.ReportSource = getCredit
-            Catch
+            Catch ex As Exception
+               MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
          Case "CreditClassReport"
             Try
                getClass.SetDataSource(myInfo)
                CRMisc.ReportSource = getClass
-            Catch
+            Catch ex As Exception
+               MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
          Case "StudentWithdrawAssignments"
             Try
                StudentWithdrawAssignments.SetDataSource(myInfo)
                CRMisc.ReportSource = StudentWithdrawAssignments
-            Catch
+            Catch ex As Exception
+               MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
          Case Else
             Try
                getCreditFeeDetail.SetDataSource(myInfo)
                CRMisc.ReportSource = getCreditFeeDetail
-            Catch
+            Catch ex As Exception
+               MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
       End Select
+      For Each rpt As ReportDocument In New ReportDocument() {getClass, getCredit, getCreditFeeDetail, StudentWithdrawAssignments}
+         If Not rpt Is CRMisc.ReportSource Then rpt.Dispose()
+      Next
 
 
    End Sub

@@ -45,6 +45,8 @@ Public Class New_Info
 
             'Main project needs to determine the current semester and store it as a string
             Dim CurrentSemester As String = key.GetValue(StringLookup.GetString(707918526))
+            key.Close()
+            subkey.Close()
 
             'Import the datasets into memory
             Me.Cmb_Role.DataSource = [Set].Tables(StringLookup.GetString(707898832))
@@ -257,6 +259,7 @@ Public Class New_Info
 
         'Open the Database
         Connection.Open()
+        Try
 
         Dim SelnezoString As String = StringLookup.GetString(707918421)
         Dim Adapter As New SqlClient.SqlDataAdapter(SelnezoString, Connection)
@@ -352,7 +355,9 @@ Public Class New_Info
 
         XMLSet.Dispose()
 
-        Connection.Close()
+        Finally
+            Connection.Close()
+        End Try
 
         ' Close raises FormClosed, which re-enables the main form's menu item that Activated
         ' disabled.

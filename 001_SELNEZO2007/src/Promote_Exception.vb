@@ -42,6 +42,7 @@ Public Class Promote_Exception
 
             ExceptionAdapter.Fill(AcademicsDS.Tables(StringLookup.GetString(707898647)))
             For Each ROW As DataGridViewRow In DG_Student.Rows
+                If ROW.IsNewRow Then Continue For
                 If AcademicsDS.Tables(StringLookup.GetString(707898647)).Rows( _
                  AcademicsDS.FindRow(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), ROW.Cells(StringLookup.GetString(707897805)).Value).Ticks)(StringLookup.GetString(707911572)) <> _
                  StringLookup.GetString(707910916) And _
@@ -74,6 +75,9 @@ Public Class Promote_Exception
                 Application.DoEvents()
             Next
         Catch
+            Dialogs.DoMsg(StringLookup.GetString(707869874), 3, 0, False, Windows.Forms.DialogResult.OK)
+            AppHost.Forms.Main.ClearStatusMessage()
+            Exit Sub
         End Try
 
 

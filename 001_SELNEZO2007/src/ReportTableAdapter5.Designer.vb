@@ -106,8 +106,8 @@ Public NotInheritable Class ReportTableAdapter5
         Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand
         Me._adapter.UpdateCommand.Connection = Me.Connection
         Me._adapter.UpdateCommand.CommandText = "UPDATE [MATE_CF] SET [MATE_SN] = @MATE_SN, [M_NAME] = @M_NAME, [M_CODE2] = @M_COD" & _
-            "E2 WHERE (([MATE_SN] = @MATE_SN) AND ([M_NAME] = @M_NAME) AND ([M_CODE2] = @M_CO" & _
-            "DE2))"
+            "E2 WHERE (([MATE_SN] = @Original_MATE_SN) AND ([M_NAME] = @Original_M_NAME) AND " & _
+            "((@IsNull_M_CODE2 = 1 AND [M_CODE2] IS NULL) OR ([M_CODE2] = @Original_M_CODE2)))"
         Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MATE_SN", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MATE_SN", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@M_NAME", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "M_NAME", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))

@@ -148,17 +148,19 @@ Public NotInheritable Class ReportTableAdapter7
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_CourtHouseName", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CourtHouseName", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Address", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Address", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_YearID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "YearID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthName", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthName", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_sql_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_sql_userid", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthName", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthName", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_sql_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_sql_userid", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_pc_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "pc_userid", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_pc_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ts", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ts", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ts", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_CourtHouseName", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CourtHouseName", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Address", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Address", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
         Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
         Me._adapter.InsertCommand.Connection = Me.Connection
         ' Every column, ts included, is written from the caller's values. Nothing is generated by
@@ -193,7 +195,7 @@ Public NotInheritable Class ReportTableAdapter7
             "D [Address] IS NULL) OR ([Address] = @Original_Address)) AND (([YearID] = @Origi"& _ 
             "nal_YearID) OR ([YearID] IS NULL AND @Original_YearID IS NULL)) AND (([MonthID] "& _ 
             "= @Original_MonthID) OR ([MonthID] IS NULL AND @Original_MonthID IS NULL)) AND (("& _ 
-            "(@IsNull_MonthName = 1 AND [MonthName] IS NULL) OR ([MonthName] = @Original_Mont"& _ 
+            "@IsNull_MonthName = 1 AND [MonthName] IS NULL) OR ([MonthName] = @Original_Mont"& _ 
             "hName)) AND (([ReportDate] = @Original_ReportDate) OR ([ReportDate] IS NULL AND "& _ 
             "@Original_ReportDate IS NULL)) AND ((@IsNull_sql_userid = 1 AND [sql_userid] IS "& _ 
             "NULL) OR ([sql_userid] = @Original_sql_userid)) AND ((@IsNull_pc_userid = 1 AND ["& _ 
@@ -216,17 +218,19 @@ Public NotInheritable Class ReportTableAdapter7
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_CourtHouseName", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CourtHouseName", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Address", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Address", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_YearID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "YearID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthName", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthName", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_sql_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_sql_userid", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ReportDate", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ReportDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MonthName", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MonthName", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MonthName", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_sql_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_sql_userid", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "sql_userid", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_pc_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "pc_userid", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_pc_userid", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ts", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ts", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ts", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_CourtHouseName", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CourtHouseName", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Address", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Address", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -346,11 +350,13 @@ Public NotInheritable Class ReportTableAdapter7
             Throw New Global.System.ArgumentNullException("Original_CourtHouseName")
         Else
             Me.Adapter.DeleteCommand.Parameters(1).Value = CType(Original_CourtHouseName,String)
+            Me.Adapter.DeleteCommand.Parameters(15).Value = CType(0,Object)
         End If
         If (Original_Address Is Nothing) Then
             Throw New Global.System.ArgumentNullException("Original_Address")
         Else
             Me.Adapter.DeleteCommand.Parameters(2).Value = CType(Original_Address,String)
+            Me.Adapter.DeleteCommand.Parameters(16).Value = CType(0,Object)
         End If
         ' YearID and pc_userid are plain Integers here, so these originals can never be passed as
         ' null.
@@ -538,7 +544,7 @@ Public NotInheritable Class ReportTableAdapter7
         Else
             Me.Adapter.UpdateCommand.Parameters(9).Value = CType(ts,String)
         End If
-        ' The original values go into slots 10–24, for the WHERE match.
+        ' The original values go into slots 10–26, for the WHERE match.
         If (Original_CourtHouseCode Is Nothing) Then
             Throw New Global.System.ArgumentNullException("Original_CourtHouseCode")
         Else
@@ -548,11 +554,13 @@ Public NotInheritable Class ReportTableAdapter7
             Throw New Global.System.ArgumentNullException("Original_CourtHouseName")
         Else
             Me.Adapter.UpdateCommand.Parameters(11).Value = CType(Original_CourtHouseName,String)
+            Me.Adapter.UpdateCommand.Parameters(25).Value = CType(0,Object)
         End If
         If (Original_Address Is Nothing) Then
             Throw New Global.System.ArgumentNullException("Original_Address")
         Else
             Me.Adapter.UpdateCommand.Parameters(12).Value = CType(Original_Address,String)
+            Me.Adapter.UpdateCommand.Parameters(26).Value = CType(0,Object)
         End If
         Me.Adapter.UpdateCommand.Parameters(13).Value = CType(Original_YearID,Integer)
         If (Original_MonthID.HasValue = true) Then

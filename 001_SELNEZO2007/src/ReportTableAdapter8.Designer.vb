@@ -94,14 +94,14 @@ Public NotInheritable Class ReportTableAdapter8
             "Code) AND ([new_Code] = @Original_new_Code) AND ([new_Seq] = @Original_new_Seq)"& _ 
             " AND ([new_ProductID] = @Original_new_ProductID) AND ([new_SPI] = @Original_new_"& _ 
             "SPI) AND ([new_ProductCode] = @Original_new_ProductCode) AND ([new_Description_c"& _ 
-            "n] = @Original_new_Description_cn OR @Original_new_Description_cn IS NULL AND [n"& _ 
+            "n] = @Original_new_Description_cn1 OR @Original_new_Description_cn = 1 AND [n"& _ 
             "ew_Description_cn] IS NULL) AND ([new_Description_en] = @Original_new_Descriptio"& _ 
-            "n_en) AND ([new_ItemNo] = @Original_new_ItemNo OR @Original_new_ItemNo IS NULL A"& _ 
-            "ND [new_ItemNo] IS NULL) AND ([new_PlanNo_Code] = @Original_new_PlanNo_Code OR @"& _ 
-            "Original_new_PlanNo_Code IS NULL AND [new_PlanNo_Code] IS NULL) AND ([new_Destina"& _ 
-            "tion] = @Original_new_Destination OR @Original_new_Destination IS NULL AND [new_"& _ 
+            "n_en) AND ([new_ItemNo] = @Original_new_ItemNo1 OR @Original_new_ItemNo = 1 A"& _ 
+            "ND [new_ItemNo] IS NULL) AND ([new_PlanNo_Code] = @Original_new_PlanNo_Code1 OR @"& _ 
+            "Original_new_PlanNo_Code = 1 AND [new_PlanNo_Code] IS NULL) AND ([new_Destina"& _ 
+            "tion] = @Original_new_Destination1 OR @Original_new_Destination = 1 AND [new_"& _ 
             "Destination] IS NULL) AND ([new_UpStreamPart_Code] = @Original_new_UpStreamPart_"& _ 
-            "Code OR @Original_new_UpStreamPart_Code IS NULL AND [new_UpStreamPart_Code] IS N"& _ 
+            "Code1 OR @Original_new_UpStreamPart_Code = 1 AND [new_UpStreamPart_Code] IS N"& _ 
             "ULL))"
         Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_new_BatchCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "new_BatchCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
@@ -154,14 +154,14 @@ Public NotInheritable Class ReportTableAdapter8
             "riginal_new_Code) AND ([new_Seq] = @Original_new_Seq) AND ([new_ProductID] = @Or"& _ 
             "iginal_new_ProductID) AND ([new_SPI] = @Original_new_SPI) AND ([new_ProductCode]"& _ 
             " = @Original_new_ProductCode) AND ([new_Description_cn] = @Original_new_Descript"& _ 
-            "ion_cn OR @Original_new_Description_cn IS NULL AND [new_Description_cn] IS NULL)"& _ 
+            "ion_cn1 OR @Original_new_Description_cn = 1 AND [new_Description_cn] IS NULL)"& _ 
             " AND ([new_Description_en] = @Original_new_Description_en) AND ([new_ItemNo] = @"& _ 
-            "Original_new_ItemNo OR @Original_new_ItemNo IS NULL AND [new_ItemNo] IS NULL) AN"& _ 
-            "D ([new_PlanNo_Code] = @Original_new_PlanNo_Code OR @Original_new_PlanNo_Code IS"& _ 
-            " NULL AND [new_PlanNo_Code] IS NULL) AND ([new_Destination] = @Original_new_Dest"& _ 
-            "ination OR @Original_new_Destination IS NULL AND [new_Destination] IS NULL) AND "& _ 
-            "([new_UpStreamPart_Code] = @Original_new_UpStreamPart_Code OR @Original_new_UpSt"& _ 
-            "reamPart_Code IS NULL AND [new_UpStreamPart_Code] IS NULL))"
+            "Original_new_ItemNo1 OR @Original_new_ItemNo = 1 AND [new_ItemNo] IS NULL) AN"& _ 
+            "D ([new_PlanNo_Code] = @Original_new_PlanNo_Code1 OR @Original_new_PlanNo_Code ="& _ 
+            " 1 AND [new_PlanNo_Code] IS NULL) AND ([new_Destination] = @Original_new_Dest"& _ 
+            "ination1 OR @Original_new_Destination = 1 AND [new_Destination] IS NULL) AND "& _ 
+            "([new_UpStreamPart_Code] = @Original_new_UpStreamPart_Code1 OR @Original_new_UpSt"& _ 
+            "reamPart_Code = 1 AND [new_UpStreamPart_Code] IS NULL))"
         Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@new_BatchCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "new_BatchCode", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@new_Code", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "new_Code", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))

@@ -111,6 +111,8 @@ Public Class School_Levels
             End If
         Catch
             Levels_Connects.Close()
+            MessageDialogs.SHOW_FORM(My.Resources._14, 3, 0, False, DialogResult.OK)
+            Exit Sub
         End Try
         ' With no rows loaded there is nothing current to remove.
         If Levels_BS.Count <> 0 Then
@@ -118,12 +120,14 @@ Public Class School_Levels
             If Choice = DialogResult.No Then
                 Exit Sub
             Else
+                Dim Levels_Row As System.Data.DataRow = CType(Levels_BS.Current, System.Data.DataRowView).Row
                 Try
                     ' RemoveCurrent only marks the row deleted in the data set; Update then sends
                     ' it to the database.
                     Levels_BS.RemoveCurrent()
                     Levels_Adapter.Update(Levels_DS.Tables(My.Resources._106))
                 Catch Ex As Exception
+                    Levels_Row.RejectChanges()
                     MessageDialogs.SHOW_FORM(My.Resources._14, 3, 0, False, DialogResult.OK)
                 End Try
             End If
@@ -177,6 +181,8 @@ Public Class School_Levels
                 End If
             Catch
                 Levels_Connects.Close()
+                MessageDialogs.SHOW_FORM(My.Resources._14, 3, 0, False, DialogResult.OK)
+                Exit Sub
             End Try
             If Levels_BS.Count <> 0 Then
                 Txt_Level.Enabled = True

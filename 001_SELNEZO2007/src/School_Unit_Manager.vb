@@ -34,8 +34,8 @@ Public Class School_Unit_Manager
     ''' </summary>
     Dim Start_Binding As Boolean = False
     ''' <summary>
-    ''' True from Load until the first Activated. Until then the parent combo handlers leave
-    ''' Txt_Parent_ID alone while controls are built and bound.
+    ''' True from Load until the first Activated, and while each Activated resets the combos.
+    ''' Meanwhile the parent combo handlers leave Txt_Parent_ID alone.
     ''' </summary>
     Dim Waiting_Add As Boolean = False
 
@@ -106,6 +106,7 @@ Public Class School_Unit_Manager
         If MyDataset.HasChanges() Then
             MessageDialogs.DisplayErrMessage("" + Environment.NewLine + "", 1, 0, True, Verify)
             If Verify = DialogResult.Yes Then
+                e.Cancel = False
                 Exit Sub
             End If
             e.Cancel = True
@@ -343,11 +344,12 @@ Public Class School_Unit_Manager
         My.Forms.Main.GetChildDataSet = MyDataset
         My.Forms.Main.GetChildBind = MyBinding
 
+        ' Set again so the combo handlers below leave Txt_Parent_ID alone, as on a record move.
+        Waiting_Add = True
         Cmb_Unit.Text = SchoolTable.FindRowByColumn("Field3", "Field1", Txt_Unit_ID.Text).Label
         Cmb_Parent.Text = Unit_Table.FindRowByColumn(Field_ParentID, "Field1", Txt_Parent_ID.Text).Label
 
-        ' Cleared on the first activation, which follows Load, so user picks in Cmb_Parent now
-        ' update Txt_Parent_ID.
+        ' Cleared once the combos are set, so user picks in Cmb_Parent update Txt_Parent_ID.
         Waiting_Add = False
 
     End Sub
@@ -560,6 +562,8 @@ Public Class School_Unit_Manager
                 MessageDialogs.DisplayErrMessage("You must first delete any unit dependent on this unit.  They can be deleted " & _
                  "only if they are not parent of another unit." + Chr(151) + _
                  " please see help.", 3, 0, False, DialogResult.OK)
+                ReturnedValue.Close()
+                SqlMain3.Close()
                 Exit Sub
             End If
         Catch
@@ -724,6 +728,8 @@ Public Class School_Unit_Manager
                 MessageDialogs.DisplayErrMessage("You must first delete any unit dependent on this unit.  They can be deleted " & _
                  "only if they are not parent of another unit." + Chr(151) + _
                  " please see help.", 3, 0, False, DialogResult.OK)
+                ReturnedValue.Close()
+                SqlMain3.Close()
                 Exit Sub
             End If
         Catch
@@ -803,7 +809,7 @@ Public Class School_Unit_Manager
         Dim Indexer As Integer = CInt(Unit_Table.FindRowByColumn("Field1", Field_ParentID, Cmb_Parent.Text).Ticks)
 
         ' A negative result means the typed text matches no parent, so the parent ID is cleared.
-        If Indexer < 0 And Waiting_Add = False Then
+        If Indexer < 0 And Start_Binding = False And Waiting_Add = False Then
             Txt_Parent_ID.Text = String.Empty
         End If
 

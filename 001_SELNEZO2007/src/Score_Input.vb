@@ -1,7 +1,7 @@
 Public Class Score_Input
     Dim Local_Connection As New SqlClient.SqlConnection(Main.ConnectionSource)
     Dim Local_Adapter1 As New SqlClient.SqlDataAdapter("SELECT Student_ID, Student_FName, Student_LName FROM Student", Local_Connection)
-    Private WithEvents Score_Adapter2 As New SqlClient.SqlDataAdapter("SELECT Student_ID, Subject_Name FROM Student_Subject ORDER BY Subject_Name ASC", Local_Connection)
+    Private WithEvents Score_Adapter2 As New SqlClient.SqlDataAdapter("SELECT * FROM Student_Subject ORDER BY Subject_Name ASC", Local_Connection)
     Dim dscore As New BackupDataSet(Main.GetFilePath)
     Public WithEvents Score_Bind As New BindingSource(dscore, "Student_Subject")
     Dim Permissions As Main.UserPermissions
@@ -82,6 +82,7 @@ Public Class Score_Input
                 Main.UpdateProgressBar(0)
                 In_Session = False
             Catch
+                In_Session = False
                 Main.ClearStatusMessage()
                 Main.ResetProgressBar()
             End Try
@@ -196,7 +197,7 @@ Public Class Score_Input
                 End With
                 Pass_Index = dscore.Tables("Student_Table").Rows(score_index).Item("Pass_Mark")
                 Try
-                    If dscore.Tables("Student_Subject").Rows(SQL_Rowposit).Item("Score") = 0 Or dscore.Tables("Student_Subject").Rows(SQL_Rowposit).Item("Score") > 0 Then
+                    If CType(Score_Bind.Current, DataRowView).Item("Score") = 0 Or CType(Score_Bind.Current, DataRowView).Item("Score") > 0 Then
                         ' Weighted blend: Score keeps (100 - Subject_Mark)% and Mark adds
                         ' Subject_Mark%. Example: Score 60, Mark 80, Subject_Mark 25 gives 45 + 20
                         ' = 65, rounded to a whole number.
@@ -289,7 +290,7 @@ Public Class Score_Input
         Dim NewMark As Integer = 0
         ' Any base other than 100 rescales the score to a percentage. Example: score 18 on base 20
         ' gives 90; 17 on base 30 gives 57.
-        If BaseTextBox.Text <> 100 And ScoreTextBox.Text <> String.Empty Then
+        If BaseTextBox.Text <> String.Empty AndAlso BaseTextBox.Text <> 100 And ScoreTextBox.Text <> String.Empty AndAlso BaseTextBox.Text <> 0 Then
             NewMark = (CDbl(ScoreTextBox.Text) / CDbl(BaseTextBox.Text)) * 100
             ' The column written matches the binding chosen in
             ' ScoreTypeComboBox_SelectedIndexChanged: "Mark" edits Score, "Rank" edits Mark.

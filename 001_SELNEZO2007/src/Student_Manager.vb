@@ -394,6 +394,8 @@ Public Class Student_Manager
 
             Catch ex As Exception
                 SELNEZO_DP_SEC_Connection.Close()
+                MessageDialogs.DisplayMessage(MV_msg_Update_Error, 3, 0, False, DialogResult.OK)
+                Exit Sub
             End Try
 
             If SELNEZO_Bind.Count <> 0 Then
@@ -569,15 +571,17 @@ Public Class Student_Manager
             Catch
             End Try
 
+            Dim InStream As FileStream = Nothing
+            Dim OutStream As FileStream = Nothing
             Try
 
                 ' open the files
-                Dim InStream As FileStream = New FileStream( _
+                InStream = New FileStream( _
                   FileToEncrypt, _
                   FileMode.Open, _
                   FileAccess.Read)
 
-                Dim OutStream As FileStream = New FileStream( _
+                OutStream = New FileStream( _
                   FullPath, _
                   FileMode.OpenOrCreate, _
                   FileAccess.Write)
@@ -621,7 +625,7 @@ Public Class Student_Manager
 
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
                 Return DESEncryptor.Key
 
@@ -635,6 +639,9 @@ Public Class Student_Manager
                     Return String.Empty
                 End If
 
+            Finally
+                If InStream IsNot Nothing Then InStream.Close()
+                If OutStream IsNot Nothing Then OutStream.Close()
             End Try
         End While
     End Function
@@ -653,47 +660,55 @@ Public Class Student_Manager
             My.Computer.FileSystem.DeleteFile(DecryptedFile)
         End If
 
-        ' open the streams
-        Dim InStream As FileStream = New FileStream( _
-          FileToDecrypt, _
-          FileMode.Open, _
-          FileAccess.Read)
+        Dim InStream As FileStream = Nothing
+        Dim OutStream As FileStream = Nothing
+        Try
+            ' open the streams
+            InStream = New FileStream( _
+              FileToDecrypt, _
+              FileMode.Open, _
+              FileAccess.Read)
 
-        Dim OutStream As FileStream = New FileStream( _
-          DecryptedFile, _
-          FileMode.OpenOrCreate, _
-          FileAccess.Write)
+            OutStream = New FileStream( _
+              DecryptedFile, _
+              FileMode.OpenOrCreate, _
+              FileAccess.Write)
 
-        ' create the decryptor using the key and IV 
-        Dim DESDecryptor As SymmetricAlgorithm
-        DESDecryptor = New RC2CryptoServiceProvider()
-        DESDecryptor.Key = Key
-        DESDecryptor.IV = IV
+            ' create the decryptor using the key and IV 
+            Dim DESDecryptor As SymmetricAlgorithm
+            DESDecryptor = New RC2CryptoServiceProvider()
+            DESDecryptor.Key = Key
+            DESDecryptor.IV = IV
 
-        ' read the encrypted file into a byte buffer
-        Dim CypherText(CInt(InStream.Length - 1)) As Byte
-        InStream.Read( _
-          CypherText, _
-          0, _
-          CInt(InStream.Length))
+            ' read the encrypted file into a byte buffer
+            Dim CypherText(CInt(InStream.Length - 1)) As Byte
+            InStream.Read( _
+              CypherText, _
+              0, _
+              CInt(InStream.Length))
 
-        Dim DESDecrypt As ICryptoTransform = DESDecryptor.CreateDecryptor()
+            Dim DESDecrypt As ICryptoTransform = DESDecryptor.CreateDecryptor()
 
-        Dim CryptoStream As CryptoStream = New CryptoStream( _
-          OutStream, _
-          DESDecrypt, _
-          CryptoStreamMode.Write)
+            Dim CryptoStream As CryptoStream = New CryptoStream( _
+              OutStream, _
+              DESDecrypt, _
+              CryptoStreamMode.Write)
 
-        ' decrypt the byte array to the output stream
-        CryptoStream.Write( _
-          CypherText, _
-          0, _
-          CypherText.Length)
+            ' decrypt the byte array to the output stream
+            CryptoStream.Write( _
+              CypherText, _
+              0, _
+              CypherText.Length)
 
-        ' close the streams
-        InStream.Close()
-        OutStream.Close()
-        Return DecryptedFile
+            ' close the streams
+            CryptoStream.Close()
+            InStream.Close()
+            OutStream.Close()
+            Return DecryptedFile
+        Finally
+            If InStream IsNot Nothing Then InStream.Close()
+            If OutStream IsNot Nothing Then OutStream.Close()
+        End Try
 
     End Function
 
@@ -795,6 +810,7 @@ Public Class Student_Manager
             While SELNEZO_DP_SEC_Data_Reader.Read
                 If CmbStudentId.Text = SELNEZO_DP_SEC_Data_Reader.Item(MV_StudentID) Then
                     MessageDialogs.DisplayMessage("", 3, 0, False, DialogResult.OK)
+                    SELNEZO_DP_SEC_Connection.Close()
                     Exit Sub
                 End If
 
@@ -803,6 +819,8 @@ Public Class Student_Manager
 
         Catch ex As Exception
             SELNEZO_DP_SEC_Connection.Close()
+            MessageDialogs.DisplayMessage(MV_msg_Update_Error, 3, 0, False, DialogResult.OK)
+            Exit Sub
         End Try
 
         If SELNEZO_Bind.Count <> 0 Then
@@ -820,6 +838,7 @@ Public Class Student_Manager
 
 
             If AJLE = DialogResult.Yes Then
+                Dim DelRow As DataRowView = CType(SELNEZO_Bind.Current, DataRowView)
 
                 Try
 
@@ -833,6 +852,7 @@ Public Class Student_Manager
                         My.Computer.FileSystem.DeleteFile(Text_To_update)
                     End If
                 Catch ex As Exception
+                    DelRow.Row.RejectChanges()
                     MessageDialogs.DisplayMessage(MV_msg_Update_Error, 3, 0, False, DialogResult.OK)
                     My.Forms.Main.CreateDump()
                     My.Forms.Main.ClearStatusMessage()
@@ -952,7 +972,7 @@ Public Class Student_Manager
 
         For i As Integer = 0 To Num_Grades - 1
 
-            If Passed_Mark = SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Lowest) Or Passed_Mark = SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Highest) Or ((Passed_Mark < SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Lowest)) And (Passed_Mark > SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Highest))) Then
+            If Passed_Mark = SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Lowest) Or Passed_Mark = SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Highest) Or ((Passed_Mark > SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Lowest)) And (Passed_Mark < SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Highest))) Then
                 LblSubjectGrade.Text = CStr(SELNEZO_DataSet.Tables(MV_GradeSubject).Rows(i).Item(MV_Subject_Grade))
                 Exit Sub
             End If

@@ -9,7 +9,7 @@ Public Class Student_Subjects
     Dim SS_SQLConnection As SqlClient.SqlConnection = New SqlClient.SqlConnection(Main.ConnectionSource)
     Private WithEvents SSAdapter As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("select * from Student_Subject where Student_ID = @Student_ID", SS_SQLConnection)
     Dim GS_SSAdapter As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select * from Subject", SS_SQLConnection)
-    Dim GS_SStAdapter As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select * from Student_Subject", SS_SQLConnection)
+    Dim GS_SStAdapter As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select * from Term", SS_SQLConnection)
     Dim GS_DS As New BackupDataSet(Main.GetFilePath)
 
     ''' <summary>
@@ -104,9 +104,13 @@ GTSS:       DrCount = DrCount + 1
 
         Get_Term_ID_Adapter.Fill(Get_Term_ID.Tables("Grading_Scale"))
 
-        ' Reads Active_Term_ID from row index 7, so a Grading_Scale table with fewer than eight
-        ' rows throws here. Callers treat an empty result as "no active term set".
-        GetTerm = Get_Term_ID.Tables("Grading_Scale").Rows(7)("Active_Term_ID")
+        ' Reads Active_Term_ID from row index 7; a Grading_Scale table with fewer than eight
+        ' rows, or a null value, gives an empty result. Callers treat an empty result as "no active term set".
+        If Get_Term_ID.Tables("Grading_Scale").Rows.Count > 7 AndAlso Not IsDBNull(Get_Term_ID.Tables("Grading_Scale").Rows(7)("Active_Term_ID")) Then
+            GetTerm = Get_Term_ID.Tables("Grading_Scale").Rows(7)("Active_Term_ID")
+        Else
+            GetTerm = String.Empty
+        End If
     End Function
 
     Dim GS_MP As New Main.UserPermissions
@@ -262,6 +266,7 @@ GTSS:       DrCount = DrCount + 1
             If MyDialogResult = Windows.Forms.DialogResult.No Then
                 Exit Sub
             Else
+                Dim DelRow As DataRowView = CType(GS_BS.Current, DataRowView)
                 Try
                     ' RemoveCurrent marks the row deleted, and Update then sends the delete to the
                     ' database.
@@ -269,6 +274,7 @@ GTSS:       DrCount = DrCount + 1
                     SSAdapter.Update(GS_DS.Tables("Student_Subject"))
                 Catch
                     ' If get an error.... do custom.
+                    DelRow.Row.RejectChanges()
                     Dialogs.StandardMessage("The selected record could not be deleted.", 3, 0, False, DialogResult.OK)
                 End Try
             End If

@@ -99,7 +99,7 @@ Public Class Student_Transcript
             Else
                 ReDim d_StudentTable(dt_Units.Rows.Count - 1)
                 For Each dr_branch As DataRow In dt_Units.Rows
-                    d_StudentTable(c).Caption = "SELECT * FROM Student_Details WHERE UnitCode BETWEEN " & dr_branch.Item("Unit_Code") & "'"
+                    d_StudentTable(c).Caption = "SELECT * FROM Student_Details WHERE UnitCode = '" & Replace(CStr(dr_branch.Item("Unit_Code")), "'", "''") & "'"
                     d_StudentTable(c).Value = "Student_Details"
                     c += 1
                 Next
@@ -142,7 +142,8 @@ Public Class Student_Transcript
                     End Try
                 Next
             Transcript = Main.Fill_Dataset(d_GPA, Transcript)
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         Else
             'Process of collecting rows.
@@ -175,6 +176,7 @@ Public Class Student_Transcript
                 Main.SetStatusMessage("Calculating student GPA - Total Rows: " & dt_Progress.Rows.Count)
 
                 For Each dr As DataRow In dt_Progress.Rows
+                    Term_GPA = Main.Calc_GPA_Transcript(CStr(dr("StudentID")), False, 0, String.Empty, String.Empty).MarginTop
                     STD = Main.Calc_GPA_Transcript(CStr(dr("StudentID")), True, Term_GPA, String.Empty, String.Empty)
                     dr.Item("StudentGPA") = STD.PaperName
                     dr.Item("ProgressSymbol") = STD.MarginTop
@@ -198,7 +200,8 @@ Public Class Student_Transcript
                     Exit Try
                 End If
                 d_Student += 1
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
 

@@ -93,7 +93,7 @@ Public Class Subject_Manager
                 ' A leading empty entry lets a subject have no prerequisite.
                 .Add(String.Empty)
                 For Each OrderDataRow In UnitLevelTable.Rows
-                    .Add(OrderDataRow.Item("Name"))
+                    .Add(OrderDataRow.Item("CODE"))
                 Next
             End With
 
@@ -140,7 +140,7 @@ Public Class Subject_Manager
 
             'Populate all bound controls.
             SubAdapter.Fill(SubDataset.Tables("Subject"))
-            SchedsAdaptor.Fill(SubDataset.Tables("SUBJECT"))
+            SchedsAdaptor.Fill(SubDataset.Tables("SCHEDULER"))
 
             'Properties Set for Navigator.
             With SubNavigator
@@ -242,9 +242,9 @@ Public Class Subject_Manager
                     UnitsNotInSub.Rows.Add(RowCurrent)
 
                 End While
-                DataReader.Close()
-                MyConnection.Close()
             End If
+            DataReader.Close()
+            MyConnection.Close()
 
         Catch
 
@@ -305,9 +305,9 @@ Public Class Subject_Manager
                         UnitsNotInSub.Rows.Add(RowCurrent)
                     End If
                 End While
-                DataReader.Close()
-                MyConnection.Close()
             End If
+            DataReader.Close()
+            MyConnection.Close()
 
         Catch
 
@@ -348,7 +348,7 @@ Public Class Subject_Manager
                     .Clear()
                     .Add(String.Empty)
                     For Each OrderDataRow As DataRow In UnitLevelTable.Rows
-                        .Add(OrderDataRow.Item("Name"))
+                        .Add(OrderDataRow.Item("CODE"))
                     Next
                 End With
             Catch ex As Exception
@@ -521,15 +521,16 @@ Public Class Subject_Manager
             Dim MyResult As DialogResult = DialogResult.No
             MessageDialogs.CreateMessage("Are you sure you want to delete this subject?", 1, 0, True, MyResult)
             If MyResult = DialogResult.No Then Exit Sub
+            Dim DelRow As DataRowView = CType(SubBind.Current, DataRowView)
             Try
                 ' RemoveCurrent only marks the row deleted in SubDataset, and Update sends the
-                ' DELETE. If Update fails, the row stays marked deleted locally.
+                ' DELETE. If Update fails, the row is restored locally.
                 SubBind.RemoveCurrent()
                 SubAdapter.Update(SubDataset.Tables("Subject"))
-                CompulsoryComboBox.Text = SubDataset.Find("Subject", "ID", "COMPULSORY", SubjectIdTextBox.Text).Label
-                SubBind.MoveNext()
+                PJ1_Changed(SubBind, EventArgs.Empty)
 
             Catch ex As Exception
+                DelRow.Row.RejectChanges()
                 MessageDialogs.CreateMessage("Delete unsuccessful.", 3, 0, False, DialogResult.OK)
                 Main.CreateDump()
             End Try

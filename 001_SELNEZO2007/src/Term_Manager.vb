@@ -99,11 +99,19 @@ Public Class Term_Manager
             Dim result As DialogResult
             MessageDialogs.CustomMsgBox("Would you like to save your changes?" & Environment.NewLine & "No changes will be lost.", 3, 0, True, result)
 
-            ' Only No cancels the close and keeps the form in edit mode; any other answer lets it
-            ' close.
+            ' No cancels the close and keeps the form in edit mode; Yes saves before closing.
             If result = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
                 Exit Sub
+            End If
+
+            ' Yes commits the edit and saves it; if the save fails the form stays open in edit mode.
+            If result = Windows.Forms.DialogResult.Yes Then
+                Btn_Edit_Click(Me.Btn_Edit, EventArgs.Empty)
+                If CType(Me.Btn_Edit.Text, String) = "E&nd" Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
             End If
 
         End If
@@ -276,6 +284,7 @@ Public Class Term_Manager
         If res = Windows.Forms.DialogResult.No Then Exit Sub
 
         ' Perform record deletion.
+        Dim DelRow As DataRowView = CType(Me.BS_Semesters.Current, DataRowView)
         Try
             ' The delete is sent at once, with no End step, and is timestamped through
             ' RowUpdating.
@@ -283,6 +292,7 @@ Public Class Term_Manager
             Me.MyAdapter.Update(MyDSet.Tables("Semesters"))
 
         Catch ex As Exception
+            DelRow.Row.RejectChanges()
             MessageDialogs.CustomMsgBox("Unable to Delete Record, SQL Error", 3, 0, False, DialogResult.OK)
             Exit Sub
         End Try

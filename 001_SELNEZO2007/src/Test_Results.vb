@@ -138,12 +138,18 @@ Public Class Test_Results
         Dim ARRPTR() As Main.LabelPair
         Dim APPPTR As BackupDataSet
         Dim DTTRPTR As New DataTable()
-        Dim ResultReport As New SectionedReport2
-        Dim NtuReport As New SecondReport
-        Dim DeregReport As New FirstReport
+        Dim ResultReport As SectionedReport2
+        Dim NtuReport As SecondReport
+        Dim DeregReport As FirstReport
 
         'Get the instruction data
-        DAPTR.Fill(DSPTR.Tables("INST_DTA"))
+        Try
+            DAPTR.Fill(DSPTR.Tables("INST_DTA"))
+        Catch
+            My.Forms.Main.ClearStatusMessage()
+            My.Forms.Main.BusyState = False
+            Throw
+        End Try
 
         Try
             CRPTR = DSPTR.Tables("INST_DTA").Rows(1)("PARAMETER_VALUE")
@@ -163,7 +169,13 @@ Public Class Test_Results
         Me.DAPTR.SelectCommand.CommandText = Queries.GET_OBJECT_1 & _
         CRPTR & Queries.GET_OBJECT_2 & _
         CRPTR & Queries.GET_OBJECT_3
-        Me.DAPTR.Fill(DSPTR.Tables("RESULTS"))
+        Try
+            Me.DAPTR.Fill(DSPTR.Tables("RESULTS"))
+        Catch
+            My.Forms.Main.ClearStatusMessage()
+            My.Forms.Main.BusyState = False
+            Throw
+        End Try
 
         InsnXPRT = 0
 
@@ -182,19 +194,19 @@ Public Class Test_Results
 
                     ARRPTR(InsnXPRT).Caption = "Subject = '" & _
                     ROWPTR("INDEX") & "' AND (year = '" & _
-                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND (year ='" & _
+                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND (Subject ='" & _
                     ROWPTR("INDEX") & "' AND (year = '" & _
-                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "')"
+                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "'))"
 
                 Else
 
                     ARRPTR(InsnXPRT).Caption = "Subject = '" & _
                     ROWPTR("INDEX") & "' AND term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
-                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND (year ='" & _
+                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND (Subject ='" & _
                     ROWPTR("INDEX") & "' AND term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
-                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "')"
+                    TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "'))"
 
                 End If
 
@@ -221,9 +233,10 @@ Public Class Test_Results
 
             DSPTR = My.Forms.Main.Fill_Dataset(ARRPTR, DSPTR)
             'Construct Crystal Report
+            NtuReport = New SecondReport
             NtuReport.SetDataSource(DSPTR)
 
-            ReportViewer.ReportSource = NtuReport
+            SetReportSource(NtuReport)
 
         ElseIf m_ResultType = "DEREG" Then
 
@@ -233,7 +246,14 @@ Public Class Test_Results
             For Each ROWPTR As DataRow In DSPTR.Tables("RESULTS").Rows
 
                 'convert the grade letter to a grade point
-                MtchDtt = My.Forms.Main.Calc_GPA_Transcript(CStr(ROWPTR("INDEX")), False, 0, LevelComboBox.Text, TermComboBox.Text)
+                Try
+                    MtchDtt = My.Forms.Main.Calc_GPA_Transcript(CStr(ROWPTR("INDEX")), False, 0, LevelComboBox.Text, TermComboBox.Text)
+                Catch
+                    My.Forms.Main.ClearStatusMessage()
+                    My.Forms.Main.ResetProgressBar()
+                    My.Forms.Main.BusyState = False
+                    Throw
+                End Try
                 ROWPTR("GRADE POINT") = MtchDtt.PaperName
                 ROWPTR("GRADE LETTER") = MtchDtt.MarginTop
                 ROWPTR("GRADE COMMENT") = MtchDtt.MarginLeft
@@ -278,9 +298,10 @@ Public Class Test_Results
 
             DSPTR = My.Forms.Main.Fill_Dataset(ARRPTR, DSPTR)
             'Construct Crystal Report
+            DeregReport = New FirstReport
             DeregReport.SetDataSource(DSPTR)
 
-            ReportViewer.ReportSource = DeregReport
+            SetReportSource(DeregReport)
 
         Else
 
@@ -330,9 +351,10 @@ Public Class Test_Results
             My.Forms.Main.SetStatusMessage("Generating report...")
             DSPTR = My.Forms.Main.Fill_Dataset(ARRPTR, DSPTR)
             'Construct Crystal Report
+            ResultReport = New SectionedReport2
             ResultReport.SetDataSource(DSPTR)
 
-            ReportViewer.ReportSource = ResultReport
+            SetReportSource(ResultReport)
 
         End If
 
@@ -341,6 +363,19 @@ Public Class Test_Results
         My.Forms.Main.ResetProgressBar()
         My.Forms.Main.ClearStatusMessage()
         My.Forms.Main.BusyState = False
+
+    End Sub
+
+    Private Sub SetReportSource(ByVal NewReport As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+
+        Dim OldReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = _
+            TryCast(ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        ReportViewer.ReportSource = NewReport
+        If OldReport IsNot Nothing AndAlso OldReport IsNot NewReport Then
+            If My.Forms.Main.Report Is OldReport Then My.Forms.Main.Report = NewReport
+            OldReport.Close()
+            OldReport.Dispose()
+        End If
 
     End Sub
 

@@ -32,7 +32,7 @@ Public Class Test_Score
             Exit Sub
         End Try
         Dim _Yuzdelik As Integer = 0
-        If Me.BaseTextBox.Text <> String.Empty AndAlso Me.BaseTextBox.Text <> 100 And Me.ScoreTextBox.Text <> String.Empty Then
+        If Me.BaseTextBox.Text <> String.Empty AndAlso Me.BaseTextBox.Text <> 100 And Me.ScoreTextBox.Text <> String.Empty AndAlso _Base <> 0 Then
             ' Converts to a percentage, e.g. score 45 on base 50 gives 90.
             _Yuzdelik = Me.ScoreTextBox.Text / Me.BaseTextBox.Text * 100
             Dialogs.Show_Message("Yüzde Hesaplansın Mı ?", 3, 0, False, DialogResult.OK)
@@ -58,6 +58,7 @@ Public Class Test_Score
         If mevcutnot = 0 And Score_Input.ScoreTextBox.Text = String.Empty Then BaseNot = 100
         ' Averages the test score with the exam score over a base of 200, e.g. exam 80 and test 60
         ' give (140 / 200) * 100 = 70. With base 100, the test score is taken as it stands.
+        If Me.ScoreTextBox.Text = String.Empty Then Exit Sub
         SonucNot = ((mevcutnot + Me.ScoreTextBox.Text) / BaseNot) * 100
         Score_Input.ScoreTextBox.Text = SonucNot
         Main2.InsertIntoBind(Score_Input.Score_Bind.Current, "Test_Score", SonucNot)

@@ -32,9 +32,13 @@ Public Class User_Manager
         Dim FoundRowIndex As Integer = -1
 
         If args.Row.RowState = DataRowState.Added Or args.Row.RowState = DataRowState.Modified Then
-            FoundRowIndex = BindSrc.Find("UserName", CmbUserName.Text)
+            For Each OtherRow As DataRow In args.Row.Table.Rows
+                If OtherRow IsNot args.Row AndAlso OtherRow.RowState <> DataRowState.Deleted AndAlso String.Compare(Convert.ToString(OtherRow("UserName")), Convert.ToString(args.Row("UserName")), Not args.Row.Table.CaseSensitive) = 0 Then
+                    FoundRowIndex = args.Row.Table.Rows.IndexOf(OtherRow)
+                End If
+            Next
             CurPosIStudentID = BindSrc.Position
-            If FoundRowIndex < 0 Or (FoundRowIndex >= 0 And CurPosIStudentID <> FoundRowIndex) Then
+            If FoundRowIndex >= 0 Then
 
                 MessageDialogs.ShowMessage("Nomor ID ini sudah ada.", 3, 0, False, DialogResult.OK)
                 args.Row.RejectChanges()
@@ -62,7 +66,7 @@ Public Class User_Manager
             e.Cancel = True
         End If
 
-        If NotSaved = DialogResult.Yes Or NotSaved = DialogResult.None Then
+        If NotSaved = DialogResult.Yes Or (NotSaved = DialogResult.None And Not HasPendingChanges()) Then
             NotSaved = DialogResult.No
         Else
             BtnClose_Click(Me, e)
@@ -71,6 +75,12 @@ Public Class User_Manager
             End If
         End If
     End Sub
+
+    Private Function HasPendingChanges() As Boolean
+        Dim CurrentView As DataRowView = TryCast(BindSrc.Current, DataRowView)
+        Return SELNEZO_LTS.HasChanges(DataRowState.Added Or DataRowState.Modified) OrElse _
+            (CurrentView IsNot Nothing AndAlso (CurrentView.IsEdit OrElse CurrentView.IsNew))
+    End Function
 
     Private Sub User_Manager_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
@@ -106,7 +116,11 @@ Public Class User_Manager
         Try
             MyAdapter.Fill(SELNEZO_LTS.Tables("tblUSERS"))
         Catch ex As Exception
-            If Err.Number = 5 Then Exit Try
+            If Err.Number = 5 Then
+                MessageDialogs.ShowMessage(ex.Message, 3, 0, False, DialogResult.OK)
+                Me.Close()
+                Exit Sub
+            End If
             Throw
         End Try
         Try
@@ -248,6 +262,7 @@ Public Class User_Manager
                 My.Forms.Main.CreateDump()
                 Me.Close()
                 Me.Dispose()
+                Exit Sub
             End If
         End Try
 
@@ -258,7 +273,9 @@ Public Class User_Manager
             MyAdapter.Update(SELNEZO_LTS.Tables("tblUSERS"))
 
         Catch ex As Exception
-
+            MessageDialogs.ShowMessage("Terjadi masalah pada saat memperbaharui Database ini." & _
+                            Environment.NewLine & ex.Message, 3, 0, False, DialogResult.OK)
+            Exit Sub
         End Try
         If My.Forms.Main.GetCurrentUserName = "Administrator" Then
             BtnAddUser.Enabled = True
@@ -324,6 +341,11 @@ Public Class User_Manager
             If SELNEZO_LTS.HasChanges(DataRowState.Added Or DataRowState.Modified) Then
                 MessageDialogs.ShowMessage("Anda belum menyimpan data ini!" & Environment.NewLine & "Apakah anda akan menyimpan data ini ?", 1, 0, True, NotSaved)
                 If NotSaved = DialogResult.Yes Then
+                    BtnSave_Click(sender, e)
+                    If SELNEZO_LTS.HasChanges(DataRowState.Added Or DataRowState.Modified) Then
+                        NotSaved = DialogResult.No
+                        Exit Sub
+                    End If
                     Me.Close()
                     Exit Sub
                 Else
@@ -458,6 +480,7 @@ Public Class User_Manager
             If Result = DialogResult.No Then
                 Exit Sub
             End If
+            Dim DelRow As DataRowView = TryCast(BindSrc.Current, DataRowView)
             Try
 
                 BindSrc.RemoveCurrent()
@@ -466,6 +489,7 @@ Public Class User_Manager
                 MyAdapter.Update(SELNEZO_LTS.Tables("tblUSERS"))
                 TxtPassword1.Text = TxtPassword.Text
             Catch ex As Exception
+                If DelRow IsNot Nothing Then DelRow.Row.RejectChanges()
                 MessageDialogs.ShowMessage("Error Code #10030", 3, 0, False, DialogResult.OK)
                 My.Forms.Main.CreateDump()
 

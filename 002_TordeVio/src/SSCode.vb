@@ -6,6 +6,8 @@ Public Class SSCode
     Public Function DecryptFile(ByVal InputFile As String, ByVal Key() As Byte, ByRef OutputFile As String, _
             ByVal IV() As Byte) As SSErrors
         Dim Err As New SSErrors
+        Dim fsin As FileStream = Nothing
+        Dim fsOut As FileStream = Nothing
         Try
             Dim InputFileC As String = InputFile
             Dim OutputFileC As String = OutputFile
@@ -14,8 +16,8 @@ Public Class SSCode
                 My.Computer.FileSystem.DeleteFile(OutputFileC)
             End If
 
-            Dim fsin As New FileStream(InputFileC, FileMode.Open, FileAccess.Read)
-            Dim fsOut As New FileStream(OutputFileC, FileMode.OpenOrCreate, FileAccess.Write)
+            fsin = New FileStream(InputFileC, FileMode.Open, FileAccess.Read)
+            fsOut = New FileStream(OutputFileC, FileMode.OpenOrCreate, FileAccess.Write)
             Dim rsa As SymmetricAlgorithm = New System.Security.Cryptography.RC2CryptoServiceProvider
             rsa.Key = Key
             rsa.IV = IV
@@ -44,6 +46,8 @@ Public Class SSCode
             fsOut.Close()
 
         Catch ex As Exception
+            If fsin IsNot Nothing Then fsin.Close()
+            If fsOut IsNot Nothing Then fsOut.Close()
             Err.HasErrors = True
             Err.Description = "An Exception Has Occured In The File Decryption Functiuon"
             Err.Message = ex.Message
@@ -109,6 +113,8 @@ Public Class SSCode
                 fsin.Dispose()
                 fsOut.Dispose()
             Catch exOut As Exception
+                fsin.Close()
+                fsOut.Close()
                 Err.HasErrors = True
                 Err.Description = "An Exception Has Occured In The File Encryption Functiuon"
                 Err.Message = exOut.Message

@@ -27,4 +27,24 @@ Public Class SSCodeTests
         Assert.True(New SSCode().DecryptFile(Path.Combine(Folder, "none.bin"), Key, back, IV).HasErrors)
     End Sub
 
+    <Fact>
+    Public Sub FailedDecryptLeavesBothFilesFree()
+        Dim plain As String = Path.Combine(Folder, "plain.txt")
+        Dim back As String = Path.Combine(Folder, "back.txt")
+        File.WriteAllText(plain, "hello world")
+        Assert.True(New SSCode().DecryptFile(plain, {1}, back, IV).HasErrors)
+        File.WriteAllText(plain, "freed")
+        File.WriteAllText(back, "freed")
+    End Sub
+
+    <Fact>
+    Public Sub FailedEncryptLeavesBothFilesFree()
+        Dim plain As String = Path.Combine(Folder, "plain.txt")
+        Dim secret As String = Path.Combine(Folder, "secret.bin")
+        File.WriteAllText(plain, "hello world")
+        Assert.True(New SSCode().EncryptFile(plain, secret, IV, {1}).HasErrors)
+        File.WriteAllText(plain, "freed")
+        File.WriteAllText(secret, "freed")
+    End Sub
+
 End Class

@@ -226,11 +226,15 @@ Public Class SSFeedback
         ' just set it to CurrentValue.  It will
         ' throw an exception if set out of range
         Try
-            ' Any out-of-range value falls back to Max, including one below Min. With Min 0 and
-            ' Max 100, both 150 and -5 show 100.
+            ' A value above Max falls back to Max and one below Min falls back to Min. With Min 0
+            ' and Max 100, 150 shows 100 and -5 shows 0.
             TargetObject.Value = CurrentValue
         Catch
-            TargetObject.Value = Me._ProgressSettings.Max
+            If CurrentValue < TargetObject.Minimum Then
+                TargetObject.Value = TargetObject.Minimum
+            Else
+                TargetObject.Value = Me._ProgressSettings.Max
+            End If
         End Try
     End Sub
 
@@ -268,7 +272,11 @@ Public Class SSFeedback
         Try
             TargetObject.Value = CurrentValue
         Catch
-            TargetObject.Value = Me._ProgressSettings.Max
+            If CurrentValue < TargetObject.Minimum Then
+                TargetObject.Value = TargetObject.Minimum
+            Else
+                TargetObject.Value = Me._ProgressSettings.Max
+            End If
         End Try
     End Sub
 
@@ -278,9 +286,9 @@ Public Class SSFeedback
     ''' <param name="TargetObject">The Progress bar object passed as reference</param>
     Public Sub ClearProgress(ByRef TargetObject As ProgressBar)
 
-        ' Value 0 must lie within the bar's Minimum and Maximum, so this expects the bar's Minimum
-        ' to be at or below 0.
-        TargetObject.Value = 0
+        ' The value is reset to the bar's Minimum, which always lies within its Minimum and
+        ' Maximum.
+        TargetObject.Value = TargetObject.Minimum
         TargetObject.Hide()
 
     End Sub
@@ -291,9 +299,9 @@ Public Class SSFeedback
     ''' <param name="TargetObject">The Progress bar object passed as reference</param>
     Public Sub ClearProgress(ByRef TargetObject As ToolStripProgressBar)
 
-        ' Value 0 must lie within the bar's Minimum and Maximum, so this expects the bar's Minimum
-        ' to be at or below 0.
-        TargetObject.Value = 0
+        ' The value is reset to the bar's Minimum, which always lies within its Minimum and
+        ' Maximum.
+        TargetObject.Value = TargetObject.Minimum
         TargetObject.Visible = False
 
     End Sub

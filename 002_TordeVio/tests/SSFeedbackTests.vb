@@ -48,6 +48,17 @@ Public Class SSFeedbackTests
     End Sub
 
     <Fact>
+    Public Sub ShowProgressBelowMinShowsMin()
+        Dim feedback As New SSFeedback With {.ProgressSettings = New ProgressBarSettings With {.Min = 10, .Max = 100}}
+        Dim bar As New ProgressBar
+        Dim strip As New ToolStripProgressBar
+        feedback.ShowProgress(bar, 5)
+        feedback.ShowProgress(strip, 5)
+        Assert.Equal(10, bar.Value)
+        Assert.Equal(10, strip.Value)
+    End Sub
+
+    <Fact>
     Public Sub ClearProgressEmptiesAndHidesTheBar()
         Dim feedback As New SSFeedback With {.ProgressSettings = New ProgressBarSettings With {.Max = 100}}
         Dim bar As New ToolStripProgressBar
@@ -55,6 +66,20 @@ Public Class SSFeedbackTests
         feedback.ClearProgress(bar)
         Assert.Equal(0, bar.Value)
         Assert.False(bar.Available)
+    End Sub
+
+    <Fact>
+    Public Sub ClearProgressWithMinAboveZeroEmptiesToMinAndHides()
+        Dim feedback As New SSFeedback With {.ProgressSettings = New ProgressBarSettings With {.Min = 10, .Max = 100}}
+        Dim bar As New ProgressBar
+        Dim strip As New ToolStripProgressBar
+        feedback.ShowProgress(bar, 40)
+        feedback.ShowProgress(strip, 40)
+        feedback.ClearProgress(bar)
+        feedback.ClearProgress(strip)
+        Assert.Equal(10, bar.Value)
+        Assert.Equal(10, strip.Value)
+        Assert.False(strip.Available)
     End Sub
 
 End Class

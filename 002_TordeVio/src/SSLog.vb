@@ -165,7 +165,10 @@ Public Class SSLog
             ' fields.
             If LogEntries Then LogRow("LogEntry") = Left(UpdateBuilder.ToString(), 1000) Else Return
         Catch ex As Exception
-
+            cc.HasErrors = True
+            cc.Description = "PerformLog() Error."
+            cc.Message = ex.Message
+            Return
         End Try
         Try
             LogTable.Rows.Add(LogRow)
@@ -173,6 +176,7 @@ Public Class SSLog
             cc.HasErrors = True
             cc.Description = "PerformLog() Error."
             cc.Message = ex.Message
+            Return
         End Try
         cc.HasErrors = False
         cc.Description = String.Empty
@@ -295,7 +299,10 @@ Public Class SSLog
             ' fields.
             If LogEntries Then LogRow("LogEntry") = Left(UpdateBuilder.ToString(), 1000) Else Return
         Catch ex As Exception
-
+            cc.HasErrors = True
+            cc.Description = "PerformLog() Error."
+            cc.Message = ex.Message
+            Return
         End Try
         Try
             LogTable.Rows.Add(LogRow)
@@ -303,6 +310,7 @@ Public Class SSLog
             cc.HasErrors = True
             cc.Description = "PerformLog() Error."
             cc.Message = ex.Message
+            Return
         End Try
         cc.HasErrors = False
         cc.Description = String.Empty

@@ -63,4 +63,27 @@ Public Class SSLogTests
         Assert.Equal(0, LogTable.Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub LogTableWithoutLogEntrySetsErrorsAndAddsNoAuditRow()
+        Dim row As DataRow = SavedRow()
+        row("Name") = "X"
+        LogTable.Columns.Remove("LogEntry")
+        Log.PerformLog(row, CeArgs(row, StatementType.Update), "ann", "People", LogTable)
+        Assert.True(Log.Errors.HasErrors)
+        Log.PerformLog(row, New SqlRowUpdatingEventArgs(row, Nothing, StatementType.Update, New Common.DataTableMapping), "ann", "People", LogTable)
+        Assert.True(Log.Errors.HasErrors)
+        Assert.Equal(0, LogTable.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub FailedAddKeepsTheErrors()
+        Dim row As DataRow = SavedRow()
+        row("Name") = "X"
+        LogTable.Columns.Add("Required").AllowDBNull = False
+        Log.PerformLog(row, CeArgs(row, StatementType.Update), "ann", "People", LogTable)
+        Assert.True(Log.Errors.HasErrors)
+        Log.PerformLog(row, New SqlRowUpdatingEventArgs(row, Nothing, StatementType.Update, New Common.DataTableMapping), "ann", "People", LogTable)
+        Assert.True(Log.Errors.HasErrors)
+    End Sub
+
 End Class

@@ -25,12 +25,14 @@ Imports System.Drawing.Drawing2D
         Dim rect As Rectangle = Me.ClientRectangle
         Dim start As Color = Me.StartColor
         ' LinearGradientBrush throws when the rectangle has zero width or height, so a collapsed
-        ' panel fails here.
-        Dim r As New LinearGradientBrush(rect, start, Me.EndColor, Me.LGradientMode)
-        e.Graphics.FillRectangle(r, Me.ClientRectangle)
-        ' The brush holds a GDI+ handle and is created on every paint, so it is released each
-        ' time.
-        r.Dispose()
+        ' panel skips the fill.
+        If rect.Width > 0 AndAlso rect.Height > 0 Then
+            Dim r As New LinearGradientBrush(rect, start, Me.EndColor, Me.LGradientMode)
+            e.Graphics.FillRectangle(r, Me.ClientRectangle)
+            ' The brush holds a GDI+ handle and is created on every paint, so it is released each
+            ' time.
+            r.Dispose()
+        End If
         ' The base call runs after the fill so that Paint event handlers draw over the gradient.
         MyBase.OnPaint(e)
     End Sub

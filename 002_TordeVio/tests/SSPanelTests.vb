@@ -9,4 +9,10 @@ Public Class SSPanelTests
         Assert.True(picture.GetPixel(50, 99).B > 240 And picture.GetPixel(50, 99).R < 15)
     End Sub
 
+    <Fact>
+    Public Sub CollapsedPanelPaintsWithoutError()
+        Dim panel As New SSPanel With {.Height = 0}
+        panel.DrawToBitmap(New Bitmap(10, 10), New Rectangle(0, 0, 10, 10))
+    End Sub
+
 End Class

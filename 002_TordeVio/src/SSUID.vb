@@ -10,15 +10,17 @@ Public Class SSUID
     ''' <returns>The processor ID on the system</returns>
     Public Function GetMachineUniqueID() As String
         Dim query As New ObjectQuery("SELECT * FROM WIN32_PROCESSOR")
-        Dim gsmLookup As New ManagementObjectSearcher(query)
-        Dim moc As ManagementObjectCollection = gsmLookup.Get()
         Dim FinalString As String = String.Empty
+        Using gsmLookup As New ManagementObjectSearcher(query)
+            Using moc As ManagementObjectCollection = gsmLookup.Get()
 
-        ' Each pass overwrites FinalString. With several processors the last one returned wins,
-        ' and with none the result is an empty string.
-        For Each mo As ManagementObject In moc
-            FinalString = CStr(mo("PROCESSORID"))
-        Next
+                ' Each pass overwrites FinalString. With several processors the last one returned wins,
+                ' and with none the result is an empty string.
+                For Each mo As ManagementObject In moc
+                    FinalString = CStr(mo("PROCESSORID"))
+                Next
+            End Using
+        End Using
 
         Return FinalString
 

@@ -29,9 +29,16 @@ Namespace System.Management
 
     Public Class ManagementObjectCollection
         Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        ''' <summary>The objects hold nothing of the system's to let go of.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
+        Inherits ComponentModel.Component
+
         Private ReadOnly Query As ObjectQuery
 
         Public Sub New(ByVal query As ObjectQuery)

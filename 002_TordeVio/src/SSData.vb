@@ -877,6 +877,8 @@ Public Class SSData
                 SSFileRead.Dispose()
                 SSFileWrite.Dispose()
             Catch
+                SSFileRead.Close()
+                SSFileWrite.Close()
             End Try
             SSErrors.HasErrors = False
             SSErrors.Message = String.Empty
@@ -904,28 +906,31 @@ Public Class SSData
         End If
         Dim SSFileRead As New FileStream(SSEncryptedFile, FileMode.Open, FileAccess.Read)
         Dim SSFileWrite As New FileStream(SSDecryptedFile, FileMode.OpenOrCreate, FileAccess.Write)
-        Dim SSEncryption As SymmetricAlgorithm = New RC2CryptoServiceProvider
-        SSEncryption.Key = Key
-        SSEncryption.IV = IV
-        SSEncryption.Padding = PaddingMode.PKCS7
-        Dim SSData(999999) As Byte
-        Dim intCount, intReadCount As Integer
-        Dim intTotalCount As Long
-        intTotalCount = 0
-        intReadCount = 0
-        intCount = 1000000
-        Dim SSDecrypt As ICryptoTransform = SSEncryption.CreateDecryptor()
-        Dim SSCryptoStream As New CryptoStream(SSFileWrite, SSDecrypt, CryptoStreamMode.Write)
-        Do Until intTotalCount >= SSFileRead.Length
-            intReadCount = SSFileRead.Read(SSData, 0, intCount)
-            If intReadCount <> intCount Then intCount = intReadCount
-            SSCryptoStream.Write(SSData, 0, intCount)
-            intTotalCount += intCount
-            System.Windows.Forms.Application.DoEvents()
-        Loop
-        SSCryptoStream.Close()
-        SSFileRead.Close()
-        SSFileWrite.Close()
+        Try
+            Dim SSEncryption As SymmetricAlgorithm = New RC2CryptoServiceProvider
+            SSEncryption.Key = Key
+            SSEncryption.IV = IV
+            SSEncryption.Padding = PaddingMode.PKCS7
+            Dim SSData(999999) As Byte
+            Dim intCount, intReadCount As Integer
+            Dim intTotalCount As Long
+            intTotalCount = 0
+            intReadCount = 0
+            intCount = 1000000
+            Dim SSDecrypt As ICryptoTransform = SSEncryption.CreateDecryptor()
+            Dim SSCryptoStream As New CryptoStream(SSFileWrite, SSDecrypt, CryptoStreamMode.Write)
+            Do Until intTotalCount >= SSFileRead.Length
+                intReadCount = SSFileRead.Read(SSData, 0, intCount)
+                If intReadCount <> intCount Then intCount = intReadCount
+                SSCryptoStream.Write(SSData, 0, intCount)
+                intTotalCount += intCount
+                System.Windows.Forms.Application.DoEvents()
+            Loop
+            SSCryptoStream.Close()
+        Finally
+            SSFileRead.Close()
+            SSFileWrite.Close()
+        End Try
     End Sub
 
     ''' <summary>

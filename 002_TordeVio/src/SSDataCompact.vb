@@ -730,7 +730,8 @@ Public Class SSDataCompact
                 fin.Dispose()
                 fout.Dispose()
             Catch ex As Exception
-
+                fin.Close()
+                fout.Close()
             End Try
             SSError.HasErrors = False
             SSError.Message = String.Empty
@@ -750,26 +751,29 @@ Public Class SSDataCompact
         'Begin decrypting.
         Dim fin As New FileStream(tmp_in, FileMode.Open, FileAccess.Read)
         Dim fout As New FileStream(tmp_out, FileMode.OpenOrCreate, FileAccess.Write)
-        Dim DES As SymmetricAlgorithm = New RC2CryptoServiceProvider
-        DES.Key = Key
-        DES.IV = IV
-        DES.Padding = PaddingMode.PKCS7
-        Dim bin(999999) As Byte
-        rdlen = 0
-        Dim readCount As Integer = 0
-        r = 1000000
-        Dim desdecrypt As ICryptoTransform = DES.CreateDecryptor()
-        Dim CryptStream As New CryptoStream(fout, desdecrypt, CryptoStreamMode.Write)
-        While (rdlen < fin.Length)
-            readCount = fin.Read(bin, 0, r)
-            If readCount <> r Then r = readCount
-            CryptStream.Write(bin, 0, r)
-            rdlen = rdlen + r
-            Application.DoEvents()
-        End While
-        CryptStream.Close()
-        fin.Close()
-        fout.Close()
+        Try
+            Dim DES As SymmetricAlgorithm = New RC2CryptoServiceProvider
+            DES.Key = Key
+            DES.IV = IV
+            DES.Padding = PaddingMode.PKCS7
+            Dim bin(999999) As Byte
+            rdlen = 0
+            Dim readCount As Integer = 0
+            r = 1000000
+            Dim desdecrypt As ICryptoTransform = DES.CreateDecryptor()
+            Dim CryptStream As New CryptoStream(fout, desdecrypt, CryptoStreamMode.Write)
+            While (rdlen < fin.Length)
+                readCount = fin.Read(bin, 0, r)
+                If readCount <> r Then r = readCount
+                CryptStream.Write(bin, 0, r)
+                rdlen = rdlen + r
+                Application.DoEvents()
+            End While
+            CryptStream.Close()
+        Finally
+            fin.Close()
+            fout.Close()
+        End Try
         Return
     End Sub
     Public Function SaveBLOB(ByRef DestinationRow As DataRow, ByVal DestinationColumnName As String, ByVal SourceLocation As String) As SSErrors

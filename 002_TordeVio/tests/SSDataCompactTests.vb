@@ -253,6 +253,19 @@ Public Class SSDataCompactTests
         Assert.Equal(IO.File.ReadAllBytes(plain), IO.File.ReadAllBytes(Path.Combine(Folder, "back.txt")))
     End Sub
 
+    <Fact>
+    Public Sub FailedEncryptAndDecryptLeaveTheFilesFree()
+        Dim data As New SSDataCompact
+        Dim plain As String = Path.Combine(Folder, "plain.txt")
+        Dim secret As String = Path.Combine(Folder, "secret.bin")
+        IO.File.WriteAllText(plain, "hello world")
+        data.EncryptFile(plain, secret, {1}, {1})
+        IO.File.WriteAllText(secret, "freed")
+        Assert.ThrowsAny(Of Exception)(Sub() data.DecryptFile(plain, {1}, secret, {1}))
+        IO.File.WriteAllText(plain, "freed")
+        IO.File.WriteAllText(secret, "freed")
+    End Sub
+
 #End Region
 
 #Region "Find"

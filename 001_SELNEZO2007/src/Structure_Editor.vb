@@ -203,11 +203,13 @@ Public Class Structure_Editor
         ' rv4 starts as No, so nothing is removed unless RtnMessage sets it to another value.
         RtnMessage(Del_QueMsg, 1, 0, True, rv4)
         If rv4 = DialogResult.No Then Exit Sub
+        Dim DelRow As DataRowView = CType(BS.Current, DataRowView)
         Try
             BS.RemoveCurrent()
             BS.EndEdit()
             MyAdapter.Update(DS.Tables("Structure"))
         Catch exp As Exception
+            DelRow.Row.RejectChanges()
             RtnMessage(Ex_GenSQL_ErrMsg, 3, 0, False) : Exit Sub
         End Try
     End Sub

@@ -30,7 +30,7 @@ Namespace My.Resources
     End Module
 
     ''' <summary>
-    ''' The named strings of the restore, backup and trial/licence code (Main.6.vb).
+    ''' The named strings of the restore, backup and trial/licence code (Main.BackupAndRegistration.vb).
     ''' </summary>
     Friend Module Language
 

@@ -6,7 +6,7 @@ Imports System.Security.Cryptography
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private Sub RestoreDatabase2(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeventhMenuItem.Click
+    Private Sub RestoreDatabase2(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreDatabaseMenuItem.Click
         If Me.CheckState Then Exit Sub
         Dim xx As Integer
         Dim xfile As String
@@ -544,7 +544,7 @@ Retry:
         Return OutputFile
     End Function
 
-    Private Sub ShowAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem.Click
+    Private Sub ShowAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupDatabaseMenuItem.Click
 
         Dim secAx As UserPermissions
 

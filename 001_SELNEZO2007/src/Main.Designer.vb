@@ -8,77 +8,77 @@ Partial Class Main
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Main))
         Me.MainMenuStrip = New System.Windows.Forms.MenuStrip
         Me.TopFileMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpMenuSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.TwentySixthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentySeventhMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentyEighthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FourthSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.TwentyNinthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ThirtiethMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SixthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SeventhMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolsSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.ThirtyFourthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CreateDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SandMarkingSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.SandMarkingMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CostingMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DesizingMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReceiveSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.ReceiveMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ProductionMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.BackupDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RestoreDatabaseMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SendToBackgroundMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UndoMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExportSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.CutSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.CutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PageSetupMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RecentMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RecentSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.MakeInactiveMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EighthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FirstMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.OptionsMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpTopicMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.WindowMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.NinthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EleventhMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MakeInactiveSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.MakeInactiveMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditUndoMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditRedoMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditSaveAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditCutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditCopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditPasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditDeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditTextInsertMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirdMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FifthMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FourthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.NineteenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentyFifthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentyFourthMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CascadeMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ArrangeAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MinimizeAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirtySecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentiethMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentyFirstMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentyThirdMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TwentySecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CloseMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToggleMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RedoMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TileHorizontalMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TileVerticalMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ArrangeIconsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CloseAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StyleMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToggleToolbarMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToggleStatusBarMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpTopMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpContentsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SixteenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SeventeenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EighteenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ViewLogMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenLogFileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TwelfthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ThirteenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FourteenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SynchronizeRecordNumbersMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CloseAndEndSessionMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.FifteenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirtyThirdMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.HelpExtraSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.HelpExtraMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReportMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InsertMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InsertDateAndTimeMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InsertLineBreakMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InsertSignatureMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QuaternaryMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TertiaryMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ProgramMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrimaryMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenHelpFileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirtyFifthMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirtySixthMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ThirtyEighthMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -109,14 +109,14 @@ Partial Class Main
         Me.RestoreMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ProgramSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.SecondaryMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ThirtyFirstMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RegistrationMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip
-        Me.PrintButton = New System.Windows.Forms.ToolStripButton
-        Me.HelpButton = New System.Windows.Forms.ToolStripButton
+        Me.CreateDatabaseButton = New System.Windows.Forms.ToolStripButton
+        Me.OpenDatabaseButton = New System.Windows.Forms.ToolStripButton
         Me.HelpSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.EditButton = New System.Windows.Forms.ToolStripButton
+        Me.OpenHelpFileButton = New System.Windows.Forms.ToolStripButton
         Me.ToolbarSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.NewButton = New System.Windows.Forms.ToolStripButton
+        Me.ExitProgramButton = New System.Windows.Forms.ToolStripButton
         Me.StatusStrip = New System.Windows.Forms.StatusStrip
         Me.StatusLabel = New System.Windows.Forms.ToolStripStatusLabel
         Me.ProgressBar = New System.Windows.Forms.ToolStripProgressBar
@@ -133,9 +133,9 @@ Partial Class Main
         '
         'MainMenuStrip
         '
-        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TopFileMenuItem, Me.FileMenuItem, Me.PasteMenuItem, Me.FourthMenuItem, Me.CloseMenuItem, Me.HelpTopMenuItem, Me.ExitMenuItem, Me.ProgramMenuItem})
+        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TopFileMenuItem, Me.FileMenuItem, Me.EditMenuItem, Me.ViewMenuItem, Me.StyleMenuItem, Me.HelpTopMenuItem, Me.InsertMenuItem, Me.ProgramMenuItem})
         Me.MainMenuStrip.Location = New System.Drawing.Point(0, 0)
-        Me.MainMenuStrip.MdiWindowListItem = Me.ExitMenuItem
+        Me.MainMenuStrip.MdiWindowListItem = Me.InsertMenuItem
         Me.MainMenuStrip.Name = "MenuStrip1"
         Me.MainMenuStrip.Size = New System.Drawing.Size(632, 24)
         Me.MainMenuStrip.TabIndex = 5
@@ -143,127 +143,127 @@ Partial Class Main
         '
         'TopFileMenuItem
         '
-        Me.TopFileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsMenuItem, Me.HelpMenuItem, Me.HelpMenuSeparator, Me.TwentySixthMenuItem, Me.SixthMenuItem, Me.SeventhMenuItem, Me.FirstSeparator, Me.ViewMenuItem, Me.ToolsSeparator, Me.ThirtyFourthMenuItem, Me.ToolsMenuItem})
+        Me.TopFileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateDatabaseMenuItem, Me.OpenDatabaseMenuItem, Me.SandMarkingSeparator, Me.SandMarkingMenuItem, Me.BackupDatabaseMenuItem, Me.RestoreDatabaseMenuItem, Me.PrintSeparator, Me.PrintMenuItem, Me.SaveSeparator, Me.SaveMenuItem, Me.SendToBackgroundMenuItem})
         Me.TopFileMenuItem.ImageTransparentColor = System.Drawing.SystemColors.ActiveBorder
         Me.TopFileMenuItem.Name = "mnuFile"
         Me.TopFileMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.TopFileMenuItem.Text = "&File"
         '
-        'SettingsMenuItem
+        'CreateDatabaseMenuItem
         '
-        Me.SettingsMenuItem.Image = CType(resources.GetObject("mnuFileNew.Image"), System.Drawing.Image)
-        Me.SettingsMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.SettingsMenuItem.Name = "mnuFileNew"
-        Me.SettingsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.SettingsMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.SettingsMenuItem.Text = "&New"
+        Me.CreateDatabaseMenuItem.Image = CType(resources.GetObject("mnuFileNew.Image"), System.Drawing.Image)
+        Me.CreateDatabaseMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.CreateDatabaseMenuItem.Name = "mnuFileNew"
+        Me.CreateDatabaseMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.CreateDatabaseMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.CreateDatabaseMenuItem.Text = "&New"
         '
-        'HelpMenuItem
+        'OpenDatabaseMenuItem
         '
-        Me.HelpMenuItem.Image = CType(resources.GetObject("mnuFileOpen.Image"), System.Drawing.Image)
-        Me.HelpMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.HelpMenuItem.Name = "mnuFileOpen"
-        Me.HelpMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.HelpMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.HelpMenuItem.Text = "&Open"
+        Me.OpenDatabaseMenuItem.Image = CType(resources.GetObject("mnuFileOpen.Image"), System.Drawing.Image)
+        Me.OpenDatabaseMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.OpenDatabaseMenuItem.Name = "mnuFileOpen"
+        Me.OpenDatabaseMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.OpenDatabaseMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.OpenDatabaseMenuItem.Text = "&Open"
         '
-        'HelpMenuSeparator
+        'SandMarkingSeparator
         '
-        Me.HelpMenuSeparator.Name = "tssdspSandMarking"
-        Me.HelpMenuSeparator.Size = New System.Drawing.Size(151, 6)
+        Me.SandMarkingSeparator.Name = "tssdspSandMarking"
+        Me.SandMarkingSeparator.Size = New System.Drawing.Size(151, 6)
         '
-        'TwentySixthMenuItem
+        'SandMarkingMenuItem
         '
-        Me.TwentySixthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TwentySeventhMenuItem, Me.TwentyEighthMenuItem, Me.FourthSeparator, Me.TwentyNinthMenuItem, Me.ThirtiethMenuItem})
-        Me.TwentySixthMenuItem.Name = "mnuSandDesizing"
-        Me.TwentySixthMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.TwentySixthMenuItem.Text = "Sand Marking"
+        Me.SandMarkingMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CostingMenuItem, Me.DesizingMenuItem, Me.ReceiveSeparator, Me.ReceiveMenuItem, Me.ProductionMenuItem})
+        Me.SandMarkingMenuItem.Name = "mnuSandDesizing"
+        Me.SandMarkingMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.SandMarkingMenuItem.Text = "Sand Marking"
         '
-        'TwentySeventhMenuItem
+        'CostingMenuItem
         '
-        Me.TwentySeventhMenuItem.Name = "mnuSandDesizing_Bottom"
-        Me.TwentySeventhMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.CostingMenuItem.Name = "mnuSandDesizing_Bottom"
+        Me.CostingMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.TwentySeventhMenuItem.Size = New System.Drawing.Size(225, 22)
-        Me.TwentySeventhMenuItem.Text = "Costing"
+        Me.CostingMenuItem.Size = New System.Drawing.Size(225, 22)
+        Me.CostingMenuItem.Text = "Costing"
         '
-        'TwentyEighthMenuItem
+        'DesizingMenuItem
         '
-        Me.TwentyEighthMenuItem.Name = "mnuSandDesizing_Mound"
-        Me.TwentyEighthMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.DesizingMenuItem.Name = "mnuSandDesizing_Mound"
+        Me.DesizingMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
-        Me.TwentyEighthMenuItem.Size = New System.Drawing.Size(225, 22)
-        Me.TwentyEighthMenuItem.Text = "Desizing (Function) "
+        Me.DesizingMenuItem.Size = New System.Drawing.Size(225, 22)
+        Me.DesizingMenuItem.Text = "Desizing (Function) "
         '
-        'FourthSeparator
+        'ReceiveSeparator
         '
-        Me.FourthSeparator.Name = StringLookup.jo(707892821)
-        Me.FourthSeparator.Size = New System.Drawing.Size(222, 6)
+        Me.ReceiveSeparator.Name = StringLookup.jo(707892821)
+        Me.ReceiveSeparator.Size = New System.Drawing.Size(222, 6)
         '
-        'TwentyNinthMenuItem
+        'ReceiveMenuItem
         '
-        Me.TwentyNinthMenuItem.Name = "mnuSandPreparation_Receive"
-        Me.TwentyNinthMenuItem.Size = New System.Drawing.Size(225, 22)
-        Me.TwentyNinthMenuItem.Text = "Receive"
+        Me.ReceiveMenuItem.Name = "mnuSandPreparation_Receive"
+        Me.ReceiveMenuItem.Size = New System.Drawing.Size(225, 22)
+        Me.ReceiveMenuItem.Text = "Receive"
         '
-        'ThirtiethMenuItem
+        'ProductionMenuItem
         '
-        Me.ThirtiethMenuItem.Name = "mnuSandMarking_Production"
-        Me.ThirtiethMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.ProductionMenuItem.Name = "mnuSandMarking_Production"
+        Me.ProductionMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
-        Me.ThirtiethMenuItem.Size = New System.Drawing.Size(225, 22)
-        Me.ThirtiethMenuItem.Text = "Production"
+        Me.ProductionMenuItem.Size = New System.Drawing.Size(225, 22)
+        Me.ProductionMenuItem.Text = "Production"
         '
-        'SixthMenuItem
+        'BackupDatabaseMenuItem
         '
-        Me.SixthMenuItem.Name = "mnuSandMarking_Sampling"
-        Me.SixthMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
-        Me.SixthMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.SixthMenuItem.Text = "Sampling"
+        Me.BackupDatabaseMenuItem.Name = "mnuSandMarking_Sampling"
+        Me.BackupDatabaseMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
+        Me.BackupDatabaseMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.BackupDatabaseMenuItem.Text = "Sampling"
         '
-        'SeventhMenuItem
+        'RestoreDatabaseMenuItem
         '
-        Me.SeventhMenuItem.Name = "mnuSandMarking_Issue"
-        Me.SeventhMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.R), System.Windows.Forms.Keys)
-        Me.SeventhMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.SeventhMenuItem.Text = "Issue"
+        Me.RestoreDatabaseMenuItem.Name = "mnuSandMarking_Issue"
+        Me.RestoreDatabaseMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.R), System.Windows.Forms.Keys)
+        Me.RestoreDatabaseMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.RestoreDatabaseMenuItem.Text = "Issue"
         '
-        'FirstSeparator
+        'PrintSeparator
         '
-        Me.FirstSeparator.Name = "mnuFileSeparator1"
-        Me.FirstSeparator.Size = New System.Drawing.Size(151, 6)
+        Me.PrintSeparator.Name = "mnuFileSeparator1"
+        Me.PrintSeparator.Size = New System.Drawing.Size(151, 6)
         '
-        'ViewMenuItem
+        'PrintMenuItem
         '
-        Me.ViewMenuItem.Enabled = False
-        Me.ViewMenuItem.Image = CType(resources.GetObject("tssHydrolicTensile.Image"), System.Drawing.Image)
-        Me.ViewMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.ViewMenuItem.Name = "tssHydrolicTensile"
-        Me.ViewMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.ViewMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.ViewMenuItem.Text = "Print"
+        Me.PrintMenuItem.Enabled = False
+        Me.PrintMenuItem.Image = CType(resources.GetObject("tssHydrolicTensile.Image"), System.Drawing.Image)
+        Me.PrintMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.PrintMenuItem.Name = "tssHydrolicTensile"
+        Me.PrintMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.PrintMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.PrintMenuItem.Text = "Print"
         '
-        'ToolsSeparator
+        'SaveSeparator
         '
-        Me.ToolsSeparator.Name = "mnuFileSeparator2"
-        Me.ToolsSeparator.Size = New System.Drawing.Size(151, 6)
+        Me.SaveSeparator.Name = "mnuFileSeparator2"
+        Me.SaveSeparator.Size = New System.Drawing.Size(151, 6)
         '
-        'ThirtyFourthMenuItem
+        'SaveMenuItem
         '
-        Me.ThirtyFourthMenuItem.Name = "mnuFileSave"
-        Me.ThirtyFourthMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.ThirtyFourthMenuItem.Text = "Save"
+        Me.SaveMenuItem.Name = "mnuFileSave"
+        Me.SaveMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.SaveMenuItem.Text = "Save"
         '
-        'ToolsMenuItem
+        'SendToBackgroundMenuItem
         '
-        Me.ToolsMenuItem.Name = "mnuFileSendToBackGround"
-        Me.ToolsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
-        Me.ToolsMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.ToolsMenuItem.Text = "Send to BackGround"
+        Me.SendToBackgroundMenuItem.Name = "mnuFileSendToBackGround"
+        Me.SendToBackgroundMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
+        Me.SendToBackgroundMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.SendToBackgroundMenuItem.Text = "Send to BackGround"
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoMenuItem, Me.ImportMenuItem, Me.ExportSeparator, Me.CutMenuItem, Me.PageSetupMenuItem, Me.RecentMenuItem, Me.RecentSeparator, Me.MakeInactiveMenuItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoMenuItem, Me.ImportMenuItem, Me.CutSeparator, Me.CutMenuItem, Me.CopyMenuItem, Me.PasteMenuItem, Me.MakeInactiveSeparator, Me.MakeInactiveMenuItem})
         Me.FileMenuItem.Name = StringLookup.jo(707892232)
         Me.FileMenuItem.Size = New System.Drawing.Size(39, 20)
         Me.FileMenuItem.Text = StringLookup.jo(707900154)
@@ -286,10 +286,10 @@ Partial Class Main
         Me.ImportMenuItem.Size = New System.Drawing.Size(184, 22)
         Me.ImportMenuItem.Text = StringLookup.jo(707892113)
         '
-        'ExportSeparator
+        'CutSeparator
         '
-        Me.ExportSeparator.Name = StringLookup.jo(707892141)
-        Me.ExportSeparator.Size = New System.Drawing.Size(181, 6)
+        Me.CutSeparator.Name = StringLookup.jo(707892141)
+        Me.CutSeparator.Size = New System.Drawing.Size(181, 6)
         '
         'CutMenuItem
         '
@@ -300,29 +300,29 @@ Partial Class Main
         Me.CutMenuItem.Size = New System.Drawing.Size(184, 22)
         Me.CutMenuItem.Text = StringLookup.jo(707892211)
         '
-        'PageSetupMenuItem
+        'CopyMenuItem
         '
-        Me.PageSetupMenuItem.Image = CType(resources.GetObject(StringLookup.jo(707891980)), System.Drawing.Image)
-        Me.PageSetupMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PageSetupMenuItem.Name = StringLookup.jo(707892014)
-        Me.PageSetupMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.PageSetupMenuItem.Size = New System.Drawing.Size(184, 22)
-        Me.PageSetupMenuItem.Text = StringLookup.jo(707892042)
+        Me.CopyMenuItem.Image = CType(resources.GetObject(StringLookup.jo(707891980)), System.Drawing.Image)
+        Me.CopyMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.CopyMenuItem.Name = StringLookup.jo(707892014)
+        Me.CopyMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.CopyMenuItem.Size = New System.Drawing.Size(184, 22)
+        Me.CopyMenuItem.Text = StringLookup.jo(707892042)
         '
-        'RecentMenuItem
+        'PasteMenuItem
         '
-        Me.RecentMenuItem.Enabled = False
-        Me.RecentMenuItem.Image = CType(resources.GetObject(StringLookup.jo(707892038)), System.Drawing.Image)
-        Me.RecentMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.RecentMenuItem.Name = StringLookup.jo(707892091)
-        Me.RecentMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.RecentMenuItem.Size = New System.Drawing.Size(184, 22)
-        Me.RecentMenuItem.Text = StringLookup.jo(707891846)
+        Me.PasteMenuItem.Enabled = False
+        Me.PasteMenuItem.Image = CType(resources.GetObject(StringLookup.jo(707892038)), System.Drawing.Image)
+        Me.PasteMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.PasteMenuItem.Name = StringLookup.jo(707892091)
+        Me.PasteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.PasteMenuItem.Size = New System.Drawing.Size(184, 22)
+        Me.PasteMenuItem.Text = StringLookup.jo(707891846)
         '
-        'RecentSeparator
+        'MakeInactiveSeparator
         '
-        Me.RecentSeparator.Name = StringLookup.jo(707891861)
-        Me.RecentSeparator.Size = New System.Drawing.Size(181, 6)
+        Me.MakeInactiveSeparator.Name = StringLookup.jo(707891861)
+        Me.MakeInactiveSeparator.Size = New System.Drawing.Size(181, 6)
         '
         'MakeInactiveMenuItem
         '
@@ -332,76 +332,76 @@ Partial Class Main
         Me.MakeInactiveMenuItem.Size = New System.Drawing.Size(184, 22)
         Me.MakeInactiveMenuItem.Text = "&Preview"
         '
-        'PasteMenuItem
+        'EditMenuItem
         '
-        Me.PasteMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EighthMenuItem, Me.FirstMenuItem, Me.OptionsMenuItem2, Me.HelpTopicMenuItem, Me.WindowMenuItem, Me.NinthMenuItem, Me.EleventhMenuItem, Me.SecondMenuItem, Me.ThirdMenuItem, Me.FifthMenuItem, Me.TenthMenuItem})
-        Me.PasteMenuItem.Name = "mnuEdit"
-        Me.PasteMenuItem.Size = New System.Drawing.Size(65, 20)
-        Me.PasteMenuItem.Text = "&Edit"
+        Me.EditMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditUndoMenuItem, Me.EditRedoMenuItem, Me.EditSaveAllMenuItem, Me.EditCutMenuItem, Me.EditCopyMenuItem, Me.EditPasteMenuItem, Me.EditDeleteMenuItem, Me.EditTextInsertMenuItem, Me.ThirdMenuItem, Me.FifthMenuItem, Me.TenthMenuItem})
+        Me.EditMenuItem.Name = "mnuEdit"
+        Me.EditMenuItem.Size = New System.Drawing.Size(65, 20)
+        Me.EditMenuItem.Text = "&Edit"
         '
-        'EighthMenuItem
+        'EditUndoMenuItem
         '
-        Me.EighthMenuItem.Name = "mnuEditUndo"
-        Me.EighthMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditUndoMenuItem.Name = "mnuEditUndo"
+        Me.EditUndoMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.M), System.Windows.Forms.Keys)
-        Me.EighthMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.EighthMenuItem.Text = "&Undo"
+        Me.EditUndoMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditUndoMenuItem.Text = "&Undo"
         '
-        'FirstMenuItem
+        'EditRedoMenuItem
         '
-        Me.FirstMenuItem.Name = "mnuEditRedo"
-        Me.FirstMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditRedoMenuItem.Name = "mnuEditRedo"
+        Me.EditRedoMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
-        Me.FirstMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.FirstMenuItem.Text = "&Redo"
+        Me.EditRedoMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditRedoMenuItem.Text = "&Redo"
         '
-        'OptionsMenuItem2
+        'EditSaveAllMenuItem
         '
-        Me.OptionsMenuItem2.Name = "mnuEditSeparator1"
-        Me.OptionsMenuItem2.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditSaveAllMenuItem.Name = "mnuEditSeparator1"
+        Me.EditSaveAllMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.OptionsMenuItem2.Size = New System.Drawing.Size(257, 22)
-        Me.OptionsMenuItem2.Text = "Save All"
+        Me.EditSaveAllMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditSaveAllMenuItem.Text = "Save All"
         '
-        'HelpTopicMenuItem
+        'EditCutMenuItem
         '
-        Me.HelpTopicMenuItem.Name = "mnuEditCut"
-        Me.HelpTopicMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditCutMenuItem.Name = "mnuEditCut"
+        Me.EditCutMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.U), System.Windows.Forms.Keys)
-        Me.HelpTopicMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.HelpTopicMenuItem.Text = "C&ut"
+        Me.EditCutMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditCutMenuItem.Text = "C&ut"
         '
-        'WindowMenuItem
+        'EditCopyMenuItem
         '
-        Me.WindowMenuItem.Name = "mnuEditCopy"
-        Me.WindowMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditCopyMenuItem.Name = "mnuEditCopy"
+        Me.EditCopyMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
-        Me.WindowMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.WindowMenuItem.Text = "C&opy"
+        Me.EditCopyMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditCopyMenuItem.Text = "C&opy"
         '
-        'NinthMenuItem
+        'EditPasteMenuItem
         '
-        Me.NinthMenuItem.Name = "mnuEditPaste"
-        Me.NinthMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditPasteMenuItem.Name = "mnuEditPaste"
+        Me.EditPasteMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.NinthMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.NinthMenuItem.Text = "&Paste"
+        Me.EditPasteMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditPasteMenuItem.Text = "&Paste"
         '
-        'EleventhMenuItem
+        'EditDeleteMenuItem
         '
-        Me.EleventhMenuItem.Name = "mnuEditDelete"
-        Me.EleventhMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditDeleteMenuItem.Name = "mnuEditDelete"
+        Me.EditDeleteMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
-        Me.EleventhMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.EleventhMenuItem.Text = "&Delete"
+        Me.EditDeleteMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditDeleteMenuItem.Text = "&Delete"
         '
-        'SecondMenuItem
+        'EditTextInsertMenuItem
         '
-        Me.SecondMenuItem.Name = "Text_insert"
-        Me.SecondMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+        Me.EditTextInsertMenuItem.Name = "Text_insert"
+        Me.EditTextInsertMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
                     Or System.Windows.Forms.Keys.L), System.Windows.Forms.Keys)
-        Me.SecondMenuItem.Size = New System.Drawing.Size(257, 22)
-        Me.SecondMenuItem.Text = "Text Insert"
+        Me.EditTextInsertMenuItem.Size = New System.Drawing.Size(257, 22)
+        Me.EditTextInsertMenuItem.Text = "Text Insert"
         '
         'ThirdMenuItem
         '
@@ -427,31 +427,31 @@ Partial Class Main
         Me.TenthMenuItem.Size = New System.Drawing.Size(257, 22)
         Me.TenthMenuItem.Text = StringLookup.jo(707915658)
         '
-        'FourthMenuItem
+        'ViewMenuItem
         '
-        Me.FourthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NineteenthMenuItem, Me.TwentiethMenuItem, Me.TwentyFirstMenuItem, Me.TwentyThirdMenuItem, Me.TwentySecondMenuItem})
-        Me.FourthMenuItem.Name = "mnuView"
-        Me.FourthMenuItem.Size = New System.Drawing.Size(59, 20)
-        Me.FourthMenuItem.Text = "&View"
+        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CascadeMenuItem, Me.TileHorizontalMenuItem, Me.TileVerticalMenuItem, Me.ArrangeIconsMenuItem, Me.CloseAllMenuItem})
+        Me.ViewMenuItem.Name = "mnuView"
+        Me.ViewMenuItem.Size = New System.Drawing.Size(59, 20)
+        Me.ViewMenuItem.Text = "&View"
         '
-        'NineteenthMenuItem
+        'CascadeMenuItem
         '
-        Me.NineteenthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TwentyFifthMenuItem, Me.TwentyFourthMenuItem, Me.ThirtySecondMenuItem})
-        Me.NineteenthMenuItem.Name = "mnuWindowsCascade"
-        Me.NineteenthMenuItem.Size = New System.Drawing.Size(214, 22)
-        Me.NineteenthMenuItem.Text = "&Cascade"
+        Me.CascadeMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArrangeAllMenuItem, Me.MinimizeAllMenuItem, Me.ThirtySecondMenuItem})
+        Me.CascadeMenuItem.Name = "mnuWindowsCascade"
+        Me.CascadeMenuItem.Size = New System.Drawing.Size(214, 22)
+        Me.CascadeMenuItem.Text = "&Cascade"
         '
-        'TwentyFifthMenuItem
+        'ArrangeAllMenuItem
         '
-        Me.TwentyFifthMenuItem.Name = "mnuWindowsArrangeAll"
-        Me.TwentyFifthMenuItem.Size = New System.Drawing.Size(126, 22)
-        Me.TwentyFifthMenuItem.Text = "Arrange All"
+        Me.ArrangeAllMenuItem.Name = "mnuWindowsArrangeAll"
+        Me.ArrangeAllMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.ArrangeAllMenuItem.Text = "Arrange All"
         '
-        'TwentyFourthMenuItem
+        'MinimizeAllMenuItem
         '
-        Me.TwentyFourthMenuItem.Name = "mnuWindowsMinimizeALL"
-        Me.TwentyFourthMenuItem.Size = New System.Drawing.Size(126, 22)
-        Me.TwentyFourthMenuItem.Text = "Minimize All"
+        Me.MinimizeAllMenuItem.Name = "mnuWindowsMinimizeALL"
+        Me.MinimizeAllMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.MinimizeAllMenuItem.Text = "Minimize All"
         '
         'ThirtySecondMenuItem
         '
@@ -459,106 +459,106 @@ Partial Class Main
         Me.ThirtySecondMenuItem.Size = New System.Drawing.Size(126, 22)
         Me.ThirtySecondMenuItem.Text = "/"
         '
-        'TwentiethMenuItem
+        'TileHorizontalMenuItem
         '
-        Me.TwentiethMenuItem.Name = "mnuWindowsTileHorizontal"
-        Me.TwentiethMenuItem.Size = New System.Drawing.Size(214, 22)
-        Me.TwentiethMenuItem.Text = "Tile &Horizontal"
+        Me.TileHorizontalMenuItem.Name = "mnuWindowsTileHorizontal"
+        Me.TileHorizontalMenuItem.Size = New System.Drawing.Size(214, 22)
+        Me.TileHorizontalMenuItem.Text = "Tile &Horizontal"
         '
-        'TwentyFirstMenuItem
+        'TileVerticalMenuItem
         '
-        Me.TwentyFirstMenuItem.Name = "mnuWindowsTileVertical"
-        Me.TwentyFirstMenuItem.Size = New System.Drawing.Size(214, 22)
-        Me.TwentyFirstMenuItem.Text = "Tile &Vertical"
+        Me.TileVerticalMenuItem.Name = "mnuWindowsTileVertical"
+        Me.TileVerticalMenuItem.Size = New System.Drawing.Size(214, 22)
+        Me.TileVerticalMenuItem.Text = "Tile &Vertical"
         '
-        'TwentyThirdMenuItem
+        'ArrangeIconsMenuItem
         '
-        Me.TwentyThirdMenuItem.Name = "mnuWindowsArrangeIcons"
-        Me.TwentyThirdMenuItem.Size = New System.Drawing.Size(214, 22)
-        Me.TwentyThirdMenuItem.Text = "&Arrange Icons"
+        Me.ArrangeIconsMenuItem.Name = "mnuWindowsArrangeIcons"
+        Me.ArrangeIconsMenuItem.Size = New System.Drawing.Size(214, 22)
+        Me.ArrangeIconsMenuItem.Text = "&Arrange Icons"
         '
-        'TwentySecondMenuItem
+        'CloseAllMenuItem
         '
-        Me.TwentySecondMenuItem.Name = "mnuWindowsCloseAll"
-        Me.TwentySecondMenuItem.Size = New System.Drawing.Size(214, 22)
-        Me.TwentySecondMenuItem.Text = "Close All"
+        Me.CloseAllMenuItem.Name = "mnuWindowsCloseAll"
+        Me.CloseAllMenuItem.Size = New System.Drawing.Size(214, 22)
+        Me.CloseAllMenuItem.Text = "Close All"
         '
-        'CloseMenuItem
+        'StyleMenuItem
         '
-        Me.CloseMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToggleMenuItem, Me.RedoMenuItem})
-        Me.CloseMenuItem.Name = "mnuStyle"
-        Me.CloseMenuItem.Size = New System.Drawing.Size(44, 20)
-        Me.CloseMenuItem.Text = "Style"
+        Me.StyleMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToggleToolbarMenuItem, Me.ToggleStatusBarMenuItem})
+        Me.StyleMenuItem.Name = "mnuStyle"
+        Me.StyleMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.StyleMenuItem.Text = "Style"
         '
-        'ToggleMenuItem
+        'ToggleToolbarMenuItem
         '
-        Me.ToggleMenuItem.Checked = True
-        Me.ToggleMenuItem.CheckOnClick = True
-        Me.ToggleMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToggleMenuItem.Name = "mnuStyleVS2005"
-        Me.ToggleMenuItem.Size = New System.Drawing.Size(126, 22)
-        Me.ToggleMenuItem.Text = "VS 2005"
+        Me.ToggleToolbarMenuItem.Checked = True
+        Me.ToggleToolbarMenuItem.CheckOnClick = True
+        Me.ToggleToolbarMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.ToggleToolbarMenuItem.Name = "mnuStyleVS2005"
+        Me.ToggleToolbarMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.ToggleToolbarMenuItem.Text = "VS 2005"
         '
-        'RedoMenuItem
+        'ToggleStatusBarMenuItem
         '
-        Me.RedoMenuItem.Checked = True
-        Me.RedoMenuItem.CheckOnClick = True
-        Me.RedoMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.RedoMenuItem.Name = "mnuStyleOffice2003"
-        Me.RedoMenuItem.Size = New System.Drawing.Size(126, 22)
-        Me.RedoMenuItem.Text = "Office 2003"
+        Me.ToggleStatusBarMenuItem.Checked = True
+        Me.ToggleStatusBarMenuItem.CheckOnClick = True
+        Me.ToggleStatusBarMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.ToggleStatusBarMenuItem.Name = "mnuStyleOffice2003"
+        Me.ToggleStatusBarMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.ToggleStatusBarMenuItem.Text = "Office 2003"
         '
         'HelpTopMenuItem
         '
-        Me.HelpTopMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.SixteenthMenuItem, Me.TwelfthMenuItem, Me.SecondSeparator, Me.HelpExtraMenuItem, Me.AboutMenuItem})
+        Me.HelpTopMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpContentsMenuItem, Me.SixteenthMenuItem, Me.TwelfthMenuItem, Me.HelpExtraSeparator, Me.HelpExtraMenuItem, Me.AboutMenuItem})
         Me.HelpTopMenuItem.Name = "mnuHelp"
         Me.HelpTopMenuItem.Size = New System.Drawing.Size(48, 20)
         Me.HelpTopMenuItem.Text = "&Help"
         '
-        'OpenMenuItem
+        'HelpContentsMenuItem
         '
-        Me.OpenMenuItem.Name = "mnuHelpContents"
-        Me.OpenMenuItem.Size = New System.Drawing.Size(176, 22)
-        Me.OpenMenuItem.Text = "&Contents"
+        Me.HelpContentsMenuItem.Name = "mnuHelpContents"
+        Me.HelpContentsMenuItem.Size = New System.Drawing.Size(176, 22)
+        Me.HelpContentsMenuItem.Text = "&Contents"
         '
         'SixteenthMenuItem
         '
-        Me.SixteenthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SeventeenthMenuItem, Me.EighteenthMenuItem})
+        Me.SixteenthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewLogMenuItem, Me.OpenLogFileMenuItem})
         Me.SixteenthMenuItem.Name = StringLookup.jo(707915064)
         Me.SixteenthMenuItem.Size = New System.Drawing.Size(176, 22)
         Me.SixteenthMenuItem.Text = StringLookup.jo(707915098)
         '
-        'SeventeenthMenuItem
+        'ViewLogMenuItem
         '
-        Me.SeventeenthMenuItem.Name = StringLookup.jo(707915119)
-        Me.SeventeenthMenuItem.Size = New System.Drawing.Size(172, 22)
-        Me.SeventeenthMenuItem.Text = StringLookup.jo(707914884)
+        Me.ViewLogMenuItem.Name = StringLookup.jo(707915119)
+        Me.ViewLogMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.ViewLogMenuItem.Text = StringLookup.jo(707914884)
         '
-        'EighteenthMenuItem
+        'OpenLogFileMenuItem
         '
-        Me.EighteenthMenuItem.Name = StringLookup.jo(707914927)
-        Me.EighteenthMenuItem.Size = New System.Drawing.Size(172, 22)
-        Me.EighteenthMenuItem.Text = StringLookup.jo(707914956)
+        Me.OpenLogFileMenuItem.Name = StringLookup.jo(707914927)
+        Me.OpenLogFileMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.OpenLogFileMenuItem.Text = StringLookup.jo(707914956)
         '
         'TwelfthMenuItem
         '
-        Me.TwelfthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ThirteenthMenuItem, Me.FourteenthMenuItem, Me.ThirdSeparator, Me.FifteenthMenuItem, Me.ThirtyThirdMenuItem})
+        Me.TwelfthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SynchronizeRecordNumbersMenuItem, Me.CloseAndEndSessionMenuItem, Me.ThirdSeparator, Me.FifteenthMenuItem, Me.ThirtyThirdMenuItem})
         Me.TwelfthMenuItem.Name = StringLookup.jo(707914965)
         Me.TwelfthMenuItem.Size = New System.Drawing.Size(176, 22)
         Me.TwelfthMenuItem.Text = StringLookup.jo(707914763)
         '
-        'ThirteenthMenuItem
+        'SynchronizeRecordNumbersMenuItem
         '
-        Me.ThirteenthMenuItem.Name = StringLookup.jo(707914768)
-        Me.ThirteenthMenuItem.Size = New System.Drawing.Size(176, 22)
-        Me.ThirteenthMenuItem.Text = StringLookup.jo(707914801)
+        Me.SynchronizeRecordNumbersMenuItem.Name = StringLookup.jo(707914768)
+        Me.SynchronizeRecordNumbersMenuItem.Size = New System.Drawing.Size(176, 22)
+        Me.SynchronizeRecordNumbersMenuItem.Text = StringLookup.jo(707914801)
         '
-        'FourteenthMenuItem
+        'CloseAndEndSessionMenuItem
         '
-        Me.FourteenthMenuItem.Enabled = False
-        Me.FourteenthMenuItem.Name = StringLookup.jo(707914817)
-        Me.FourteenthMenuItem.Size = New System.Drawing.Size(176, 22)
-        Me.FourteenthMenuItem.Text = StringLookup.jo(707914851)
+        Me.CloseAndEndSessionMenuItem.Enabled = False
+        Me.CloseAndEndSessionMenuItem.Name = StringLookup.jo(707914817)
+        Me.CloseAndEndSessionMenuItem.Size = New System.Drawing.Size(176, 22)
+        Me.CloseAndEndSessionMenuItem.Text = StringLookup.jo(707914851)
         '
         'ThirdSeparator
         '
@@ -577,10 +577,10 @@ Partial Class Main
         Me.ThirtyThirdMenuItem.Size = New System.Drawing.Size(176, 22)
         Me.ThirtyThirdMenuItem.Text = StringLookup.jo(707914742)
         '
-        'SecondSeparator
+        'HelpExtraSeparator
         '
-        Me.SecondSeparator.Name = "ToolStripSeparator4"
-        Me.SecondSeparator.Size = New System.Drawing.Size(173, 6)
+        Me.HelpExtraSeparator.Name = "ToolStripSeparator4"
+        Me.HelpExtraSeparator.Size = New System.Drawing.Size(173, 6)
         '
         'HelpExtraMenuItem
         '
@@ -594,30 +594,30 @@ Partial Class Main
         Me.AboutMenuItem.Size = New System.Drawing.Size(176, 22)
         Me.AboutMenuItem.Text = "&About..."
         '
-        'ExitMenuItem
+        'InsertMenuItem
         '
-        Me.ExitMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ReportMenuItem, Me.PrintMenuItem, Me.SaveMenuItem, Me.QuaternaryMenuItem, Me.TertiaryMenuItem})
-        Me.ExitMenuItem.Name = "mnuInsert"
-        Me.ExitMenuItem.Size = New System.Drawing.Size(68, 20)
-        Me.ExitMenuItem.Text = "&Insert"
+        Me.InsertMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InsertDateAndTimeMenuItem, Me.InsertLineBreakMenuItem, Me.InsertSignatureMenuItem, Me.QuaternaryMenuItem, Me.TertiaryMenuItem})
+        Me.InsertMenuItem.Name = "mnuInsert"
+        Me.InsertMenuItem.Size = New System.Drawing.Size(68, 20)
+        Me.InsertMenuItem.Text = "&Insert"
         '
-        'ReportMenuItem
+        'InsertDateAndTimeMenuItem
         '
-        Me.ReportMenuItem.Name = "miInsertDate"
-        Me.ReportMenuItem.Size = New System.Drawing.Size(151, 22)
-        Me.ReportMenuItem.Text = "Date and Time"
+        Me.InsertDateAndTimeMenuItem.Name = "miInsertDate"
+        Me.InsertDateAndTimeMenuItem.Size = New System.Drawing.Size(151, 22)
+        Me.InsertDateAndTimeMenuItem.Text = "Date and Time"
         '
-        'PrintMenuItem
+        'InsertLineBreakMenuItem
         '
-        Me.PrintMenuItem.Name = "miInsertTime"
-        Me.PrintMenuItem.Size = New System.Drawing.Size(151, 22)
-        Me.PrintMenuItem.Text = "Line Break"
+        Me.InsertLineBreakMenuItem.Name = "miInsertTime"
+        Me.InsertLineBreakMenuItem.Size = New System.Drawing.Size(151, 22)
+        Me.InsertLineBreakMenuItem.Text = "Line Break"
         '
-        'SaveMenuItem
+        'InsertSignatureMenuItem
         '
-        Me.SaveMenuItem.Name = "InsertSignature"
-        Me.SaveMenuItem.Size = New System.Drawing.Size(151, 22)
-        Me.SaveMenuItem.Text = "Signature"
+        Me.InsertSignatureMenuItem.Name = "InsertSignature"
+        Me.InsertSignatureMenuItem.Size = New System.Drawing.Size(151, 22)
+        Me.InsertSignatureMenuItem.Text = "Signature"
         '
         'QuaternaryMenuItem
         '
@@ -633,17 +633,17 @@ Partial Class Main
         '
         'ProgramMenuItem
         '
-        Me.ProgramMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrimaryMenuItem, Me.ThirtyFifthMenuItem, Me.ProgramSeparator, Me.SecondaryMenuItem, Me.LicenseMenuItem, Me.ThirtyFirstMenuItem})
+        Me.ProgramMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenHelpFileMenuItem, Me.ThirtyFifthMenuItem, Me.ProgramSeparator, Me.SecondaryMenuItem, Me.LicenseMenuItem, Me.RegistrationMenuItem})
         Me.ProgramMenuItem.Name = StringLookup.jo(707914177)
         Me.ProgramMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.ProgramMenuItem.Text = StringLookup.jo(707914206)
         '
-        'PrimaryMenuItem
+        'OpenHelpFileMenuItem
         '
-        Me.PrimaryMenuItem.Name = StringLookup.jo(707914218)
-        Me.PrimaryMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F1), System.Windows.Forms.Keys)
-        Me.PrimaryMenuItem.Size = New System.Drawing.Size(168, 22)
-        Me.PrimaryMenuItem.Text = StringLookup.jo(707913994)
+        Me.OpenHelpFileMenuItem.Name = StringLookup.jo(707914218)
+        Me.OpenHelpFileMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F1), System.Windows.Forms.Keys)
+        Me.OpenHelpFileMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.OpenHelpFileMenuItem.Text = StringLookup.jo(707913994)
         '
         'ThirtyFifthMenuItem
         '
@@ -830,67 +830,67 @@ Partial Class Main
         Me.SecondaryMenuItem.Size = New System.Drawing.Size(168, 22)
         Me.SecondaryMenuItem.Text = StringLookup.jo(707912464)
         '
-        'ThirtyFirstMenuItem
+        'RegistrationMenuItem
         '
-        Me.ThirtyFirstMenuItem.Name = StringLookup.jo(707912483)
-        Me.ThirtyFirstMenuItem.Size = New System.Drawing.Size(168, 22)
-        Me.ThirtyFirstMenuItem.Text = StringLookup.jo(707912500)
+        Me.RegistrationMenuItem.Name = StringLookup.jo(707912483)
+        Me.RegistrationMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.RegistrationMenuItem.Text = StringLookup.jo(707912500)
         '
         'MainToolStrip
         '
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrintButton, Me.HelpButton, Me.HelpSeparator, Me.EditButton, Me.ToolbarSeparator, Me.NewButton})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateDatabaseButton, Me.OpenDatabaseButton, Me.HelpSeparator, Me.OpenHelpFileButton, Me.ToolbarSeparator, Me.ExitProgramButton})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 24)
         Me.MainToolStrip.Name = "ToolStrip1"
         Me.MainToolStrip.Size = New System.Drawing.Size(632, 25)
         Me.MainToolStrip.TabIndex = 6
         Me.MainToolStrip.Text = "ToolStrip1"
         '
-        'PrintButton
+        'CreateDatabaseButton
         '
-        Me.PrintButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PrintButton.Image = CType(resources.GetObject("tsbNew.Image"), System.Drawing.Image)
-        Me.PrintButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PrintButton.Name = "tsbNew"
-        Me.PrintButton.Size = New System.Drawing.Size(23, 22)
-        Me.PrintButton.Text = "&New"
+        Me.CreateDatabaseButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.CreateDatabaseButton.Image = CType(resources.GetObject("tsbNew.Image"), System.Drawing.Image)
+        Me.CreateDatabaseButton.ImageTransparentColor = System.Drawing.Color.Black
+        Me.CreateDatabaseButton.Name = "tsbNew"
+        Me.CreateDatabaseButton.Size = New System.Drawing.Size(23, 22)
+        Me.CreateDatabaseButton.Text = "&New"
         '
-        'HelpButton
+        'OpenDatabaseButton
         '
-        Me.HelpButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.HelpButton.Image = CType(resources.GetObject("tsbOpen.Image"), System.Drawing.Image)
-        Me.HelpButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.HelpButton.Name = "tsbOpen"
-        Me.HelpButton.Size = New System.Drawing.Size(23, 22)
-        Me.HelpButton.Text = "&Open"
+        Me.OpenDatabaseButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.OpenDatabaseButton.Image = CType(resources.GetObject("tsbOpen.Image"), System.Drawing.Image)
+        Me.OpenDatabaseButton.ImageTransparentColor = System.Drawing.Color.Black
+        Me.OpenDatabaseButton.Name = "tsbOpen"
+        Me.OpenDatabaseButton.Size = New System.Drawing.Size(23, 22)
+        Me.OpenDatabaseButton.Text = "&Open"
         '
         'HelpSeparator
         '
         Me.HelpSeparator.Name = "ToolStripSeparator3"
         Me.HelpSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'EditButton
+        'OpenHelpFileButton
         '
-        Me.EditButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.EditButton.Enabled = False
-        Me.EditButton.Image = CType(resources.GetObject("tsbHelp.Image"), System.Drawing.Image)
-        Me.EditButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.EditButton.Name = "tsbHelp"
-        Me.EditButton.Size = New System.Drawing.Size(23, 22)
-        Me.EditButton.Text = "&Help"
+        Me.OpenHelpFileButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.OpenHelpFileButton.Enabled = False
+        Me.OpenHelpFileButton.Image = CType(resources.GetObject("tsbHelp.Image"), System.Drawing.Image)
+        Me.OpenHelpFileButton.ImageTransparentColor = System.Drawing.Color.Black
+        Me.OpenHelpFileButton.Name = "tsbHelp"
+        Me.OpenHelpFileButton.Size = New System.Drawing.Size(23, 22)
+        Me.OpenHelpFileButton.Text = "&Help"
         '
         'ToolbarSeparator
         '
         Me.ToolbarSeparator.Name = "ToolStripSeparator9"
         Me.ToolbarSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'NewButton
+        'ExitProgramButton
         '
-        Me.NewButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.NewButton.Image = CType(resources.GetObject("btnExit.Image"), System.Drawing.Image)
-        Me.NewButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.NewButton.Name = "btnExit"
-        Me.NewButton.Size = New System.Drawing.Size(23, 22)
-        Me.NewButton.Text = "E&xit"
+        Me.ExitProgramButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ExitProgramButton.Image = CType(resources.GetObject("btnExit.Image"), System.Drawing.Image)
+        Me.ExitProgramButton.ImageTransparentColor = System.Drawing.Color.Black
+        Me.ExitProgramButton.Name = "btnExit"
+        Me.ExitProgramButton.Size = New System.Drawing.Size(23, 22)
+        Me.ExitProgramButton.Text = "E&xit"
         '
         'StatusStrip
         '

@@ -149,12 +149,12 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub OpenRegistrationDialog(ByVal sender As Object, ByVal e As EventArgs) Handles LicenseMenuItem.Click, ThirtyFirstMenuItem.Click
+    Private Sub OpenRegistrationDialog(ByVal sender As Object, ByVal e As EventArgs) Handles LicenseMenuItem.Click, RegistrationMenuItem.Click
         Try
             Registration_Manager.ShowDialog()
             ' Register is read after the dialog closes. Success disables both menu items.
             If Register Then
-                ThirtyFirstMenuItem.Enabled = False
+                RegistrationMenuItem.Enabled = False
                 LicenseMenuItem.Enabled = False
             Else
                 AddLog("Registration Failed", 2)
@@ -246,7 +246,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub OpenHelpFile(ByVal sender As Object, ByVal e As EventArgs) Handles OpenMenuItem.Click, PrimaryMenuItem.Click, EditButton.Click
+    Private Sub OpenHelpFile(ByVal sender As Object, ByVal e As EventArgs) Handles HelpContentsMenuItem.Click, OpenHelpFileMenuItem.Click, OpenHelpFileButton.Click
         Try
             Process.Start(Application.StartupPath & "\Documentation\Index.html")
         Catch ex As Exception

@@ -18,7 +18,7 @@ Partial Public Class Main
 
     Private Sub OnCreateDatabase( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles SettingsMenuItem.Click, PrintButton.Click
+        ByVal e As EventArgs) Handles CreateDatabaseMenuItem.Click, CreateDatabaseButton.Click
 
         ' A True result from CheckState ends the command before anything is closed or changed.
         If CheckState() Then
@@ -284,7 +284,7 @@ Partial Public Class Main
 
     Private Sub OnOpenDatabase( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles HelpMenuItem.Click, HelpButton.Click
+        ByVal e As EventArgs) Handles OpenDatabaseMenuItem.Click, OpenDatabaseButton.Click
 
         If CheckState() Then
 
@@ -506,20 +506,20 @@ Partial Public Class Main
 
                         If (DataSetObject.Tables(StringTable.GetWord(707898510)).Rows(7).Item(StringTable.GetWord(707898527)) = DataSetObject.SearchTable(StringTable.GetWord(707895356), StringTable.GetWord(707895641), StringTable.GetWord(707889547), CStr(Counter)).Label) Then
 
-                            Me.FourteenthMenuItem.Enabled = True
-                            Me.ThirteenthMenuItem.Enabled = False
+                            Me.CloseAndEndSessionMenuItem.Enabled = True
+                            Me.SynchronizeRecordNumbersMenuItem.Enabled = False
 
                         Else
 
-                            Me.FourteenthMenuItem.Enabled = False
-                            Me.ThirteenthMenuItem.Enabled = True
+                            Me.CloseAndEndSessionMenuItem.Enabled = False
+                            Me.SynchronizeRecordNumbersMenuItem.Enabled = True
 
                         End If
 
                     Else
 
-                        Me.FourteenthMenuItem.Enabled = False
-                        Me.ThirteenthMenuItem.Enabled = False
+                        Me.CloseAndEndSessionMenuItem.Enabled = False
+                        Me.SynchronizeRecordNumbersMenuItem.Enabled = False
 
                     End If
 
@@ -563,7 +563,7 @@ Partial Public Class Main
 
     Private Sub OnExitClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles NewButton.Click
+        ByVal e As EventArgs) Handles ExitProgramButton.Click
 
         Me.Close()
 
@@ -571,7 +571,7 @@ Partial Public Class Main
 
     Private Sub OnCutClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles CutMenuItem.Click, HelpTopicMenuItem.Click
+        ByVal e As EventArgs) Handles CutMenuItem.Click, EditCutMenuItem.Click
 
         Try
             Dim MTxtBx As TextBox
@@ -618,11 +618,11 @@ Partial Public Class Main
         ' The Recent item is enabled only while the clipboard holds text.
         If My.Computer.Clipboard.GetText() <> String.Empty Then
 
-            Me.RecentMenuItem.Enabled = True
+            Me.PasteMenuItem.Enabled = True
 
         Else
 
-            Me.RecentMenuItem.Enabled = False
+            Me.PasteMenuItem.Enabled = False
 
         End If
 
@@ -630,7 +630,7 @@ Partial Public Class Main
 
     Private Sub OnCopyClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles PageSetupMenuItem.Click, WindowMenuItem.Click
+        ByVal e As EventArgs) Handles CopyMenuItem.Click, EditCopyMenuItem.Click
 
         Try
 
@@ -655,11 +655,11 @@ Partial Public Class Main
         If Not My.Computer.Clipboard.GetText() = _
             String.Empty Then
 
-            Me.RecentMenuItem.Enabled = True
+            Me.PasteMenuItem.Enabled = True
 
         Else
 
-            Me.RecentMenuItem.Enabled = False
+            Me.PasteMenuItem.Enabled = False
 
         End If
 
@@ -667,7 +667,7 @@ Partial Public Class Main
 
     Private Sub OnPasteClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles RecentMenuItem.Click, NinthMenuItem.Click
+        ByVal e As EventArgs) Handles PasteMenuItem.Click, EditPasteMenuItem.Click
 
         Try
 
@@ -717,26 +717,26 @@ Partial Public Class Main
 
     Private Sub OnToolbarToggled( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles ToggleMenuItem.Click
+        ByVal e As EventArgs) Handles ToggleToolbarMenuItem.Click
 
         ' The toolbar's visibility always follows the menu item's check mark.
-        Me.MainToolStrip.Visible = Me.ToggleMenuItem.Checked
+        Me.MainToolStrip.Visible = Me.ToggleToolbarMenuItem.Checked
 
     End Sub
 
     Private Sub OnStatusBarToggled( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles RedoMenuItem.Click
+        ByVal e As EventArgs) Handles ToggleStatusBarMenuItem.Click
 
-        ' The status strip's visibility follows RedoMenuItem's check mark.
+        ' The status strip's visibility follows ToggleStatusBarMenuItem's check mark.
         StatusStrip.Visible = _
-            Me.RedoMenuItem.Checked
+            Me.ToggleStatusBarMenuItem.Checked
 
     End Sub
 
     Private Sub OnCascadeClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles NineteenthMenuItem.Click
+        ByVal e As EventArgs) Handles CascadeMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.Cascade)
 
@@ -744,7 +744,7 @@ Partial Public Class Main
 
     Private Sub OnTileVerticalClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles TwentyFirstMenuItem.Click
+        ByVal e As EventArgs) Handles TileVerticalMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.TileVertical)
 
@@ -752,7 +752,7 @@ Partial Public Class Main
 
     Private Sub OnTileHorizontalClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles TwentiethMenuItem.Click
+        ByVal e As EventArgs) Handles TileHorizontalMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.TileHorizontal)
 
@@ -760,7 +760,7 @@ Partial Public Class Main
 
     Private Sub OnArrangeIconsClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles TwentyThirdMenuItem.Click
+        ByVal e As EventArgs) Handles ArrangeIconsMenuItem.Click
 
         Me.LayoutMdi(MdiLayout.ArrangeIcons)
 
@@ -768,7 +768,7 @@ Partial Public Class Main
 
     Private Sub OnCloseAllClick( _
         ByVal sender As Object, _
-        ByVal e As EventArgs) Handles TwentySecondMenuItem.Click
+        ByVal e As EventArgs) Handles CloseAllMenuItem.Click
 
         Dim frmActive As Form
 

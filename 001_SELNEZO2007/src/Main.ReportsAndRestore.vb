@@ -10,7 +10,7 @@ Partial Public Class Main
 #Region "Session Events"
 
 
-    Private Sub SynchronizeRecordNumbers(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles ThirteenthMenuItem.Click
+    Private Sub SynchronizeRecordNumbers(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles SynchronizeRecordNumbersMenuItem.Click
         If Me.CheckState Then Exit Sub
 
 
@@ -102,11 +102,11 @@ Partial Public Class Main
         Next
 
         If ds.Tables("ViableStep").Rows(7).Item("DEFTestID") = ds.CheckSchedule("Step", "StepID", "TestID", max).Label Then
-            Me.FourteenthMenuItem.Enabled = True
-            Me.ThirteenthMenuItem.Enabled = False
+            Me.CloseAndEndSessionMenuItem.Enabled = True
+            Me.SynchronizeRecordNumbersMenuItem.Enabled = False
         Else
-            Me.FourteenthMenuItem.Enabled = False
-            Me.ThirteenthMenuItem.Enabled = True
+            Me.CloseAndEndSessionMenuItem.Enabled = False
+            Me.SynchronizeRecordNumbersMenuItem.Enabled = True
         End If
         Dialogs.DisplayMessage("Ready", 3, 0, False, DialogResult.OK)
     End Sub
@@ -175,7 +175,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub PrintReport(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles ViewMenuItem.Click
+    Private Sub PrintReport(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles PrintMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim result As DialogResult

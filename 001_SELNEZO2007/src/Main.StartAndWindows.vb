@@ -66,8 +66,8 @@ Partial Public Class Main
         Catch
             ' No database open: no term is current.
         End Try
-        Me.FourteenthMenuItem.Enabled = Current <> String.Empty AndAlso Current = ds.CheckSchedule("Step", "StepID", "TestID", max).Label
-        Me.ThirteenthMenuItem.Enabled = Current <> String.Empty AndAlso Not Me.FourteenthMenuItem.Enabled
+        Me.CloseAndEndSessionMenuItem.Enabled = Current <> String.Empty AndAlso Current = ds.CheckSchedule("Step", "StepID", "TestID", max).Label
+        Me.SynchronizeRecordNumbersMenuItem.Enabled = Current <> String.Empty AndAlso Not Me.CloseAndEndSessionMenuItem.Enabled
     End Sub
 
     ''' <summary>
@@ -83,7 +83,7 @@ Partial Public Class Main
     Private Sub CheckRegistration()
         Dim Result As String = RegisterApp()
         If Result = My.Resources.Language.APPLICATION_REGISTERED Then
-            ThirtyFirstMenuItem.Enabled = False
+            RegistrationMenuItem.Enabled = False
             LicenseMenuItem.Enabled = False
         ElseIf Result <> My.Resources.Language.EVALUATION_COPY Then
             If Result <> My.Resources.Language.LICENSE_NOT_ACCEPTED Then MessageDialogs.DisplayError(Result, MessageDialogs.ErrorTypes.Stop)
@@ -233,7 +233,7 @@ Partial Public Class Main
             New ToolStripMenuItem("Start Dialog", Nothing, AddressOf HandleStartClick), _
             New ToolStripMenuItem("First View", Nothing, AddressOf HandleOpenFirstViewClick), _
             New ToolStripMenuItem("Second View", Nothing, AddressOf HandleOpenSecondViewClick)})
-        MainMenuStrip.Items.Insert(MainMenuStrip.Items.IndexOf(FourthMenuItem) + 1, ActionToolStripMenuItem)
+        MainMenuStrip.Items.Insert(MainMenuStrip.Items.IndexOf(ViewMenuItem) + 1, ActionToolStripMenuItem)
     End Sub
 
     ''' <summary>
@@ -287,9 +287,9 @@ Partial Public Class Main
     ''' <summary>
     ''' The log of this database, or (from the archived-log item) a log file the viewer asks for.
     ''' </summary>
-    Private Sub OpenLogViewer(ByVal sender As Object, ByVal e As EventArgs) Handles SeventeenthMenuItem.Click, EighteenthMenuItem.Click
+    Private Sub OpenLogViewer(ByVal sender As Object, ByVal e As EventArgs) Handles ViewLogMenuItem.Click, OpenLogFileMenuItem.Click
         If CheckState() Then Return
-        If sender Is EighteenthMenuItem Then My.Forms.LogViewer.Mode = xxstring.str004
+        If sender Is OpenLogFileMenuItem Then My.Forms.LogViewer.Mode = xxstring.str004
         ShowChildWindow(My.Forms.LogViewer)
     End Sub
 

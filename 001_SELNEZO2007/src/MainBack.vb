@@ -64,7 +64,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub HandleCloseAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles FourteenthMenuItem.Click
+    Private Sub HandleCloseAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles CloseAndEndSessionMenuItem.Click
         If CheckState() Then Return
 
         ' This requires CanSave, which is separate from the CanEmail check used by the start
@@ -384,15 +384,15 @@ NextStudent:
             ' disabled when the stored label is empty.
             If SettingsData.Tables(StringLookup.GetString(707898510)).Rows(7)(StringLookup.GetString(707898527)) <> String.Empty Then
                 If SettingsData.Tables(StringLookup.GetString(707898510)).Rows(7)(StringLookup.GetString(707898527)) = SettingsData.FindValue(StringLookup.GetString(707895356), StringLookup.GetString(707895641), StringLookup.GetString(707889547), CStr(HighestPeriod)).Label Then
-                    FourteenthMenuItem.Enabled = True
-                    ThirteenthMenuItem.Enabled = False
+                    CloseAndEndSessionMenuItem.Enabled = True
+                    SynchronizeRecordNumbersMenuItem.Enabled = False
                 Else
-                    FourteenthMenuItem.Enabled = False
-                    ThirteenthMenuItem.Enabled = True
+                    CloseAndEndSessionMenuItem.Enabled = False
+                    SynchronizeRecordNumbersMenuItem.Enabled = True
                 End If
             Else
-                FourteenthMenuItem.Enabled = False
-                ThirteenthMenuItem.Enabled = False
+                CloseAndEndSessionMenuItem.Enabled = False
+                SynchronizeRecordNumbersMenuItem.Enabled = False
             End If
         Catch
             Dialogs.DisplayInformationMessage(StringLookup.GetString(707910787), 3, 0, False, Windows.Forms.DialogResult.OK)

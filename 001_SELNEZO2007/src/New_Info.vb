@@ -340,16 +340,16 @@ Public Class New_Info
             If XMLSet.Tables(StringLookup.GetString(707898510)).Rows(7).Item(StringLookup.GetString(707898527)) = _
                 XMLSet.GetAuthorizerData(StringLookup.GetString(707895356), StringLookup.GetString(707895641), StringLookup.GetString(707889547), _
                                          CStr(InTurn)).Label Then
-                Main.FourteenthMenuItem.Enabled = True
-                Main.ThirteenthMenuItem.Enabled = False
+                Main.CloseAndEndSessionMenuItem.Enabled = True
+                Main.SynchronizeRecordNumbersMenuItem.Enabled = False
             Else
-                Main.FourteenthMenuItem.Enabled = False
-                Main.ThirteenthMenuItem.Enabled = True
+                Main.CloseAndEndSessionMenuItem.Enabled = False
+                Main.SynchronizeRecordNumbersMenuItem.Enabled = True
             End If
         Else 'The SELNEZO has not been routed properly; neither report menu is available
 
-            Main.FourteenthMenuItem.Enabled = False
-            Main.ThirteenthMenuItem.Enabled = False
+            Main.CloseAndEndSessionMenuItem.Enabled = False
+            Main.SynchronizeRecordNumbersMenuItem.Enabled = False
 
         End If
 

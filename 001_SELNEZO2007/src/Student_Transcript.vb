@@ -24,15 +24,15 @@ Public Class Student_Transcript
     Private Sub Student_Form_Pupil_Transcript_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         Main.Report = CR_Transcript.ReportSource
+        Main.InsertLineBreakMenuItem.Enabled = True
         Main.PrintMenuItem.Enabled = True
-        Main.ViewMenuItem.Enabled = True
 
     End Sub
     Private Sub Student_Form_Pupil_Transcript_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
 
         Main.Report = CR_Transcript.ReportSource
+        Main.InsertLineBreakMenuItem.Enabled = False
         Main.PrintMenuItem.Enabled = False
-        Main.ViewMenuItem.Enabled = False
 
     End Sub
     Private Sub Student_Form_Pupil_Transcript_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

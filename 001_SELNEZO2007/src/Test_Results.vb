@@ -23,16 +23,16 @@ Public Class Test_Results
     Private Sub Test_Results_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         My.Forms.Main.Report = CType(ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        My.Forms.Main.PasteMenuItem.Enabled = True
-        My.Forms.Main.ViewMenuItem.Enabled = True
+        My.Forms.Main.EditMenuItem.Enabled = True
+        My.Forms.Main.PrintMenuItem.Enabled = True
 
     End Sub
 
     Private Sub Test_Results_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
 
         My.Forms.Main.Report = CType(ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        My.Forms.Main.PasteMenuItem.Enabled = False
-        My.Forms.Main.ViewMenuItem.Enabled = False
+        My.Forms.Main.EditMenuItem.Enabled = False
+        My.Forms.Main.PrintMenuItem.Enabled = False
 
     End Sub
 

@@ -28,14 +28,14 @@ Public Class MenuTests
     End Sub
 
     <Theory>
-    <InlineData(3, "SettingsMenuItem", "stopped in Main.OnCreateDatabase")>
-    <InlineData(3, "PrintButton", "stopped in Main.OnCreateDatabase")>
-    <InlineData(4, "HelpMenuItem", "stopped in Main.OnOpenDatabase")>
-    <InlineData(4, "HelpButton", "stopped in Main.OnOpenDatabase")>
-    <InlineData(5, "NewButton", "ended")>
-    <InlineData(6, "ViewMenuItem", "message: Operation not allowed")>
-    <InlineData(7, "SixthMenuItem", "message: " & Language.ACCESS_DENIED)>
-    <InlineData(7, "SeventhMenuItem", "message: " & Language.ACCESS_DENIED)>
+    <InlineData(3, "CreateDatabaseMenuItem", "stopped in Main.OnCreateDatabase")>
+    <InlineData(3, "CreateDatabaseButton", "stopped in Main.OnCreateDatabase")>
+    <InlineData(4, "OpenDatabaseMenuItem", "stopped in Main.OnOpenDatabase")>
+    <InlineData(4, "OpenDatabaseButton", "stopped in Main.OnOpenDatabase")>
+    <InlineData(5, "ExitProgramButton", "ended")>
+    <InlineData(6, "PrintMenuItem", "message: Operation not allowed")>
+    <InlineData(7, "BackupDatabaseMenuItem", "message: " & Language.ACCESS_DENIED)>
+    <InlineData(7, "RestoreDatabaseMenuItem", "message: " & Language.ACCESS_DENIED)>
     <InlineData(8, "Cut", "text: ; clipboard: cut me")>
     <InlineData(8, "Copy", "text: copy me; clipboard: copy me")>
     <InlineData(8, "Paste", "text: copy me; clipboard: copy me")>
@@ -50,12 +50,12 @@ Public Class MenuTests
     <InlineData(10, "Close All", "0 windows")>
     <InlineData(11, "Toolbar", "toolbar False, status bar True")>
     <InlineData(11, "Status Bar", "toolbar False, status bar False")>
-    <InlineData(12, "ThirteenthMenuItem", "message: Operation not allowed")>
-    <InlineData(12, "FourteenthMenuItem", "message: Access Denied! you do not have sufficient privileges")>
-    <InlineData(13, "SeventeenthMenuItem", "stopped in LogViewer..ctor")>
-    <InlineData(13, "EighteenthMenuItem", "stopped in LogViewer..ctor")>
-    <InlineData(14, "OpenMenuItem", "message: Unable to Launch Help File")>
-    <InlineData(14, "PrimaryMenuItem", "message: Unable to Launch Help File")>
+    <InlineData(12, "SynchronizeRecordNumbersMenuItem", "message: Operation not allowed")>
+    <InlineData(12, "CloseAndEndSessionMenuItem", "message: Access Denied! you do not have sufficient privileges")>
+    <InlineData(13, "ViewLogMenuItem", "stopped in LogViewer..ctor")>
+    <InlineData(13, "OpenLogFileMenuItem", "stopped in LogViewer..ctor")>
+    <InlineData(14, "HelpContentsMenuItem", "message: Unable to Launch Help File")>
+    <InlineData(14, "OpenHelpFileMenuItem", "message: Unable to Launch Help File")>
     <InlineData(15, "ThirtyEighthMenuItem", "message: Unable to start video.")>
     <InlineData(15, "RestoreMenuItem", "message: Unable to start video.")>
     <InlineData(16, "AboutMenuItem", "SELNEZOAbout")>
@@ -111,14 +111,14 @@ Public Class MenuTests
 
     ''' <summary>The items in the order clicked; Exit comes last, as it ends the program.</summary>
     Private Shared Function Items(ByVal W As Main) As List(Of ToolStripItem)
-        Dim List As New List(Of ToolStripItem) From {W.SettingsMenuItem, W.PrintButton, W.HelpMenuItem, W.HelpButton, W.ViewMenuItem,
-            W.SixthMenuItem, W.SeventhMenuItem, W.MakeInactiveMenuItem, W.ThirteenthMenuItem, W.FourteenthMenuItem, W.SeventeenthMenuItem,
-            W.EighteenthMenuItem, W.OpenMenuItem, W.PrimaryMenuItem, W.ThirtyEighthMenuItem, W.RestoreMenuItem, W.AboutMenuItem}
+        Dim List As New List(Of ToolStripItem) From {W.CreateDatabaseMenuItem, W.CreateDatabaseButton, W.OpenDatabaseMenuItem, W.OpenDatabaseButton, W.PrintMenuItem,
+            W.BackupDatabaseMenuItem, W.RestoreDatabaseMenuItem, W.MakeInactiveMenuItem, W.SynchronizeRecordNumbersMenuItem, W.CloseAndEndSessionMenuItem, W.ViewLogMenuItem,
+            W.OpenLogFileMenuItem, W.HelpContentsMenuItem, W.OpenHelpFileMenuItem, W.ThirtyEighthMenuItem, W.RestoreMenuItem, W.AboutMenuItem}
         For Each Item As ToolStripItem In W.ActionToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Concat(
                 W.ReportsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)()).Concat(W.ArchiveMenuItem.DropDownItems.Cast(Of ToolStripItem)())
             If TypeOf Item Is ToolStripMenuItem AndAlso Not CType(Item, ToolStripMenuItem).HasDropDownItems Then List.Add(Item)
         Next
-        List.Add(W.NewButton)
+        List.Add(W.ExitProgramButton)
         Return List
     End Function
 
@@ -185,7 +185,7 @@ Public Class MenuTests
                         End Try
                     End Sub))
             End Sub)
-        If Queue IsNot Nothing AndAlso Index = Queue.Count - 1 Then Log.Append("NewButton=" & If(Idle < 20, "ended", "still open") & vbLf)
+        If Queue IsNot Nothing AndAlso Index = Queue.Count - 1 Then Log.Append("ExitProgramButton=" & If(Idle < 20, "ended", "still open") & vbLf)
         Return Log.ToString()
     End Function
 
@@ -221,35 +221,35 @@ Public Class MenuTests
                         Log.Append("Cut=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
                         Box.Text = "copy me"
                         Box.SelectAll()
-                        W.PageSetupMenuItem.PerformClick()
+                        W.CopyMenuItem.PerformClick()
                         Log.Append("Copy=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
                         Box.Text = String.Empty
-                        W.RecentMenuItem.PerformClick()
+                        W.PasteMenuItem.PerformClick()
                         Log.Append("Paste=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
                         Box.Text = "keep cut"
                         Box.Select(5, 3)
                         W.CutMenuItem.PerformClick()
                         Log.Append("Cut part=text: " & Box.Text & "; clipboard: " & Clipboard.GetText() & vbLf)
                         Box.Select(Box.TextLength, 0)
-                        W.RecentMenuItem.PerformClick()
+                        W.PasteMenuItem.PerformClick()
                         Log.Append("Paste at caret=text: " & Box.Text & vbLf)
                     Case 4
                         Box.Text = "edit me"
                         Box.SelectAll()
-                        W.HelpTopicMenuItem.PerformClick()
+                        W.EditCutMenuItem.PerformClick()
                         Log.Append("Edit menu=cut: " & Box.Text)
-                        W.NinthMenuItem.PerformClick()
+                        W.EditPasteMenuItem.PerformClick()
                         Log.Append("; paste: " & Box.Text)
                         Box.Text = "edit copy"
                         Box.SelectAll()
-                        W.WindowMenuItem.PerformClick()
+                        W.EditCopyMenuItem.PerformClick()
                         Log.Append("; copy: " & Clipboard.GetText() & vbLf)
                     Case 5
-                        W.TwentyFirstMenuItem.PerformClick()
+                        W.TileVerticalMenuItem.PerformClick()
                         Log.Append("Tile Vertical=" & If(Place(0).Y = Place(1).Y AndAlso Place(0).X <> Place(1).X, "side by side", Place(0).ToString() & Place(1).ToString()) & vbLf)
-                        W.TwentiethMenuItem.PerformClick()
+                        W.TileHorizontalMenuItem.PerformClick()
                         Log.Append("Tile Horizontal=" & If(Place(0).X = Place(1).X AndAlso Place(0).Y <> Place(1).Y, "one above the other", Place(0).ToString() & Place(1).ToString()) & vbLf)
-                        W.NineteenthMenuItem.PerformClick()
+                        W.CascadeMenuItem.PerformClick()
                         Log.Append("Cascade=" & If(Place(0).X <> Place(1).X AndAlso Place(0).Y <> Place(1).Y, "cascaded", Place(0).ToString() & Place(1).ToString()) & vbLf)
                         For Each Child As Form In Children
                             Child.WindowState = FormWindowState.Minimized
@@ -259,14 +259,14 @@ Public Class MenuTests
                         Dim Manager As Object = GetType(Form).GetField("window_manager", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Children(0))
                         Dim Icon As PropertyInfo = Manager.GetType().GetProperty("IconicBounds", BindingFlags.Instance Or BindingFlags.NonPublic)
                         Icon.SetValue(Manager, New Rectangle(300, 100, 160, 20))
-                        W.TwentyThirdMenuItem.PerformClick()
+                        W.ArrangeIconsMenuItem.PerformClick()
                         Log.Append("Arrange Icons=" & If(CType(Icon.GetValue(Manager), Rectangle).Y <> 100, "icon back in its row", Icon.GetValue(Manager).ToString()) & vbLf)
-                        W.TwentySecondMenuItem.PerformClick()
+                        W.CloseAllMenuItem.PerformClick()
                     Case 7
                         Log.Append("Close All=" & W.MdiChildren.Length & " windows" & vbLf)
-                        W.ToggleMenuItem.PerformClick()
+                        W.ToggleToolbarMenuItem.PerformClick()
                         Log.Append("Toolbar=toolbar " & W.MainToolStrip.Visible & ", status bar " & W.StatusStrip.Visible & vbLf)
-                        W.RedoMenuItem.PerformClick()
+                        W.ToggleStatusBarMenuItem.PerformClick()
                         Log.Append("Status Bar=toolbar " & W.MainToolStrip.Visible & ", status bar " & W.StatusStrip.Visible & vbLf)
                         W.Close()
                 End Select

@@ -615,7 +615,7 @@ Partial Public Class Main
             End Try
         End Try
 
-        ' The Recent item is enabled only while the clipboard holds text.
+        ' The Paste item is enabled only while the clipboard holds text.
         If My.Computer.Clipboard.GetText() <> String.Empty Then
 
             Me.PasteMenuItem.Enabled = True

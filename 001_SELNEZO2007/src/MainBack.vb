@@ -379,8 +379,8 @@ NextStudent:
                 End If
             Next
 
-            ' Fourteenth is enabled only when the stored label matches the highest period.
-            ' Thirteenth is enabled when a label is stored and it is not the highest. Both are
+            ' Close and End Session is enabled only when the stored label matches the highest period.
+            ' Synchronize Record Numbers is enabled when a label is stored and it is not the highest. Both are
             ' disabled when the stored label is empty.
             If SettingsData.Tables(StringLookup.GetString(707898510)).Rows(7)(StringLookup.GetString(707898527)) <> String.Empty Then
                 If SettingsData.Tables(StringLookup.GetString(707898510)).Rows(7)(StringLookup.GetString(707898527)) = SettingsData.FindValue(StringLookup.GetString(707895356), StringLookup.GetString(707895641), StringLookup.GetString(707889547), CStr(HighestPeriod)).Label Then

@@ -334,8 +334,8 @@ Public Class New_Info
         Next
 
         ' Row 7 holds the semester selection. If it equals the Boss of the authorizer with the
-        ' highest turn, only the fourteenth menu item is enabled. Any other non-empty value
-        ' enables only the thirteenth.
+        ' highest turn, only the Close and End Session item is enabled. Any other non-empty value
+        ' enables only Synchronize Record Numbers.
         If XMLSet.Tables(StringLookup.GetString(707898510)).Rows(7).Item(StringLookup.GetString(707898527)) <> String.Empty Then
             If XMLSet.Tables(StringLookup.GetString(707898510)).Rows(7).Item(StringLookup.GetString(707898527)) = _
                 XMLSet.GetAuthorizerData(StringLookup.GetString(707895356), StringLookup.GetString(707895641), StringLookup.GetString(707889547), _

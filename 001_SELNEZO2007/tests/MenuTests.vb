@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs 3-36: each menu item and toolbar button of the main window, clicked on a fresh install with no
+''' Each menu item and toolbar button of the main window, clicked on a fresh install with no
 ''' database open, brings up its job's window or runs its action as far as its code goes without one
 ''' (most windows stop in their construction, which needs the database's tables).
 ''' </summary>
@@ -28,81 +28,81 @@ Public Class MenuTests
     End Sub
 
     <Theory>
-    <InlineData(3, "CreateDatabaseMenuItem", "stopped in Main.OnCreateDatabase")>
-    <InlineData(3, "CreateDatabaseButton", "stopped in Main.OnCreateDatabase")>
-    <InlineData(4, "OpenDatabaseMenuItem", "stopped in Main.OnOpenDatabase")>
-    <InlineData(4, "OpenDatabaseButton", "stopped in Main.OnOpenDatabase")>
-    <InlineData(5, "ExitProgramButton", "ended")>
-    <InlineData(6, "PrintMenuItem", "message: Operation not allowed")>
-    <InlineData(7, "BackupDatabaseMenuItem", "message: " & Language.ACCESS_DENIED)>
-    <InlineData(7, "RestoreDatabaseMenuItem", "message: " & Language.ACCESS_DENIED)>
-    <InlineData(8, "Cut", "text: ; clipboard: cut me")>
-    <InlineData(8, "Copy", "text: copy me; clipboard: copy me")>
-    <InlineData(8, "Paste", "text: copy me; clipboard: copy me")>
-    <InlineData(8, "Cut part", "text: keep ; clipboard: cut")>
-    <InlineData(8, "Paste at caret", "text: keep cut")>
-    <InlineData(8, "Edit menu", "cut: ; paste: edit me; copy: edit copy")>
-    <InlineData(9, "MakeInactiveMenuItem", "Activate_Items")>
-    <InlineData(10, "Tile Vertical", "side by side")>
-    <InlineData(10, "Tile Horizontal", "one above the other")>
-    <InlineData(10, "Cascade", "cascaded")>
-    <InlineData(10, "Arrange Icons", "icon back in its row")>
-    <InlineData(10, "Close All", "0 windows")>
-    <InlineData(11, "Toolbar", "toolbar False, status bar True")>
-    <InlineData(11, "Status Bar", "toolbar False, status bar False")>
-    <InlineData(12, "SynchronizeRecordNumbersMenuItem", "message: Operation not allowed")>
-    <InlineData(12, "CloseAndEndSessionMenuItem", "message: Access Denied! you do not have sufficient privileges")>
-    <InlineData(13, "ViewLogMenuItem", "stopped in LogViewer..ctor")>
-    <InlineData(13, "OpenLogFileMenuItem", "stopped in LogViewer..ctor")>
-    <InlineData(14, "HelpContentsMenuItem", "message: Unable to Launch Help File")>
-    <InlineData(14, "OpenHelpFileMenuItem", "message: Unable to Launch Help File")>
-    <InlineData(15, "ThirtyEighthMenuItem", "message: Unable to start video.")>
-    <InlineData(15, "RestoreMenuItem", "message: Unable to start video.")>
-    <InlineData(16, "AboutMenuItem", "SELNEZOAbout")>
-    <InlineData(17, "StudentManagerToolStripMenuItem", "stopped in Student_Manager..ctor")>
-    <InlineData(18, "CreateStudentSubjectsToolStripMenuItem", "stopped in Student_Subjects..ctor")>
-    <InlineData(19, "SubjectManagerToolStripMenuItem", "stopped in Subject_Manager..ctor")>
-    <InlineData(20, "GradesToolStripMenuItem", "stopped in Grades..ctor")>
-    <InlineData(20, "GPAClassesToolStripMenuItem", "stopped in GPA_Class..ctor")>
-    <InlineData(20, "LevelsToolStripMenuItem", "stopped in School_Levels..ctor")>
-    <InlineData(21, "SchoolUnitManagerToolStripMenuItem", "stopped in School_Unit_Manager..ctor")>
-    <InlineData(21, "ManageUnitTypesToolStripMenuItem", "Unit_Type_Manager")>
-    <InlineData(22, "TermManagementToolStripMenuItem", "stopped in Term_Manager..ctor")>
-    <InlineData(23, "Structure Editor", "stopped in Structure_Editor..ctor")>
-    <InlineData(24, "ManageItemStatusToolStripMenuItem", "Activate_Items")>
-    <InlineData(25, "RecordScoreToolStripMenuItem", "stopped in Score_Input..ctor")>
-    <InlineData(26, "UserManagerToolStripMenuItem", "stopped in User_Manager..ctor")>
-    <InlineData(26, "SecurityToolStripMenuItem", "| Security")>
-    <InlineData(27, "GeneralSettingsToolStripMenuItem", "New_Info")>
-    <InlineData(28, "StudentTestResultsToolStripMenuItem", "Test_Results")>
-    <InlineData(28, "StudentExamResultsToolStripMenuItem", "Test_Results")>
-    <InlineData(28, "Mnu_Combined_Result", "Test_Results")>
-    <InlineData(29, "ReportBuliderToolStripMenuItem", "Misc_Reports")>
-    <InlineData(30, "IndividualToolStripMenuItem", "Individual_transcript")>
-    <InlineData(30, "AllToolStripMenuItem", "message: Operation not allowed")>
-    <InlineData(30, "SelectedToolStripMenuItem", "Selective_Transcript")>
-    <InlineData(31, "ImportToolStripMenuItem", "Import_Manager")>
-    <InlineData(31, "Do NOT Overwrite", "message: Error Accessing Table - Cancelling Operation; busy False")>
-    <InlineData(32, "ExportDataToolStripMenuItem", "stopped in Export_Manager..ctor")>
-    <InlineData(33, "CreateArchiveToolStripMenuItem", "Archive")>
-    <InlineData(33, "LoadArchiveToolStripMenuItem", "message: Operation not allowed")>
-    <InlineData(34, "Mnu_Properties", "stopped in Main.ShowDatabaseInfo")>
-    <InlineData(35, "Clear Table Rows", "message: Access denied")>
-    <InlineData(35, "Delete Data Directory", "message: Access denied")>
-    <InlineData(36, "Create Restore", "message: Operation not allowed")>
-    <InlineData(36, "Admin Tools", "message: Operation not allowed")>
-    <InlineData(36, "Maintain Data", "MaintainData")>
-    <InlineData(36, "Report Options", "message: Access denied")>
-    <InlineData(36, "Course Std", "message: Operation not allowed")>
-    <InlineData(36, "Start Dialog", "message: Access Denied! you do not have sufficient privileges")>
-    <InlineData(36, "First View", "FirstView")>
-    <InlineData(36, "Second View", "SecondView")>
-    Public Sub EachItemRunsItsJob(ByVal Job As Integer, ByVal Item As String, ByVal Expected As String)
-        Assert.True(Run_.Seen.ContainsKey(Item), "job " & Job & ": " & Item & " was clicked")
+    <InlineData("CreateDatabaseMenuItem", "stopped in Main.OnCreateDatabase")>
+    <InlineData("CreateDatabaseButton", "stopped in Main.OnCreateDatabase")>
+    <InlineData("OpenDatabaseMenuItem", "stopped in Main.OnOpenDatabase")>
+    <InlineData("OpenDatabaseButton", "stopped in Main.OnOpenDatabase")>
+    <InlineData("ExitProgramButton", "ended")>
+    <InlineData("PrintMenuItem", "message: Operation not allowed")>
+    <InlineData("BackupDatabaseMenuItem", "message: " & Language.ACCESS_DENIED)>
+    <InlineData("RestoreDatabaseMenuItem", "message: " & Language.ACCESS_DENIED)>
+    <InlineData("Cut", "text: ; clipboard: cut me")>
+    <InlineData("Copy", "text: copy me; clipboard: copy me")>
+    <InlineData("Paste", "text: copy me; clipboard: copy me")>
+    <InlineData("Cut part", "text: keep ; clipboard: cut")>
+    <InlineData("Paste at caret", "text: keep cut")>
+    <InlineData("Edit menu", "cut: ; paste: edit me; copy: edit copy")>
+    <InlineData("MakeInactiveMenuItem", "Activate_Items")>
+    <InlineData("Tile Vertical", "side by side")>
+    <InlineData("Tile Horizontal", "one above the other")>
+    <InlineData("Cascade", "cascaded")>
+    <InlineData("Arrange Icons", "icon back in its row")>
+    <InlineData("Close All", "0 windows")>
+    <InlineData("Toolbar", "toolbar False, status bar True")>
+    <InlineData("Status Bar", "toolbar False, status bar False")>
+    <InlineData("SynchronizeRecordNumbersMenuItem", "message: Operation not allowed")>
+    <InlineData("CloseAndEndSessionMenuItem", "message: Access Denied! you do not have sufficient privileges")>
+    <InlineData("ViewLogMenuItem", "stopped in LogViewer..ctor")>
+    <InlineData("OpenLogFileMenuItem", "stopped in LogViewer..ctor")>
+    <InlineData("HelpContentsMenuItem", "message: Unable to Launch Help File")>
+    <InlineData("OpenHelpFileMenuItem", "message: Unable to Launch Help File")>
+    <InlineData("ThirtyEighthMenuItem", "message: Unable to start video.")>
+    <InlineData("RestoreMenuItem", "message: Unable to start video.")>
+    <InlineData("AboutMenuItem", "SELNEZOAbout")>
+    <InlineData("StudentManagerToolStripMenuItem", "stopped in Student_Manager..ctor")>
+    <InlineData("CreateStudentSubjectsToolStripMenuItem", "stopped in Student_Subjects..ctor")>
+    <InlineData("SubjectManagerToolStripMenuItem", "stopped in Subject_Manager..ctor")>
+    <InlineData("GradesToolStripMenuItem", "stopped in Grades..ctor")>
+    <InlineData("GPAClassesToolStripMenuItem", "stopped in GPA_Class..ctor")>
+    <InlineData("LevelsToolStripMenuItem", "stopped in School_Levels..ctor")>
+    <InlineData("SchoolUnitManagerToolStripMenuItem", "stopped in School_Unit_Manager..ctor")>
+    <InlineData("ManageUnitTypesToolStripMenuItem", "Unit_Type_Manager")>
+    <InlineData("TermManagementToolStripMenuItem", "stopped in Term_Manager..ctor")>
+    <InlineData("Structure Editor", "stopped in Structure_Editor..ctor")>
+    <InlineData("ManageItemStatusToolStripMenuItem", "Activate_Items")>
+    <InlineData("RecordScoreToolStripMenuItem", "stopped in Score_Input..ctor")>
+    <InlineData("UserManagerToolStripMenuItem", "stopped in User_Manager..ctor")>
+    <InlineData("SecurityToolStripMenuItem", "| Security")>
+    <InlineData("GeneralSettingsToolStripMenuItem", "New_Info")>
+    <InlineData("StudentTestResultsToolStripMenuItem", "Test_Results")>
+    <InlineData("StudentExamResultsToolStripMenuItem", "Test_Results")>
+    <InlineData("Mnu_Combined_Result", "Test_Results")>
+    <InlineData("ReportBuliderToolStripMenuItem", "Misc_Reports")>
+    <InlineData("IndividualToolStripMenuItem", "Individual_transcript")>
+    <InlineData("AllToolStripMenuItem", "message: Operation not allowed")>
+    <InlineData("SelectedToolStripMenuItem", "Selective_Transcript")>
+    <InlineData("ImportToolStripMenuItem", "Import_Manager")>
+    <InlineData("Do NOT Overwrite", "message: Error Accessing Table - Cancelling Operation; busy False")>
+    <InlineData("ExportDataToolStripMenuItem", "stopped in Export_Manager..ctor")>
+    <InlineData("CreateArchiveToolStripMenuItem", "Archive")>
+    <InlineData("LoadArchiveToolStripMenuItem", "message: Operation not allowed")>
+    <InlineData("Mnu_Properties", "stopped in Main.ShowDatabaseInfo")>
+    <InlineData("Clear Table Rows", "message: Access denied")>
+    <InlineData("Delete Data Directory", "message: Access denied")>
+    <InlineData("Create Restore", "message: Operation not allowed")>
+    <InlineData("Admin Tools", "message: Operation not allowed")>
+    <InlineData("Maintain Data", "MaintainData")>
+    <InlineData("Report Options", "message: Access denied")>
+    <InlineData("Course Std", "message: Operation not allowed")>
+    <InlineData("Start Dialog", "message: Access Denied! you do not have sufficient privileges")>
+    <InlineData("First View", "FirstView")>
+    <InlineData("Second View", "SecondView")>
+    Public Sub EachItemRunsItsJob(ByVal Item As String, ByVal Expected As String)
+        Assert.True(Run_.Seen.ContainsKey(Item), Item & " was clicked")
         Assert.Contains(Expected, Run_.Seen(Item))
     End Sub
 
-    ''' <summary>Job 14: the build puts the page that OpenHelpFile opens where its path names it, beside the program.</summary>
+    ''' <summary>The build puts the page that OpenHelpFile opens where its path names it, beside the program.</summary>
     <Fact>
     Public Sub HelpContentsPageStandsBesideTheProgram()
         Dim ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)

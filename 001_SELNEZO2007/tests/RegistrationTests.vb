@@ -1,4 +1,4 @@
-''' <summary>Job 2: registering the product, from its menu item, on an evaluation copy.</summary>
+''' <summary>Registering the product, from its menu item, on an evaluation copy.</summary>
 Public Class RegistrationTests
 
     Private ReadOnly Fresh As New Install

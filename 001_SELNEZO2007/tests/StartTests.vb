@@ -1,4 +1,4 @@
-''' <summary>Job 1: the start, with the trial and licence check, each on a fresh install.</summary>
+''' <summary>The start, with the trial and licence check, each on a fresh install.</summary>
 Public Class StartTests
 
     Private ReadOnly Fresh As New Install

@@ -104,12 +104,12 @@ BackupDatabase:
                     End If
                 End Try
 
-                Dim Key() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-                Dim IV() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                Dim IV() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                Dim Key() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
                 Dim SourceFile As String = Main.GetDirectory & StringLookup.GetString(707896442)
 
                 Main.EncryptFile(SourceFile, _
-                                 Path, Key, IV)
+                                 Path, IV, Key)
             Catch
                 Dialogs.ShowMessage(StringLookup.GetString(707896223), 3, 0, False, DialogResult.OK)
                 Main.ClearStatusMessage()
@@ -473,12 +473,12 @@ SaveArchive:
                     End If
                 End Try
 
-                Dim Key() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-                Dim IV() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                Dim IV() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                Dim Key() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
                 Dim SourceFile As String = Main.GetDirectory & StringLookup.GetString(707896442)
 
                 Main.EncryptFile(SourceFile, _
-                                 Path, Key, IV)
+                                 Path, IV, Key)
             Catch
                 Dialogs.ShowMessage(StringLookup.GetString(707903192), 3, 0, False, DialogResult.OK)
                 Main.ResetProgressBar()

@@ -416,8 +416,8 @@ Public Class Export_Manager
             Result = FileSaveDialog.ShowDialog
             If Result = DialogResult.OK Then ' IS OK BUTTON CLICKED?
                 Try
-                    Dim key() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-                    Dim iv() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
+                    Dim iv() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                    Dim key() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
                                                     &H0, &H0, &H0, &H0}
 
                     Dim rbirds As String = Main.GetDirectory & "\Export_Data.xml"
@@ -426,7 +426,7 @@ Public Class Export_Manager
                     Export_Data.WriteXml(rbirds)
 
                     'encrypting data file
-                    Main.EncryptFile(rbirds, FileName, key, iv)
+                    Main.EncryptFile(rbirds, FileName, iv, key)
 
                 Catch
                     MessageDialogs.ShowMessage("Unable to Export Data. Please Check Source Directory.", 3, 0, False, DialogResult.OK)
@@ -520,8 +520,8 @@ Project: ' PROJECT CRITERIA EXPORT ROUTINE
         SaveResult = SaveDialog.ShowDialog
         If SaveResult = DialogResult.OK Then ' IS OK BUTTON CLICKED?
             Try
-                Dim key() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-                Dim iv() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
+                Dim iv() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+                Dim key() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
                                                 &H0, &H0, &H0, &H0}
 
                 Dim rbirds As String = Main.GetDirectory & "\Export_Data.xml"
@@ -529,7 +529,7 @@ Project: ' PROJECT CRITERIA EXPORT ROUTINE
                 Export_Data.WriteXml(rbirds)
 
                 'encrypting data file
-                Main.EncryptFile(rbirds, SaveFileName, key, iv)
+                Main.EncryptFile(rbirds, SaveFileName, iv, key)
             Catch
                 MessageDialogs.ShowMessage("Unable to Export Data. Please Check Source Directory.", 3, 0, False, DialogResult.OK)
                 Main.ClearStatusMessage() ' clearing status bar text

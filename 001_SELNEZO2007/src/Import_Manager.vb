@@ -60,11 +60,11 @@ Public Class Import_Manager
         Try
             Main.SetStatusMessage("Accessing Database")
 
-            Dim bin_key_bytes() As Byte = _
+            Dim bin_iv_bytes() As Byte = _
                    New Byte() _
                    {0, 0, 0, 0, _
                    0, 0, 0, 0}
-            Dim bin_iv_bytes() As Byte = _
+            Dim bin_key_bytes() As Byte = _
                    New Byte() _
                    {0, 0, 0, 0, _
                    0, 0, 0, 0, 0, _
@@ -74,7 +74,7 @@ Public Class Import_Manager
 
             Dim tempfile As String = Main.GetDirectory & "\temp.dat"
             ImportFileName = Open_File.FileName
-            Main.DecryptFile(ImportFileName, bin_iv_bytes, tempfile, bin_key_bytes)
+            Main.DecryptFile(ImportFileName, bin_key_bytes, tempfile, bin_iv_bytes)
 
             'import the data into the dataset
             ImportTable.Clear()

@@ -10,8 +10,8 @@ Partial Public Class Main
         If Me.CheckState Then Exit Sub
         Dim xx As Integer
         Dim xfile As String
-        Dim tKey1() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-        Dim tIV1() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+        Dim tIV1() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+        Dim tKey1() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         Dim tr As SqlClient.SqlTransaction
         Dim OpenFile As OpenFileDialog
         Dim secAx As UserPermissions
@@ -70,7 +70,7 @@ Partial Public Class Main
 
         xfile = OpenFile.FileName
 
-        Me.DecryptFile(xfile, tIV1, Me.GetDirectory & My.Resources.Language.COMPRESSED_FILE_EXTENSION, tKey1)
+        Me.DecryptFile(xfile, tKey1, Me.GetDirectory & My.Resources.Language.COMPRESSED_FILE_EXTENSION, tIV1)
         xfile = Me.GetDirectory & My.Resources.Language.COMPRESSED_FILE_EXTENSION
         Me.SetStatusMessage(My.Resources.Language.CALCULATING_REMAINING_TIME)
 

@@ -236,7 +236,7 @@ Public Class Student_Manager
 
         Dim ref_Year_Grp As String = CmbDiscipline.Text
         Dim Image_IV() As Byte
-        Dim Image_Bytes() As Byte
+        Dim Image_Key() As Byte
         Dim FilePath As String
         Dim OutputPath As String
 
@@ -266,12 +266,12 @@ Public Class Student_Manager
                         Exit Sub
                     End Try
 
-                    Image_Bytes = CType(EncryptFile(FilePath, OutputPath, Image_IV), Byte())
+                    Image_Key = CType(EncryptFile(FilePath, OutputPath, Image_IV), Byte())
                     My.Forms.Main.InsertIntoBindingsource(CType(SELNEZO_Bind.Current, DataRowView), MV_Photo, OutputPath) '// Insert into binding source
 
                     Dim CurrentRow As DataRowView = CType(SELNEZO_Bind.Current, DataRowView)
 
-                    CurrentRow.Item(MV_SQL_Memory_Stamp) = Image_Bytes
+                    CurrentRow.Item(MV_SQL_Memory_Stamp) = Image_Key
                     CurrentRow.Item(MV_SQL_IV) = Image_IV
                     New_Record_On_Screen = False
 
@@ -485,7 +485,7 @@ Public Class Student_Manager
 
         Dim ref_Year_Grp As String = CmbDiscipline.Text
         Dim Image_IV() As Byte
-        Dim Image_Bytes() As Byte
+        Dim Image_Key() As Byte
         Dim Photo_Path As String = String.Empty
         PictureStudent.ImageLocation = String.Empty
         PictureStudent.Refresh()
@@ -495,10 +495,10 @@ Public Class Student_Manager
         Try
             Photo_Path = CStr(SELNEZO_DataSet.Tables(MV_Student).Rows(SELNEZO_Bind.Position).Item(MV_Photo))
             Dim Decrypted_Path As String = My.Forms.Main.GetDirectory & "" & Mid(Photo_Path, Len(Photo_Path) - 7, 4)
-            Image_Bytes = CType(SELNEZO_DataSet.Tables(MV_Student).Rows(SELNEZO_Bind.Position).Item(MV_SQL_Memory_Stamp), Byte())
+            Image_Key = CType(SELNEZO_DataSet.Tables(MV_Student).Rows(SELNEZO_Bind.Position).Item(MV_SQL_Memory_Stamp), Byte())
             Image_IV = CType(SELNEZO_DataSet.Tables(MV_Student).Rows(SELNEZO_Bind.Position).Item(MV_SQL_IV), Byte())
             If Photo_Path <> String.Empty Then
-                PictureStudent.ImageLocation = CStr(My.Forms.Main.DecryptFile(Photo_Path, Image_Bytes, Decrypted_Path, Image_IV))
+                PictureStudent.ImageLocation = CStr(My.Forms.Main.DecryptFile(Photo_Path, Image_Key, Decrypted_Path, Image_IV))
             End If
         Catch ex As Exception
         End Try
@@ -587,11 +587,11 @@ Public Class Student_Manager
                   FileAccess.Write)
 
                 ' create a new key and initialization vector
-                Dim DESEncryptor As SymmetricAlgorithm
-                DESEncryptor = New RC2CryptoServiceProvider()
+                Dim RC2Encryptor As SymmetricAlgorithm
+                RC2Encryptor = New RC2CryptoServiceProvider()
 
                 Try
-                    DESEncryptor.GenerateKey()
+                    RC2Encryptor.GenerateKey()
 
                     ' read the plain text into a byte array
                     Dim PlainText(CInt(InStream.Length - 1)) As Byte
@@ -601,13 +601,13 @@ Public Class Student_Manager
                       CInt(InStream.Length))
 
                     ' finally, create the encryptor and the crypto stream
-                    Dim DESEncrypt As ICryptoTransform = _
-                      DESEncryptor.CreateEncryptor()
+                    Dim RC2Encrypt As ICryptoTransform = _
+                      RC2Encryptor.CreateEncryptor()
 
                     Dim CryptoStream As CryptoStream = _
                       New CryptoStream( _
                       OutStream, _
-                      DESEncrypt, _
+                      RC2Encrypt, _
                       CryptoStreamMode.Write)
 
                     ' encrypt the data
@@ -621,13 +621,13 @@ Public Class Student_Manager
                     InStream.Close()
                     OutStream.Close()
                     OutputFile = FullPath
-                    IV = DESEncryptor.IV
+                    IV = RC2Encryptor.IV
 
 
                 Catch ex As Exception
                     Throw
                 End Try
-                Return DESEncryptor.Key
+                Return RC2Encryptor.Key
 
             Catch ex As Exception
 
@@ -675,10 +675,10 @@ Public Class Student_Manager
               FileAccess.Write)
 
             ' create the decryptor using the key and IV 
-            Dim DESDecryptor As SymmetricAlgorithm
-            DESDecryptor = New RC2CryptoServiceProvider()
-            DESDecryptor.Key = Key
-            DESDecryptor.IV = IV
+            Dim RC2Decryptor As SymmetricAlgorithm
+            RC2Decryptor = New RC2CryptoServiceProvider()
+            RC2Decryptor.Key = Key
+            RC2Decryptor.IV = IV
 
             ' read the encrypted file into a byte buffer
             Dim CypherText(CInt(InStream.Length - 1)) As Byte
@@ -687,11 +687,11 @@ Public Class Student_Manager
               0, _
               CInt(InStream.Length))
 
-            Dim DESDecrypt As ICryptoTransform = DESDecryptor.CreateDecryptor()
+            Dim RC2Decrypt As ICryptoTransform = RC2Decryptor.CreateDecryptor()
 
             Dim CryptoStream As CryptoStream = New CryptoStream( _
               OutStream, _
-              DESDecrypt, _
+              RC2Decrypt, _
               CryptoStreamMode.Write)
 
             ' decrypt the byte array to the output stream

@@ -185,10 +185,10 @@ Retry:
                 Dim bin(999999) As Byte ' This is intermediate storage for the encryption.
                 Dim rdlen As Long = 0 ' This is the total number of bytes written.
                 Dim readLen As Integer = 0 ' This is the number of bytes to be written at a time.
-                Dim encstream As ICryptoTransform = alg.CreateEncryptor
+                Dim encryptor As ICryptoTransform = alg.CreateEncryptor
                 ' Create the the CryptoStream and the variables needed to write the file.
                 Dim encStr As New CryptoStream(fout, _
-                    encstream, CryptoStreamMode.Write)
+                    encryptor, CryptoStreamMode.Write)
                 Dim BuffLen As Integer = 1000000
 
                 Do While rdlen < fin.Length
@@ -516,10 +516,10 @@ Retry:
             Dim bin(999999) As Byte ' This is intermediate storage for the encryption.
             Dim rdlen As Long = 0 ' This is the total number of bytes written.
             Dim readLen As Integer = 0 ' This is the number of bytes to be written at a time.
-            Dim encstream As ICryptoTransform = alg.CreateDecryptor
+            Dim decryptor As ICryptoTransform = alg.CreateDecryptor
             ' Create the the CryptoStream and the variables needed to write the file.
             Dim encStr As New CryptoStream(fout, _
-                encstream, CryptoStreamMode.Write)
+                decryptor, CryptoStreamMode.Write)
             Dim BuffLen As Integer = 1000000
 
             Do While rdlen < fin.Length

@@ -18,10 +18,10 @@ Public Class SSCode
 
             fsin = New FileStream(InputFileC, FileMode.Open, FileAccess.Read)
             fsOut = New FileStream(OutputFileC, FileMode.OpenOrCreate, FileAccess.Write)
-            Dim rsa As SymmetricAlgorithm = New System.Security.Cryptography.RC2CryptoServiceProvider
-            rsa.Key = Key
-            rsa.IV = IV
-            rsa.Padding = PaddingMode.PKCS7
+            Dim cipher As SymmetricAlgorithm = New System.Security.Cryptography.RC2CryptoServiceProvider
+            cipher.Key = Key
+            cipher.IV = IV
+            cipher.Padding = PaddingMode.PKCS7
             Dim buffer((1000000) - 1) As Byte
             Dim currentpos As Long = 0
             Dim br As Integer = 0
@@ -29,7 +29,7 @@ Public Class SSCode
 
             Dim objtransform As ICryptoTransform
             Dim objCryptostream As CryptoStream
-            objtransform = rsa.CreateDecryptor()
+            objtransform = cipher.CreateDecryptor()
             objCryptostream = New CryptoStream(fsOut, objtransform, CryptoStreamMode.Write)
 
             While currentpos < fsin.Length
@@ -80,12 +80,12 @@ Public Class SSCode
         Try
             Dim fsin As New FileStream(InputFileC, FileMode.Open, FileAccess.Read)
             Dim fsOut As New FileStream(OutputFileC, FileMode.OpenOrCreate, FileAccess.Write)
-            Dim rsa As SymmetricAlgorithm = New System.Security.Cryptography.RC2CryptoServiceProvider
+            Dim cipher As SymmetricAlgorithm = New System.Security.Cryptography.RC2CryptoServiceProvider
 
             Try
-                rsa.Key = Key
-                rsa.IV = IV
-                rsa.Padding = PaddingMode.PKCS7
+                cipher.Key = Key
+                cipher.IV = IV
+                cipher.Padding = PaddingMode.PKCS7
                 Dim buffer((1000000) - 1) As Byte
                 Dim currentpos As Long = 0
                 Dim br As Integer = 0
@@ -93,7 +93,7 @@ Public Class SSCode
 
                 Dim objtransform As ICryptoTransform
                 Dim objCryptostream As CryptoStream
-                objtransform = rsa.CreateEncryptor()
+                objtransform = cipher.CreateEncryptor()
                 objCryptostream = New CryptoStream(fsOut, objtransform, CryptoStreamMode.Write)
 
                 While currentpos < fsin.Length
@@ -109,7 +109,7 @@ Public Class SSCode
                 fsin.Close()
                 fsOut.Close()
                 OutputFile = OutputFileC
-                IV = rsa.IV
+                IV = cipher.IV
                 fsin.Dispose()
                 fsOut.Dispose()
             Catch exOut As Exception

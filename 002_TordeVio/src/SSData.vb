@@ -854,19 +854,19 @@ Public Class SSData
                 SSEncryption.Key = Key
                 SSEncryption.IV = IV
                 SSEncryption.Padding = PaddingMode.PKCS7
-                Dim SSData(999999) As Byte
+                Dim SSBuffer(999999) As Byte
                 Dim intCount, intReadCount As Integer
                 Dim intTotalCount As Long
                 intTotalCount = 0
                 intReadCount = 0
                 intCount = 1000000
-                Dim SSDecrypt As ICryptoTransform = SSEncryption.CreateEncryptor()
-                Dim SSCryptoStream As New CryptoStream(SSFileWrite, SSDecrypt, CryptoStreamMode.Write)
+                Dim SSEncrypt As ICryptoTransform = SSEncryption.CreateEncryptor()
+                Dim SSCryptoStream As New CryptoStream(SSFileWrite, SSEncrypt, CryptoStreamMode.Write)
                 Do Until intTotalCount >= SSFileRead.Length
-                    intReadCount = SSFileRead.Read(SSData, 0, intCount)
+                    intReadCount = SSFileRead.Read(SSBuffer, 0, intCount)
                     If intReadCount <> intCount Then intCount = intReadCount
-                    SSCryptoStream.Write(SSData, 0, intCount)
-                    intTotalCount += SSData.Length
+                    SSCryptoStream.Write(SSBuffer, 0, intCount)
+                    intTotalCount += SSBuffer.Length
                     System.Windows.Forms.Application.DoEvents()
                 Loop
                 SSCryptoStream.Close()
@@ -911,7 +911,7 @@ Public Class SSData
             SSEncryption.Key = Key
             SSEncryption.IV = IV
             SSEncryption.Padding = PaddingMode.PKCS7
-            Dim SSData(999999) As Byte
+            Dim SSBuffer(999999) As Byte
             Dim intCount, intReadCount As Integer
             Dim intTotalCount As Long
             intTotalCount = 0
@@ -920,9 +920,9 @@ Public Class SSData
             Dim SSDecrypt As ICryptoTransform = SSEncryption.CreateDecryptor()
             Dim SSCryptoStream As New CryptoStream(SSFileWrite, SSDecrypt, CryptoStreamMode.Write)
             Do Until intTotalCount >= SSFileRead.Length
-                intReadCount = SSFileRead.Read(SSData, 0, intCount)
+                intReadCount = SSFileRead.Read(SSBuffer, 0, intCount)
                 If intReadCount <> intCount Then intCount = intReadCount
-                SSCryptoStream.Write(SSData, 0, intCount)
+                SSCryptoStream.Write(SSBuffer, 0, intCount)
                 intTotalCount += intCount
                 System.Windows.Forms.Application.DoEvents()
             Loop

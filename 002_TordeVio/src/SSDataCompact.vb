@@ -703,18 +703,18 @@ Public Class SSDataCompact
         Try
             Dim fin As New FileStream(tmp_in, FileMode.Open, FileAccess.Read)
             Dim fout As New FileStream(tmp_out, FileMode.OpenOrCreate, FileAccess.Write)
-            Dim DES As SymmetricAlgorithm = New RC2CryptoServiceProvider
+            Dim cipher As SymmetricAlgorithm = New RC2CryptoServiceProvider
             Try
-                DES.Key = Key
-                DES.IV = IV
-                DES.Padding = PaddingMode.PKCS7
+                cipher.Key = Key
+                cipher.IV = IV
+                cipher.Padding = PaddingMode.PKCS7
                 Dim bin(999999) As Byte
                 Dim rdlen As Long = 0
                 Dim readCount As Integer = 0
                 Dim len As Integer = 1000000
-                Dim desencrypt As ICryptoTransform = DES.CreateEncryptor()
+                Dim encryptor As ICryptoTransform = cipher.CreateEncryptor()
                 Dim CryptStream As New CryptoStream(
-                    fout, desencrypt, CryptoStreamMode.Write)
+                    fout, encryptor, CryptoStreamMode.Write)
                 While rdlen < fin.Length
                     readCount = fin.Read(bin, 0, len)
                     If readCount <> len Then len = readCount
@@ -726,7 +726,7 @@ Public Class SSDataCompact
                 fin.Close()
                 fout.Close()
                 OutputFile = tmp_out
-                IV = DES.IV
+                IV = cipher.IV
                 fin.Dispose()
                 fout.Dispose()
             Catch ex As Exception
@@ -752,16 +752,16 @@ Public Class SSDataCompact
         Dim fin As New FileStream(tmp_in, FileMode.Open, FileAccess.Read)
         Dim fout As New FileStream(tmp_out, FileMode.OpenOrCreate, FileAccess.Write)
         Try
-            Dim DES As SymmetricAlgorithm = New RC2CryptoServiceProvider
-            DES.Key = Key
-            DES.IV = IV
-            DES.Padding = PaddingMode.PKCS7
+            Dim cipher As SymmetricAlgorithm = New RC2CryptoServiceProvider
+            cipher.Key = Key
+            cipher.IV = IV
+            cipher.Padding = PaddingMode.PKCS7
             Dim bin(999999) As Byte
             rdlen = 0
             Dim readCount As Integer = 0
             r = 1000000
-            Dim desdecrypt As ICryptoTransform = DES.CreateDecryptor()
-            Dim CryptStream As New CryptoStream(fout, desdecrypt, CryptoStreamMode.Write)
+            Dim decryptor As ICryptoTransform = cipher.CreateDecryptor()
+            Dim CryptStream As New CryptoStream(fout, decryptor, CryptoStreamMode.Write)
             While (rdlen < fin.Length)
                 readCount = fin.Read(bin, 0, r)
                 If readCount <> r Then r = readCount

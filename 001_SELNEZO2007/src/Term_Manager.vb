@@ -94,7 +94,7 @@ Public Class Term_Manager
         If My.Forms.Main.Fatal = True Then Exit Sub
 
         ' User switches from edit mode to browse mode
-        If CType(Me.Btn_Edit.Text, String) = "E&nd" Then
+        If Me.Btn_Edit.Text = "E&nd" Then
 
             Dim result As DialogResult
             MessageDialogs.CustomMsgBox("Would you like to save your changes?" & Environment.NewLine & "No changes will be lost.", 3, 0, True, result)
@@ -108,7 +108,7 @@ Public Class Term_Manager
             ' Yes commits the edit and saves it; if the save fails the form stays open in edit mode.
             If result = Windows.Forms.DialogResult.Yes Then
                 Btn_Edit_Click(Me.Btn_Edit, EventArgs.Empty)
-                If CType(Me.Btn_Edit.Text, String) = "E&nd" Then
+                If Me.Btn_Edit.Text = "E&nd" Then
                     e.Cancel = True
                     Exit Sub
                 End If

@@ -914,8 +914,6 @@ Public Class SSData
             Dim SSBuffer(999999) As Byte
             Dim intCount, intReadCount As Integer
             Dim intTotalCount As Long
-            intTotalCount = 0
-            intReadCount = 0
             intCount = 1000000
             Dim SSDecrypt As ICryptoTransform = SSEncryption.CreateDecryptor()
             Dim SSCryptoStream As New CryptoStream(SSFileWrite, SSDecrypt, CryptoStreamMode.Write)

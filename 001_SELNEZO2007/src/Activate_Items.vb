@@ -125,14 +125,14 @@ Public Class Activate_Items
 
         Dim SharingProblem As Boolean = False
         Do
-            Dim ErrorMessage As Main.UserPermissions = Nothing
+            Dim CurrentPermissions As Main.UserPermissions = Nothing
             Dim AdminPermissions As Main.UserPermissions = My.Main2.Main.GetPermissions
-            ErrorMessage = AdminPermissions
+            CurrentPermissions = AdminPermissions
 
             ' Users with CanSort skip the permission checks. Others need CanEdit, and
             ' CheckInSession must also pass.
-            If ErrorMessage.CanSort = False Then
-                If ErrorMessage.CanEdit = True Then
+            If CurrentPermissions.CanSort = False Then
+                If CurrentPermissions.CanEdit = True Then
                     If My.Main2.Main.CheckInSession(BSource, g_DataSet, ItemSelect) = False Then
                         MessageDialogs.ShowMessageBox("Action" & " Please Contact" & " Sys Admin" & " Insufficent Privileges", 0, 0, False, DialogResult.OK)
                         Return
@@ -154,7 +154,7 @@ Public Class Activate_Items
                         Holder = DataGridView1.SelectedRows(0).Cells("Student_ID").Value
                         ' Users cannot change their own staff record. The row's Student_ID is
                         ' compared with the login name, ignoring case.
-                        If Holder.ToUpper = ErrorMessage.UserName.ToUpper Then
+                        If Holder.ToUpper = CurrentPermissions.UserName.ToUpper Then
                             MessageDialogs.ShowMessageBox("You are not able to make changes to your own ID", 0, 0, False, DialogResult.OK)
                             Exit Do
                         End If

@@ -383,12 +383,12 @@ Public Class SSDataCompact
     End Function
 #Region "BLOB Support"
     Public Sub SaveBLOB(ByRef DestinationRows As List(Of DataRow), ByVal DestinationColumnName As String, ByVal SourceLocations As List(Of String))
-        Dim ssBLOB As New SSErrors
+        Dim BlobErrors As New SSErrors
         Dim loc As String = String.Empty
         Dim I As Integer
-        ssBLOB.HasErrors = False
-        ssBLOB.Description = String.Empty
-        ssBLOB.Message = String.Empty
+        BlobErrors.HasErrors = False
+        BlobErrors.Description = String.Empty
+        BlobErrors.Message = String.Empty
         For Each itm As String In SourceLocations
             Try
                 loc = itm
@@ -400,15 +400,15 @@ Public Class SSDataCompact
                 fs.Dispose()
                 r.Close()
             Catch ex As Exception
-                ssBLOB.HasErrors = True
-                ssBLOB.Description = "The following error has occurred attempting to save the BLOB."
-                ssBLOB.Message = ex.Message
-                SSError = ssBLOB
+                BlobErrors.HasErrors = True
+                BlobErrors.Description = "The following error has occurred attempting to save the BLOB."
+                BlobErrors.Message = ex.Message
+                SSError = BlobErrors
             End Try
             Application.DoEvents()
             I += 1
         Next
-        SSError = ssBLOB
+        SSError = BlobErrors
     End Sub
 #End Region
 #Region "Read Table from XML"
@@ -777,7 +777,7 @@ Public Class SSDataCompact
         Return
     End Sub
     Public Function SaveBLOB(ByRef DestinationRow As DataRow, ByVal DestinationColumnName As String, ByVal SourceLocation As String) As SSErrors
-        Dim ssBLOB As New SSErrors
+        Dim BlobErrors As New SSErrors
         Dim loc As String = String.Empty
         Try
             loc = SourceLocation
@@ -789,19 +789,19 @@ Public Class SSDataCompact
             fs.Dispose()
             r.Close()
         Catch ex As Exception
-            ssBLOB.HasErrors = True
-            ssBLOB.Description = "The following error has occurred attempting to save the BLOB."
-            ssBLOB.Message = ex.Message
-            Return ssBLOB
+            BlobErrors.HasErrors = True
+            BlobErrors.Description = "The following error has occurred attempting to save the BLOB."
+            BlobErrors.Message = ex.Message
+            Return BlobErrors
         End Try
         Application.DoEvents()
-        ssBLOB.HasErrors = False
-        ssBLOB.Description = String.Empty
-        ssBLOB.Message = String.Empty
-        Return ssBLOB
+        BlobErrors.HasErrors = False
+        BlobErrors.Description = String.Empty
+        BlobErrors.Message = String.Empty
+        Return BlobErrors
     End Function
     Public Sub ReadBLOB(ByVal SourceRow As DataRow, ByVal SourceColumnName As String, ByRef DestinationStream As Stream)
-        Dim ssBLOB As New SSErrors
+        Dim BlobErrors As New SSErrors
         Dim buff() As Byte
         Try
             With SourceRow
@@ -810,17 +810,17 @@ Public Class SSDataCompact
             Dim bw As New BinaryWriter(DestinationStream)
             bw.Write(buff)
         Catch ex As Exception
-            ssBLOB.HasErrors = True
-            ssBLOB.Description = "The following error has occurred attempting to read the BLOB."
-            ssBLOB.Message = ex.Message
-            Me.SSError = ssBLOB
+            BlobErrors.HasErrors = True
+            BlobErrors.Description = "The following error has occurred attempting to read the BLOB."
+            BlobErrors.Message = ex.Message
+            Me.SSError = BlobErrors
             Return
         End Try
         Application.DoEvents()
-        ssBLOB.HasErrors = False
-        ssBLOB.Description = String.Empty
-        ssBLOB.Message = String.Empty
-        Me.SSError = ssBLOB
+        BlobErrors.HasErrors = False
+        BlobErrors.Description = String.Empty
+        BlobErrors.Message = String.Empty
+        Me.SSError = BlobErrors
     End Sub
 #End Region
 #Region "BeforeUpdate Support"

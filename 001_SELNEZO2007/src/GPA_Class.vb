@@ -65,31 +65,31 @@ Public Class GPA_Class
     End Sub
 
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
-        Dim i As Integer, num As Single, num1 As Single, dr As SqlClient.SqlDataReader, con As SqlClient.SqlConnection, cmd As SqlClient.SqlCommand
-        Dim count() As Single, UBound() As Single
+        Dim i As Integer, upperLimit As Single, lowerLimit As Single, dr As SqlClient.SqlDataReader, con As SqlClient.SqlConnection, cmd As SqlClient.SqlCommand
+        Dim upperLimits() As Single, lowerLimits() As Single
         Dim notation() As String, n As Integer
 
         If EditButton.Text = "&Edit" Then     'Edit... 
         Else                                    'Save...
-            num = 0 : num1 = 0               'Initialize to 0.
+            upperLimit = 0 : lowerLimit = 0               'Initialize to 0.
             If String.IsNullOrWhiteSpace(UpperLimitTextBox.Text) Or String.IsNullOrWhiteSpace(LowerLimitTextBox.Text) Then
                 Dialogs.msgbox("Please enter both Upper and Lower limits.", 3, 0, False, DialogResult.OK)
                 Exit Sub
             End If
-            num = CSng(UpperLimitTextBox.Text)
-            num1 = CSng(LowerLimitTextBox.Text)
+            upperLimit = CSng(UpperLimitTextBox.Text)
+            lowerLimit = CSng(LowerLimitTextBox.Text)
 
             'Make sure that Upper Limit > Lower Limit
-            If num < num1 Then
+            If upperLimit < lowerLimit Then
                 Dialogs.msgbox("Upper Limit is higher than your Lower Limit.", 3, 0, False, DialogResult.OK)
                 Exit Sub
-            ElseIf num = num1 Then
+            ElseIf upperLimit = lowerLimit Then
                 Dialogs.msgbox("One of your Upper/Lower Limits is the same.", 3, 0, False, DialogResult.OK)
                 Exit Sub
             End If
 
             'Make sure that the numbers are positive. 
-            If num < 0 Or num1 < 0 Then
+            If upperLimit < 0 Or lowerLimit < 0 Then
                 Dialogs.msgbox("Please check for negative Upper/Lower limit.", 3, 0, False, DialogResult.OK)
                 Exit Sub
             End If
@@ -102,24 +102,24 @@ Public Class GPA_Class
             '       ******Make sure that ranges added does not overlap******
 
             Try
-                count = {}
-                UBound = {}
+                upperLimits = {}
+                lowerLimits = {}
                 notation = {}
 
                 con.Open()
                 dr = cmd.ExecuteReader
 
-                ReDim Preserve count(i), UBound(i), notation(i)
+                ReDim Preserve upperLimits(i), lowerLimits(i), notation(i)
 
                 While dr.Read
-                    count(i) = CSng(dr.Item("LimitUpperBound"))
-                    UBound(i) = CSng(dr.Item("LimitLowerBound"))
+                    upperLimits(i) = CSng(dr.Item("LimitUpperBound"))
+                    lowerLimits(i) = CSng(dr.Item("LimitLowerBound"))
                     notation(i) = CStr(dr.Item("Notation"))
                     i = i + 1
 
-                    ReDim Preserve count(i), UBound(i), notation(i)
+                    ReDim Preserve upperLimits(i), lowerLimits(i), notation(i)
                 End While
-                ReDim Preserve count(i - 1), UBound(i - 1), notation(i - 1)
+                ReDim Preserve upperLimits(i - 1), lowerLimits(i - 1), notation(i - 1)
 
                 Dim curRow As DataRow = CType(GPA_Class_BS.Current, DataRowView).Row
                 Dim skipNotation As String = NotationTextBox.Text
@@ -128,16 +128,16 @@ Public Class GPA_Class
                 'Verifies if the limits specified is within 
                 Try
                     For n = 0 To i - 1
-                        ' Column names are swapped in the arrays: count holds each row's upper
-                        ' bound and UBound its lower bound. A row whose notation matches the record's
+                        ' In the arrays, upperLimits holds each row's upper
+                        ' bound and lowerLimits its lower bound. A row whose notation matches the record's
                         ' saved notation (the box, for a new record) is skipped, so an edited record is not compared with its own stored
                         ' copy. Example: saving 85 to 75 against a stored 90 to 80 hits the last
                         ' clause (75 < 80 and 85 >= 80), and 95 to 70 hits the first (95 > 90 and
                         ' 70 <= 90).
-                        If ((CDbl(UpperLimitTextBox.Text) > count(n) And CDbl(LowerLimitTextBox.Text) <= count(n)) _
-                            Or (CDbl(UpperLimitTextBox.Text) < count(n) And CDbl(LowerLimitTextBox.Text) > UBound(n)) _
-                            Or (CDbl(LowerLimitTextBox.Text) >= UBound(n) And CDbl(UpperLimitTextBox.Text) <= count(n)) _
-                            Or (CDbl(LowerLimitTextBox.Text) < UBound(n) And CDbl(UpperLimitTextBox.Text) >= UBound(n))) _
+                        If ((CDbl(UpperLimitTextBox.Text) > upperLimits(n) And CDbl(LowerLimitTextBox.Text) <= upperLimits(n)) _
+                            Or (CDbl(UpperLimitTextBox.Text) < upperLimits(n) And CDbl(LowerLimitTextBox.Text) > lowerLimits(n)) _
+                            Or (CDbl(LowerLimitTextBox.Text) >= lowerLimits(n) And CDbl(UpperLimitTextBox.Text) <= upperLimits(n)) _
+                            Or (CDbl(LowerLimitTextBox.Text) < lowerLimits(n) And CDbl(UpperLimitTextBox.Text) >= lowerLimits(n))) _
                             AndAlso notation(n) <> skipNotation Then
                             Dialogs.msgbox("Your limits overlap with another classification.", 3, 0, False, DialogResult.OK)
                             con.Close()

@@ -50,10 +50,10 @@ Public Class SSPageNavigator
 #Region "Navigational Methods"
 
     Public Sub SetReportNavigation(ByVal ReportTable As DataTable, ByVal ReportData As SSData)
-        Dim lp As New LinkLabel
-        Dim pp As New LinkLabel
-        Dim fp As New LinkLabel
-        Dim np As New LinkLabel
+        Dim firstLink As New LinkLabel
+        Dim nextLink As New LinkLabel
+        Dim prevLink As New LinkLabel
+        Dim lastLink As New LinkLabel
         Dim pagecount As Double
         Dim tempfloat As Double
         With ReportData
@@ -63,11 +63,11 @@ Public Class SSPageNavigator
             ' link flag ends up False.
             If recordcount > .FetchLimit.RecordSize Then
                 If dp.StartRow = .FetchLimit.RecordSize Then
-                    lp.Enabled = False
-                    fp.Enabled = False
+                    firstLink.Enabled = False
+                    prevLink.Enabled = False
                 Else
-                    lp.Enabled = True
-                    fp.Enabled = True
+                    firstLink.Enabled = True
+                    prevLink.Enabled = True
                 End If
 
                 ' RecordSize must be nonzero. With zero, the floating division gives infinity or
@@ -81,35 +81,35 @@ Public Class SSPageNavigator
                 ' Count - RecordSize.
                 If tempfloat = 0 Then
                     If .FetchLimit.StartRow <= (.Count - .FetchLimit.RecordSize) Then
-                        pp.Enabled = True
-                        np.Enabled = True
+                        nextLink.Enabled = True
+                        lastLink.Enabled = True
                     Else
-                        pp.Enabled = False
-                        np.Enabled = False
+                        nextLink.Enabled = False
+                        lastLink.Enabled = False
                     End If
                 Else
                     ' RecordSize * tempfloat is the row count of the short final page, here 10 *
                     ' 0.5 = 5, so the limit is 25 - 5 = 20. CInt rounds to the nearest integer,
                     ' which absorbs floating error such as 0.3 * 10.
                     If .FetchLimit.StartRow <= CInt(.Count - (.FetchLimit.RecordSize * tempfloat)) Then
-                        pp.Enabled = True
-                        np.Enabled = True
+                        nextLink.Enabled = True
+                        lastLink.Enabled = True
                     Else
-                        pp.Enabled = False
-                        np.Enabled = False
+                        nextLink.Enabled = False
+                        lastLink.Enabled = False
                     End If
                 End If
             Else
-                lp.Enabled = False
-                np.Enabled = False
-                pp.Enabled = False
-                fp.Enabled = False
+                firstLink.Enabled = False
+                lastLink.Enabled = False
+                nextLink.Enabled = False
+                prevLink.Enabled = False
             End If
 
-            fpl = lp.Enabled
-            npl = pp.Enabled
-            prl = fp.Enabled
-            lpl = np.Enabled
+            fpl = firstLink.Enabled
+            npl = nextLink.Enabled
+            prl = prevLink.Enabled
+            lpl = lastLink.Enabled
         End With
     End Sub
 
@@ -117,10 +117,10 @@ Public Class SSPageNavigator
     ''' Same rules as the SSData overload, applied to SSDataCompact.
     ''' </summary>
     Public Sub SetReportNavigation(ByVal ReportTable As DataTable, ByVal ReportData As SSDataCompact)
-        Dim lp As New LinkLabel
-        Dim pp As New LinkLabel
-        Dim fp As New LinkLabel
-        Dim np As New LinkLabel
+        Dim firstLink As New LinkLabel
+        Dim nextLink As New LinkLabel
+        Dim prevLink As New LinkLabel
+        Dim lastLink As New LinkLabel
         Dim pagecount As Double
         Dim tempfloat As Double
         With ReportData
@@ -128,11 +128,11 @@ Public Class SSPageNavigator
             Dim recordcount As Long = .Count
             If recordcount > .FetchLimit.RecordSize Then
                 If dp.StartRow = .FetchLimit.RecordSize Then
-                    lp.Enabled = False
-                    fp.Enabled = False
+                    firstLink.Enabled = False
+                    prevLink.Enabled = False
                 Else
-                    lp.Enabled = True
-                    fp.Enabled = True
+                    firstLink.Enabled = True
+                    prevLink.Enabled = True
                 End If
 
                 pagecount = .Count / .FetchLimit.RecordSize
@@ -140,32 +140,32 @@ Public Class SSPageNavigator
 
                 If tempfloat = 0 Then
                     If .FetchLimit.StartRow <= (.Count - .FetchLimit.RecordSize) Then
-                        pp.Enabled = True
-                        np.Enabled = True
+                        nextLink.Enabled = True
+                        lastLink.Enabled = True
                     Else
-                        pp.Enabled = False
-                        np.Enabled = False
+                        nextLink.Enabled = False
+                        lastLink.Enabled = False
                     End If
                 Else
                     If .FetchLimit.StartRow <= CInt(.Count - (.FetchLimit.RecordSize * tempfloat)) Then
-                        pp.Enabled = True
-                        np.Enabled = True
+                        nextLink.Enabled = True
+                        lastLink.Enabled = True
                     Else
-                        pp.Enabled = False
-                        np.Enabled = False
+                        nextLink.Enabled = False
+                        lastLink.Enabled = False
                     End If
                 End If
             Else
-                lp.Enabled = False
-                np.Enabled = False
-                pp.Enabled = False
-                fp.Enabled = False
+                firstLink.Enabled = False
+                lastLink.Enabled = False
+                nextLink.Enabled = False
+                prevLink.Enabled = False
             End If
 
-            fpl = lp.Enabled
-            npl = pp.Enabled
-            prl = fp.Enabled
-            lpl = np.Enabled
+            fpl = firstLink.Enabled
+            npl = nextLink.Enabled
+            prl = prevLink.Enabled
+            lpl = lastLink.Enabled
         End With
     End Sub
 

@@ -37,7 +37,7 @@ Public Class Import_Manager
         ucOverwritesShown = False
         Dim ImportFileName As String
 
-        Dim structSelectedDataType As System.Windows.Forms.DialogResult = DialogResult.No
+        Dim OpenResult As System.Windows.Forms.DialogResult = DialogResult.No
 
         'Select the file for importing
         Dim Open_File As New OpenFileDialog
@@ -51,8 +51,8 @@ Public Class Import_Manager
         End With
 
 
-        structSelectedDataType = Open_File.ShowDialog()
-        If structSelectedDataType = DialogResult.Cancel Then
+        OpenResult = Open_File.ShowDialog()
+        If OpenResult = DialogResult.Cancel Then
             Main.BusyState = False
             Exit Sub
         End If

@@ -349,13 +349,13 @@ Partial Public Class Main
         End Try
 
         Dim OpenFileDialog As New System.Windows.Forms.OpenFileDialog
-        Dim ChosenFile As DialogResult
-        ChosenFile = DialogResult.No
+        Dim OpenResult As DialogResult
+        OpenResult = DialogResult.No
 
         OpenFileDialog.Filter = "DBackup Archive Files (*.dbz)|*.dbz"
         OpenFileDialog.Title = "Select the database backup file to restore"
-        ChosenFile = OpenFileDialog.ShowDialog
-        If ChosenFile = DialogResult.Cancel Then Exit Sub
+        OpenResult = OpenFileDialog.ShowDialog
+        If OpenResult = DialogResult.Cancel Then Exit Sub
 
         Dim intCounter As Integer
         Dim StatusMessage As String

@@ -163,11 +163,11 @@ Public Class Promote_Exception
     End Sub
 
     Private Sub Btn_Force_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Force.Click
-        Dim ox As DialogResult = Windows.Forms.DialogResult.No
+        Dim Answer As DialogResult = Windows.Forms.DialogResult.No
         Dim tx As Integer = -1
-        Dialogs.DoMsg(StringLookup.GetString(707870056), 2, 0, True, ox)
+        Dialogs.DoMsg(StringLookup.GetString(707870056), 2, 0, True, Answer)
 
-        If ox = Windows.Forms.DialogResult.No Then Exit Sub
+        If Answer = Windows.Forms.DialogResult.No Then Exit Sub
 
         AppHost.Forms.Main.BusyState = True
         For Each ro As DataGridViewRow In DG_Student.SelectedRows

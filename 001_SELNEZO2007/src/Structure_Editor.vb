@@ -168,7 +168,7 @@ Public Class Structure_Editor
         Dim Current_Role As String
         Dim SQL_Structure As SqlClient.SqlDataAdapter
         Dim rowinx As Long = -1
-        Dim rv4 As DialogResult
+        Dim DeleteAnswer As DialogResult
         Current_Role = String.Empty
         ' Deleting follows the same pattern as editing, using CanGroup and CanRefresh.
         If Not Permissions.CanGroup Then
@@ -199,10 +199,10 @@ Public Class Structure_Editor
 
         If BS.Count < 1 Then RtnMessage(Ex_NoRec_ErrMsg, 3, 0, False) : Exit Sub
 
-        rv4 = DialogResult.No
-        ' rv4 starts as No, so nothing is removed unless RtnMessage sets it to another value.
-        RtnMessage(Del_QueMsg, 1, 0, True, rv4)
-        If rv4 = DialogResult.No Then Exit Sub
+        DeleteAnswer = DialogResult.No
+        ' DeleteAnswer starts as No, so nothing is removed unless RtnMessage sets it to another value.
+        RtnMessage(Del_QueMsg, 1, 0, True, DeleteAnswer)
+        If DeleteAnswer = DialogResult.No Then Exit Sub
         Dim DelRow As DataRowView = CType(BS.Current, DataRowView)
         Try
             BS.RemoveCurrent()

@@ -824,7 +824,7 @@ Public Class Student_Manager
         End Try
 
         If SELNEZO_Bind.Count <> 0 Then
-            Dim AJLE As DialogResult = DialogResult.No
+            Dim DeleteAnswer As DialogResult = DialogResult.No
             Dim Text_To_update As String = String.Empty
 
             Try
@@ -834,10 +834,10 @@ Public Class Student_Manager
 
             End Try
 
-            MessageDialogs.DisplayMessage(MV_Msg_Sure_Delete, 3, 0, True, AJLE)
+            MessageDialogs.DisplayMessage(MV_Msg_Sure_Delete, 3, 0, True, DeleteAnswer)
 
 
-            If AJLE = DialogResult.Yes Then
+            If DeleteAnswer = DialogResult.Yes Then
                 Dim DelRow As DataRowView = CType(SELNEZO_Bind.Current, DataRowView)
 
                 Try
@@ -883,8 +883,8 @@ Public Class Student_Manager
 
                 My.Forms.Focus_Course.ShowDialog()
             Catch ex As Exception
-                Dim figgy As DialogResult = DialogResult.OK
-                MessageDialogs.DisplayMessage(MV_Msg_Error_Loading_Child & System.Environment.NewLine & sender.ToString, 3, 0, False, figgy)
+                Dim ErrorAnswer As DialogResult = DialogResult.OK
+                MessageDialogs.DisplayMessage(MV_Msg_Error_Loading_Child & System.Environment.NewLine & sender.ToString, 3, 0, False, ErrorAnswer)
                 My.Forms.Focus_Course.Dispose()
                 My.Forms.Main.CreateDump()
 

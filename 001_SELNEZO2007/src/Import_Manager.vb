@@ -28,7 +28,7 @@ Public Class Import_Manager
     End Sub
 
     'Opens an exported data file, decrypts it and loads its tables into the import view
-    Private Sub Btn_Import_Data(ByVal e As Object, ByVal ea As System.EventArgs) Handles OpenButton.Click
+    Private Sub Btn_Import_Data(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenButton.Click
         If Main.CheckState Then
             Exit Sub
         Else

@@ -10,7 +10,7 @@ Partial Public Class Main
 #Region "Session Events"
 
 
-    Private Sub SynchronizeRecordNumbers(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles SynchronizeRecordNumbersMenuItem.Click
+    Private Sub SynchronizeRecordNumbers(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SynchronizeRecordNumbersMenuItem.Click
         If Me.CheckState Then Exit Sub
 
 
@@ -111,7 +111,7 @@ Partial Public Class Main
         Dialogs.DisplayMessage("Ready", 3, 0, False, DialogResult.OK)
     End Sub
 
-    Private Sub OpenMainDialog(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub OpenMainDialog(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.CheckState Then Exit Sub
 
         Dim mdiChild As Form
@@ -133,7 +133,7 @@ Partial Public Class Main
         End Try
         Me.BusyState = False
     End Sub
-    Private Sub OpenTestResults(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles StudentExamResultsToolStripMenuItem.Click
+    Private Sub OpenTestResults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudentExamResultsToolStripMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim ResetScreen As New Test_Results
@@ -145,7 +145,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub OpenTestResultsByType(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles Mnu_Combined_Result.Click
+    Private Sub OpenTestResultsByType(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Combined_Result.Click
         If Me.CheckState Then Exit Sub
 
         Dim ResetScreen As New Test_Results
@@ -159,7 +159,7 @@ Partial Public Class Main
         Me.BusyState = False
     End Sub
 
-    Private Sub OpenMiscReports(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles ReportBuliderToolStripMenuItem.Click
+    Private Sub OpenMiscReports(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportBuliderToolStripMenuItem.Click
 
         If Me.CheckState Then Exit Sub
 
@@ -175,7 +175,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub PrintReport(ByVal e As System.Object, ByVal [as] As System.EventArgs) Handles PrintMenuItem.Click
+    Private Sub PrintReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintMenuItem.Click
         If Me.CheckState Then Exit Sub
 
         Dim result As DialogResult
@@ -202,7 +202,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub PrintReportDirect(ByVal e As System.Object, ByVal [as] As System.EventArgs)
+    Private Sub PrintReportDirect(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not Me._permissions.CanPrint Then
             Dialogs.DisplayMessage("Operation not allowed", 0, 0, False, DialogResult.OK)
             Exit Sub
@@ -557,7 +557,7 @@ LoopPoint:
 
     End Sub
 
-    Private Sub HandleRowUpdating2(ByVal e As Object, ByVal [as] As SqlRowUpdatingEventArgs)
+    Private Sub HandleRowUpdating2(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs)
 
 
     End Sub

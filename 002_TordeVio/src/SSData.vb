@@ -991,12 +991,12 @@ Public Class SSData
     End Sub
 
 
-    Private Sub dataUpdating(ByVal e As Object, ByVal a As System.Data.SqlClient.SqlRowUpdatingEventArgs) Handles SSAdapt.RowUpdating
-        RaiseEvent BeforeUpdate(e, a)
+    Private Sub dataUpdating(ByVal sender As Object, ByVal e As System.Data.SqlClient.SqlRowUpdatingEventArgs) Handles SSAdapt.RowUpdating
+        RaiseEvent BeforeUpdate(sender, e)
     End Sub
 
-    Private Sub dataUpdated(ByVal e As Object, ByVal a As System.Data.SqlClient.SqlRowUpdatedEventArgs) Handles SSAdapt.RowUpdated
-        RaiseEvent AfterUpdate(e, a)
+    Private Sub dataUpdated(ByVal sender As Object, ByVal e As System.Data.SqlClient.SqlRowUpdatedEventArgs) Handles SSAdapt.RowUpdated
+        RaiseEvent AfterUpdate(sender, e)
     End Sub
 
     Public Function FindSingle(ByVal SSTable As DataTable, ByVal SearchColumn As String, ByVal ReturnColumn As String, ByVal SearchValue As String) As SSFind

@@ -544,7 +544,7 @@ Retry:
         Return OutputFile
     End Function
 
-    Private Sub ShowAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupDatabaseMenuItem.Click
+    Private Sub BackupDatabase(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupDatabaseMenuItem.Click
 
         Dim secAx As UserPermissions
 

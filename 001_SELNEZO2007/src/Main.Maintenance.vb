@@ -63,7 +63,7 @@ Partial Public Class Main
         AddLog("Joined Userdata and DB", 3)
     End Sub
 
-    Private Sub OpenSettingsDialog(ByVal Sender As Object, ByVal e As EventArgs)
+    Private Sub OpenMaintainData(ByVal Sender As Object, ByVal e As EventArgs)
         Try
             MaintainData.ShowDialog()
         Catch ex As Exception

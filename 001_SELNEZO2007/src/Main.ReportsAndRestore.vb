@@ -111,7 +111,7 @@ Partial Public Class Main
         Dialogs.DisplayMessage("Ready", 3, 0, False, DialogResult.OK)
     End Sub
 
-    Private Sub OpenMainDialog(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenCreateRestore(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.CheckState Then Exit Sub
 
         Dim mdiChild As Form
@@ -271,7 +271,7 @@ Partial Public Class Main
         End Try
         Me.BusyState = False
     End Sub
-    Private Sub OpenReportViewer(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenCourseStd(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.CheckState Then Exit Sub
 
         If Not _permissions.CanView Then

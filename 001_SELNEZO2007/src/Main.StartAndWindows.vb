@@ -225,11 +225,11 @@ Partial Public Class Main
             ReportsToolStripMenuItem, ImportToolStripMenuItem, ExportDataToolStripMenuItem, ArchiveMenuItem, Mnu_Properties, New ToolStripSeparator, _
             New ToolStripMenuItem("Clear Table Rows", Nothing, AddressOf ClearTableRows), _
             New ToolStripMenuItem("Delete Data Directory", Nothing, AddressOf DeleteDataDirectory), _
-            New ToolStripMenuItem("Create Restore", Nothing, AddressOf OpenMainDialog), _
+            New ToolStripMenuItem("Create Restore", Nothing, AddressOf OpenCreateRestore), _
             New ToolStripMenuItem("Admin Tools", Nothing, AddressOf ShowAdminDialog), _
-            New ToolStripMenuItem("Maintain Data", Nothing, AddressOf OpenSettingsDialog), _
+            New ToolStripMenuItem("Maintain Data", Nothing, AddressOf OpenMaintainData), _
             New ToolStripMenuItem("Report Options", Nothing, AddressOf OpenReportOptions), _
-            New ToolStripMenuItem("Course Std", Nothing, AddressOf OpenReportViewer), _
+            New ToolStripMenuItem("Course Std", Nothing, AddressOf OpenCourseStd), _
             New ToolStripMenuItem("Start Dialog", Nothing, AddressOf HandleStartClick), _
             New ToolStripMenuItem("First View", Nothing, AddressOf HandleOpenFirstViewClick), _
             New ToolStripMenuItem("Second View", Nothing, AddressOf HandleOpenSecondViewClick)})

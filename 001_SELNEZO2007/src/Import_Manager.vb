@@ -384,7 +384,7 @@ Edit_State:
 
     End Sub
 
-    Private Sub DB_Connection_Madness(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Import_Manager_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Main.MakeInactiveMenuItem.Enabled = False
     End Sub
 
@@ -755,7 +755,7 @@ Continue_Check:         'Regardless of whether the row has an error or not the p
         'catches the error
 
     End Sub
-    Private Sub dgExportNotRun(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles WarningsLink.LinkClicked
+    Private Sub WarningsLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles WarningsLink.LinkClicked
 
         Try
             If Main.BusyState Then
@@ -787,7 +787,7 @@ Continue_Check:         'Regardless of whether the row has an error or not the p
     Private Sub UserInput_Changed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ImportTypeCombo.KeyUp
         Check_Overwrites(True)
     End Sub
-    Private Sub valSearchTypeKeyDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportTypeCombo.TextChanged
+    Private Sub ImportTypeCombo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportTypeCombo.TextChanged
         Check_Overwrites(True)
 
     End Sub

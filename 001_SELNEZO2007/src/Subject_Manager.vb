@@ -27,26 +27,26 @@ Public Class Subject_Manager
 
         ' Clearing and refilling SCHEDULER resets YearComboBox, which lists SchedsBind. Its text
         ' is saved first and put back afterwards so the shown Level value is kept.
-        Dim CurrentIndex As String = YearComboBox.Text
+        Dim YearText As String = YearComboBox.Text
         SubDataset.Tables("SCHEDULER").Clear()
         SchedsAdaptor.Fill(SubDataset.Tables("SCHEDULER"))
-        YearComboBox.Text = CurrentIndex
+        YearComboBox.Text = YearText
         ' Each time this form is activated, Main receives its adapter, dataset and binding source.
         Main.GetChildAdapter = SubAdapter
         Main.GetChildDataSet = SubDataset
         Main.GetChildBind = SubBind
-        Dim SubToFind As String = String.Empty
+        Dim ParentUnitName As String = String.Empty
 
         Try
             ' Rows(Position) throws when the table is empty or Position is -1. The empty Catch
-            ' then leaves UnitTable as the previous list and SubToFind as an empty string.
-            UnitTable = Units_Browse_Mode(SubDataset.Tables("Subject").Rows(SubBind.CurrencyManager.Position)("Parent_Unit"), SubToFind)
+            ' then leaves UnitTable as the previous list and ParentUnitName as an empty string.
+            UnitTable = Units_Browse_Mode(SubDataset.Tables("Subject").Rows(SubBind.CurrencyManager.Position)("Parent_Unit"), ParentUnitName)
 
         Catch
         End Try
 
         ParentUnitComboBox.DataSource = UnitTable
-        ParentUnitComboBox.Text = SubToFind
+        ParentUnitComboBox.Text = ParentUnitName
 
         ' CompulsoryComboBox has no data binding. It is set by lookup on activation, on position
         ' change, after list changes and after a delete.
@@ -76,7 +76,7 @@ Public Class Subject_Manager
 
         End If
     End Sub
-    Private Sub CFL(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Subject_Manager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim OrderDataRow As DataRow
 
@@ -469,20 +469,20 @@ Public Class Subject_Manager
 
     End Sub
 
-    Private Sub PJ1_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub SubBind_PositionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                 Handles SubBind.PositionChanged
-        Dim UnitsNotInSub As String = String.Empty
+        Dim ParentUnitName As String = String.Empty
 
         Try
 
-            UnitTable = Units_Browse_Mode(SubDataset.Tables("Subject").Rows(SubBind.CurrencyManager.Position)("Parent_Unit"), UnitsNotInSub)
+            UnitTable = Units_Browse_Mode(SubDataset.Tables("Subject").Rows(SubBind.CurrencyManager.Position)("Parent_Unit"), ParentUnitName)
 
         Catch ex As Exception
 
         End Try
 
         ParentUnitComboBox.DataSource = UnitTable
-        ParentUnitComboBox.Text = UnitsNotInSub
+        ParentUnitComboBox.Text = ParentUnitName
 
         CompulsoryComboBox.Text = SubDataset.Find("Subject", "ID", "COMPULSORY", SubjectIdTextBox.Text).Label
     End Sub
@@ -527,7 +527,7 @@ Public Class Subject_Manager
                 ' DELETE. If Update fails, the row is restored locally.
                 SubBind.RemoveCurrent()
                 SubAdapter.Update(SubDataset.Tables("Subject"))
-                PJ1_Changed(SubBind, EventArgs.Empty)
+                SubBind_PositionChanged(SubBind, EventArgs.Empty)
 
             Catch ex As Exception
                 DelRow.Row.RejectChanges()

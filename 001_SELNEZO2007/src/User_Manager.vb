@@ -416,7 +416,7 @@ Public Class User_Manager
         End If
     End Sub
 
-    Private Sub CmbUserName_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbUserName.DropDownClosed
+    Private Sub CmbUserName_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbUserName.DropDownClosed
         Dim newposition As Integer
         If CmbUserName.Text <> String.Empty Then
             If My.Forms.Main.GetCurrentUserName = "Administrator" And BtnAddUser.Enabled = False Then Exit Sub

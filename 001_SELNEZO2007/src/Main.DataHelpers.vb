@@ -24,13 +24,13 @@ Partial Public Class Main
         Dim TermGpa As Single
         Dim PrgStudent As DataTable
         Dim TermSumPoints As Single
-        Dim TermCount As Integer
+        Dim TermCredits As Integer
         Dim CheckGpaCredit As CreditSummary
         Dim DegreeHandler As SqlCommand
         Dim Gpa_Handler As SqlDataAdapter
         Dim GradeCount As Integer
-        Dim GradeTab As Single
-        Dim GradeTable As Single
+        Dim EnrolMark As Single
+        Dim GradePoint As Single
         Dim TempData As GpaResult
 
         StudentYearHandler = New SqlDataAdapter("SELECT DISTINCT StudentYear FROM Enrollment WHERE StudentID=@StudentID ORDER BY StudentYear ASC", ThisConnection)
@@ -41,42 +41,42 @@ Partial Public Class Main
         StudentYearHandler.Fill(PrgStudent) 'Returns only years student has been in attendance
         Degree = "Good Standing"
         If (GetClass = False) Then
-            For Each ThisClass As DataRow In PrgStudent.Rows
+            For Each ThisYear As DataRow In PrgStudent.Rows
                 ' Only enrollments whose Status is NULL or empty count toward any GPA.
                 StudentYearHandler.SelectCommand.CommandText = "SELECT Course.CreditUnits, Enrollment.CourseID, Enrollment.StudentYear, Enrollment.Term, Enrollment.Mark, Enrollment.Status FROM Enrollment" + _
                                                                " INNER JOIN Course ON Enrollment.CourseID=Course.CourseID WHERE ((Enrollment.StudentID=@StudentID)AND(Enrollment.StudentYear=@StudentYear)AND" + _
                                                                "(Enrollment.Status IS NULL))OR((Enrollment.StudentID=@StudentID)AND(Enrollment.StudentYear=@StudentYear)AND(Enrollment.Status='')) ORDER BY Enrollment.Term ASC"
                 StudentYearHandler.SelectCommand.Parameters.Clear()
                 StudentYearHandler.SelectCommand.Parameters.AddWithValue("@StudentID", Student_ID)
-                StudentYearHandler.SelectCommand.Parameters.AddWithValue("@StudentYear", ThisClass("StudentYear"))
+                StudentYearHandler.SelectCommand.Parameters.AddWithValue("@StudentYear", ThisYear("StudentYear"))
 
                 MyDataset.Tables("Enrollment").Clear()
                 StudentYearHandler.Fill(MyDataset.Tables("Enrollment"))
-                TermSumPoints = 0 : TermCount = 0
+                TermSumPoints = 0 : TermCredits = 0
 
                 For GradeCount = 0 To MyDataset.Tables("Enrollment").Rows.Count - 1
                     Try
                         ' A row that throws anywhere in this block, such as a mark that will not
                         ' convert, is dropped by the empty Catch and adds nothing to any total.
                         If (MyDataset.Tables("Enrollment").Rows(GradeCount)("Mark") <> String.Empty) Then
-                            GradeTab = MyDataset.Tables("Enrollment").Rows(GradeCount)("Mark")
-                            GradeTable = Calc_Grade(CInt(GradeTab)).Rate
+                            EnrolMark = MyDataset.Tables("Enrollment").Rows(GradeCount)("Mark")
+                            GradePoint = Calc_Grade(CInt(EnrolMark)).Rate
                             TermCourseLoad = MyDataset.cx("Student", "CourseID", "Course", MyDataset.Tables("Enrollment").Rows(GradeCount)("CourseID")).Label
 
                             'Running Total of Session and CGPA Here'
-                            SumPoints = SumPoints + (GradeTable * TermCourseLoad) '5x3
+                            SumPoints = SumPoints + (GradePoint * TermCourseLoad) '5x3
                             SumCredits = SumCredits + TermCourseLoad '3
                             'Running Total of Semester GPA Here'
                             If (StudentYear <> String.Empty) Then
                                 ' With a year given, only that year and term feed TermGpa. Without
                                 ' one, TermGpa covers the whole year being looped.
                                 If (MyDataset.Tables("Enrollment").Rows(GradeCount)("StudentYear") = StudentYear And MyDataset.Tables("Enrollment").Rows(GradeCount)("Term") = Term) Then
-                                    TermSumPoints = TermSumPoints + (GradeTable * TermCourseLoad) '5x3
-                                    TermCount = TermCount + TermCourseLoad '3
+                                    TermSumPoints = TermSumPoints + (GradePoint * TermCourseLoad) '5x3
+                                    TermCredits = TermCredits + TermCourseLoad '3
                                 End If
                             Else
-                                TermSumPoints = TermSumPoints + (GradeTable * TermCourseLoad) '5x3
-                                TermCount = TermCount + TermCourseLoad '3
+                                TermSumPoints = TermSumPoints + (GradePoint * TermCourseLoad) '5x3
+                                TermCredits = TermCredits + TermCourseLoad '3
                             End If
                         End If
                     Catch Ex As Exception
@@ -85,7 +85,7 @@ Partial Public Class Main
 
                 Next
 
-                If (ThisClass Is PrgStudent.Rows(0)) Then
+                If (ThisYear Is PrgStudent.Rows(0)) Then
                     CheckGpaCredit = GetCredits(Student_ID)
                     SumCredits = SumCredits + CheckGpaCredit.Used
                     SumPoints = SumPoints + CheckGpaCredit.Earned
@@ -94,7 +94,7 @@ Partial Public Class Main
                 ' With zero credits the division is skipped, so Gpa keeps the value from the
                 ' previous year, or 0.
                 If (SumCredits > 0) Then Gpa = (SumPoints / SumCredits)
-                If (TermCount > 0) Then TermGpa = (TermSumPoints / TermCount)
+                If (TermCredits > 0) Then TermGpa = (TermSumPoints / TermCredits)
                 ' Math.Round rounds midpoints to even, so 3.456 becomes 3.46 and 3.445 becomes
                 ' 3.44.
                 Gpa = Math.Round(Gpa, 2)
@@ -106,7 +106,7 @@ Partial Public Class Main
                                                    " WHERE StudentID=@StudentID AND StudentYear=@StudentYear", ThisConnection)
                     DegreeHandler.Parameters.AddWithValue("@TermGpa", CDec(TermGpa))
                     DegreeHandler.Parameters.AddWithValue("@StudentID", Student_ID)
-                    DegreeHandler.Parameters.AddWithValue("@StudentYear", ThisClass("StudentYear"))
+                    DegreeHandler.Parameters.AddWithValue("@StudentYear", ThisYear("StudentYear"))
                     Try
                         ThisConnection.Open()
                         DegreeHandler.ExecuteNonQuery()
@@ -156,14 +156,14 @@ Partial Public Class Main
     ''' stamp belongs to the current user and is later than this login.
     ''' </summary>
     Public Function CheckInSession(ByVal Binding As BindingSource, ByVal Mydataset As BackupDataSet, ByVal TableName As String) As Boolean
-        Dim Loader As Integer = 0
+        Dim CharPos As Integer = 0
         Try
             ' The split is at the first colon because the time part holds colons of its own. A
             ' user name containing ':' would split in the wrong place.
-            For Loader = 1 To Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"))
-                If (Mid(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), Loader, 1) = ":") Then
+            For CharPos = 1 To Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"))
+                If (Mid(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), CharPos, 1) = ":") Then
                     ' Both times are compared as dates, not as text.
-                    If (CDate(Strings.Right(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment")) - Loader)) > CDate(GetLogInTime) And Strings.Left(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), (Loader - 1)) = GetCurrentUserName) Then
+                    If (CDate(Strings.Right(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), Len(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment")) - CharPos)) > CDate(GetLogInTime) And Strings.Left(Mydataset.Tables(TableName).Rows(Binding.Position)("Comment"), (CharPos - 1)) = GetCurrentUserName) Then
                         Return True
                     End If
                     Return False
@@ -206,7 +206,7 @@ Partial Public Class Main
         Dim MyRow As DataRow = TrailViewer.Tables("AuditTrail").NewRow
         Dim MyComments As StringBuilder = New StringBuilder
         Dim CommandBuilder = New SqlClient.SqlCommandBuilder(MyAdapter)
-        Dim OriginalSchema As DataRow = Data.Row
+        Dim ChangedRow As DataRow = Data.Row
         Dim MyColumns As Integer = 0
         Dim Timedatestamp As Boolean = False
 
@@ -225,7 +225,7 @@ Partial Public Class Main
                 ' Only Student and Enrollment rows get the StudentID prefix. A missing column is
                 ' ignored.
                 If (Data.TableMapping.DataSetTable.ToString = "Student" Or Data.TableMapping.DataSetTable.ToString = "Enrollment") Then
-                    MyComments.Append(OriginalSchema("StudentID") & " Records Changed:")
+                    MyComments.Append(ChangedRow("StudentID") & " Records Changed:")
                     MyComments.Append(Environment.NewLine)
                 End If
             Catch Ex As Exception
@@ -235,8 +235,8 @@ Partial Public Class Main
 
                 ' Modified rows log only the columns whose text differs. Deletes log every column.
                 ' Rows with no Original version, such as inserts, log every current value.
-                If (OriginalSchema.HasVersion(DataRowVersion.Original) And Data.StatementType <> StatementType.Delete) Then
-                    If (OriginalSchema.Item(iColumn, DataRowVersion.Original).ToString <> OriginalSchema.Item(iColumn, DataRowVersion.Current).ToString) Then
+                If (ChangedRow.HasVersion(DataRowVersion.Original) And Data.StatementType <> StatementType.Delete) Then
+                    If (ChangedRow.Item(iColumn, DataRowVersion.Original).ToString <> ChangedRow.Item(iColumn, DataRowVersion.Current).ToString) Then
 
                         If Timedatestamp = False Then
                             Try
@@ -250,20 +250,20 @@ Partial Public Class Main
                         End If
 
                         ' Key fields are matched by Caption and logged without their values.
-                        If OriginalSchema.Table.Columns(iColumn).Caption = "StudentID" Then
-                            MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Key Field Changed")
+                        If ChangedRow.Table.Columns(iColumn).Caption = "StudentID" Then
+                            MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Key Field Changed")
                             MyComments.Append(Environment.NewLine)
                             ChangedAT = True
-                        ElseIf OriginalSchema.Table.Columns(iColumn).Caption = "CardholderID" Then
-                            MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Key Field Changed")
+                        ElseIf ChangedRow.Table.Columns(iColumn).Caption = "CardholderID" Then
+                            MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Key Field Changed")
                             MyComments.Append(Environment.NewLine)
                             ChangedAT = True
-                        ElseIf OriginalSchema.Table.Columns(iColumn).Caption = "StaffID" Then
-                            MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Key Field Changed")
+                        ElseIf ChangedRow.Table.Columns(iColumn).Caption = "StaffID" Then
+                            MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Key Field Changed")
                             MyComments.Append(Environment.NewLine)
                             ChangedAT = True
                         Else
-                            MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Field Changed from " & OriginalSchema.Item(iColumn, DataRowVersion.Original) & " To: " & OriginalSchema.Item(iColumn, DataRowVersion.Current) & ";")
+                            MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Field Changed from " & ChangedRow.Item(iColumn, DataRowVersion.Original) & " To: " & ChangedRow.Item(iColumn, DataRowVersion.Current) & ";")
                             MyComments.Append(Environment.NewLine)
                             ChangedAT = True
                         End If
@@ -271,20 +271,20 @@ Partial Public Class Main
                     End If
 
                 ElseIf Data.StatementType = StatementType.Delete Then
-                    If OriginalSchema.Table.Columns(iColumn).Caption = "StudentID" Then
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Record Deleted")
+                    If ChangedRow.Table.Columns(iColumn).Caption = "StudentID" Then
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Record Deleted")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
-                    ElseIf OriginalSchema.Table.Columns(iColumn).Caption = "CardholderID" Then
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Record Deleted")
+                    ElseIf ChangedRow.Table.Columns(iColumn).Caption = "CardholderID" Then
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Record Deleted")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
-                    ElseIf OriginalSchema.Table.Columns(iColumn).Caption = "StaffID" Then
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Record Deleted")
+                    ElseIf ChangedRow.Table.Columns(iColumn).Caption = "StaffID" Then
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Record Deleted")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
                     Else
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Field Value " & OriginalSchema.Item(iColumn, DataRowVersion.Original) & " Deleted")
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Field Value " & ChangedRow.Item(iColumn, DataRowVersion.Original) & " Deleted")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
                     End If
@@ -299,20 +299,20 @@ Partial Public Class Main
 
                     End If
 
-                    If OriginalSchema.Table.Columns(iColumn).Caption = "StudentID" Then
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Record Added")
+                    If ChangedRow.Table.Columns(iColumn).Caption = "StudentID" Then
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Record Added")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
-                    ElseIf OriginalSchema.Table.Columns(iColumn).Caption = "CardholderID" Then
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Record Added")
+                    ElseIf ChangedRow.Table.Columns(iColumn).Caption = "CardholderID" Then
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Record Added")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
-                    ElseIf OriginalSchema.Table.Columns(iColumn).Caption = "StaffID" Then
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Record Added")
+                    ElseIf ChangedRow.Table.Columns(iColumn).Caption = "StaffID" Then
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Record Added")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
                     Else
-                        MyComments.Append(OriginalSchema.Table.Columns(iColumn).Caption + " Field Value " & OriginalSchema.Item(iColumn, DataRowVersion.Current) & ";")
+                        MyComments.Append(ChangedRow.Table.Columns(iColumn).Caption + " Field Value " & ChangedRow.Item(iColumn, DataRowVersion.Current) & ";")
                         MyComments.Append(Environment.NewLine)
                         ChangedAT = True
                     End If

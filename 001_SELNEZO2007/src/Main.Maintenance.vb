@@ -98,7 +98,7 @@ Partial Public Class Main
         Dim _StudentSet As New SchemaLoadedDataSet(GetFilePath)
 
         Dim _PreReq As String = String.Empty
-        Dim _Mark As Integer
+        Dim _ResultIndex As Integer
 
         ' These fills sit outside the Try, so a database error reaches the caller instead of
         ' reporting not required.
@@ -114,9 +114,9 @@ Partial Public Class Main
             If _PreReq <> String.Empty Then
                 ' -1 marks no result. Any other value from the lookup counts as the prerequisite
                 ' being met.
-                _Mark = -1
-                _Mark = CInt(_StudentSet.FindFirstResultValueByColumnName(TableAssessment, SubjectID, SubjectID, _PreReq).Ticks)
-                If _Mark <> -1 Then
+                _ResultIndex = -1
+                _ResultIndex = CInt(_StudentSet.FindFirstResultValueByColumnName(TableAssessment, SubjectID, SubjectID, _PreReq).Ticks)
+                If _ResultIndex <> -1 Then
                     _PrerequisiteState.IsRequired = False
                     _PrerequisiteState.Text = _PreReq
                 Else
@@ -396,13 +396,13 @@ Partial Public Class Main
     Private Sub ShowDatabaseInfo(ByVal sender As Object, ByVal e As EventArgs) Handles Mnu_Properties.Click
         Dim _Created As String
         Dim _DatabaseInfo As FileInfo
-        Dim _VersionInfo As String = String.Empty
+        Dim _DBFilePath As String = String.Empty
         Dim _DBVersion As String = String.Empty
 
         _Created = String.Empty
 
-        _VersionInfo = GetDBFilePath
-        _DatabaseInfo = My.Computer.FileSystem.GetFileInfo(_VersionInfo)
+        _DBFilePath = GetDBFilePath
+        _DatabaseInfo = My.Computer.FileSystem.GetFileInfo(_DBFilePath)
         ' The last four characters are dropped, so "Data.mdf" shows as "Data". A name shorter than
         ' four characters throws.
         _DBVersion = Strings.Left(_DatabaseInfo.Name, _DatabaseInfo.Name.Length - 4)

@@ -130,7 +130,7 @@ Partial Public Class Main
 
                     Using subKey As RegistryKey = .CreateSubKey(StringTable.GetWord(707918499))
                     With subKey
-                        Dim strConn As SqlConnection = Nothing
+                        Dim NewConnection As SqlConnection = Nothing
                         Try
 
                             strMDBFileLocation = Me.SaveFileDialog.FileName
@@ -145,15 +145,15 @@ Partial Public Class Main
 
                             ' The chosen file path is placed between two fixed connection string
                             ' parts.
-                            strConn = New SqlConnection(StringTable.GetWord(707918572) & strMDBFileLocation & StringTable.GetWord(707918367))
-                            strConn.Open()
+                            NewConnection = New SqlConnection(StringTable.GetWord(707918572) & strMDBFileLocation & StringTable.GetWord(707918367))
+                            NewConnection.Open()
 
-                            Dim DataAdapterObject As New SqlDataAdapter(StringTable.GetWord(707918421), strConn)
+                            Dim DataAdapterObject As New SqlDataAdapter(StringTable.GetWord(707918421), NewConnection)
                             Dim DataSetObject As New SchemaLoadedDataSet(_backupFilePath)
 
                             DataAdapterObject.Fill(DataSetObject.Tables(StringTable.GetWord(707898510)))
 
-                            strConn.Close()
+                            NewConnection.Close()
 
                             Me.ProgressBar.Value = 40
 
@@ -163,7 +163,7 @@ Partial Public Class Main
 
                             ' The connection string is stored only after the fill and the title
                             ' have worked; any earlier failure keeps the previous value.
-                            _connectionString = strConn.ConnectionString
+                            _connectionString = NewConnection.ConnectionString
 
                             MessageDialogs.DisplayMessage( _
                                 StringTable.GetWord(707918280) & _
@@ -208,8 +208,8 @@ Partial Public Class Main
 
                         Finally
 
-                            If strConn IsNot Nothing Then
-                                strConn.Dispose()
+                            If NewConnection IsNot Nothing Then
+                                NewConnection.Dispose()
                             End If
 
                         End Try
@@ -294,12 +294,12 @@ Partial Public Class Main
 
         SetStatusMessage(StringTable.GetWord(707917697))
 
-        Dim X As Form
+        Dim ActiveChild As Form
         ' The active child is closed again and again until none is left. A failed Close is
         ' reported, and a failed or cancelled Close ends the command.
         Do
-            X = Me.ActiveMdiChild
-            If X Is Nothing Then
+            ActiveChild = Me.ActiveMdiChild
+            If ActiveChild Is Nothing Then
 
                 Exit Do
 
@@ -319,7 +319,7 @@ Partial Public Class Main
 
             End Try
 
-            If Me.ActiveMdiChild Is X Then
+            If Me.ActiveMdiChild Is ActiveChild Then
 
                 Me.ClearStatusMessage()
                 Exit Sub
@@ -361,7 +361,7 @@ Partial Public Class Main
 
             Using subKey As RegistryKey = .CreateSubKey(StringTable.GetWord(707918499))
             With subKey
-                Dim strConn As SqlConnection = Nothing
+                Dim NewConnection As SqlConnection = Nothing
                 Try
 
                     Dim Response As Windows.Forms.DialogResult
@@ -373,10 +373,10 @@ Partial Public Class Main
 
                     SetStatusMessage(StringTable.GetWord(707918528))
 
-                    strConn = New SqlConnection(StringTable.GetWord(707918572) & mstrMDBFileLocationText & StringTable.GetWord(707918367))
-                    strConn.Open()
+                    NewConnection = New SqlConnection(StringTable.GetWord(707918572) & mstrMDBFileLocationText & StringTable.GetWord(707918367))
+                    NewConnection.Open()
 
-                    Dim DataAdapterObject As New SqlDataAdapter(StringTable.GetWord(707918421), strConn)
+                    Dim DataAdapterObject As New SqlDataAdapter(StringTable.GetWord(707918421), NewConnection)
                     Dim DataSetObject As New SchemaLoadedDataSet(_backupFilePath)
 
                     DataAdapterObject.Fill(DataSetObject.Tables(StringTable.GetWord(707898510)))
@@ -458,7 +458,7 @@ Partial Public Class Main
                     _currentKey = _permissions.UserName
                     Me.Text = StringTable.GetWord(707918222) & DataSetObject.Tables(StringTable.GetWord(707898510)).Rows(0).Item(StringTable.GetWord(707898527)) & StringTable.GetWord(707918257) & Strings.Left(mstrMDBFileLocationText, Len(mstrMDBFileLocationText) - 4) & StringTable.GetWord(707887580)
 
-                    _connectionString = strConn.ConnectionString
+                    _connectionString = NewConnection.ConnectionString
 
                     If Not My.Computer.FileSystem.DirectoryExists( _
                         Me.GetDirectory & StringTable.GetWord(707887265)) Then
@@ -476,7 +476,7 @@ Partial Public Class Main
 
                     End If
 
-                    Dim DataAdapterTemp As New SqlDataAdapter(StringTable.GetWord(707917611), strConn)
+                    Dim DataAdapterTemp As New SqlDataAdapter(StringTable.GetWord(707917611), NewConnection)
                     Dim dr As DataRow
                     Dim intRef As Integer
                     Dim Counter As Integer = 0
@@ -524,7 +524,7 @@ Partial Public Class Main
                     End If
 
                     DataSetObject.Dispose()
-                    strConn.Close()
+                    NewConnection.Close()
 
                 Catch
 
@@ -539,8 +539,8 @@ Partial Public Class Main
 
                 Finally
 
-                    If strConn IsNot Nothing Then
-                        strConn.Dispose()
+                    If NewConnection IsNot Nothing Then
+                        NewConnection.Dispose()
                     End If
 
                 End Try

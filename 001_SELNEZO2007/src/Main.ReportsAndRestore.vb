@@ -136,10 +136,10 @@ Partial Public Class Main
     Private Sub OpenTestResults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudentExamResultsToolStripMenuItem.Click
         If Me.CheckState Then Exit Sub
 
-        Dim ResetScreen As New Test_Results
+        Dim TestResultsWindow As New Test_Results
         Try
-            ResetScreen.MdiParent = Me
-            ResetScreen.Show()
+            TestResultsWindow.MdiParent = Me
+            TestResultsWindow.Show()
         Catch
 
         End Try
@@ -148,11 +148,11 @@ Partial Public Class Main
     Private Sub OpenTestResultsByType(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Combined_Result.Click
         If Me.CheckState Then Exit Sub
 
-        Dim ResetScreen As New Test_Results
+        Dim TestResultsWindow As New Test_Results
         Try
-            ResetScreen.ResultType = "A"
-            ResetScreen.MdiParent = Me
-            ResetScreen.Show()
+            TestResultsWindow.ResultType = "A"
+            TestResultsWindow.MdiParent = Me
+            TestResultsWindow.Show()
         Catch
 
         End Try

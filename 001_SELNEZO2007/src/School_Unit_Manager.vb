@@ -294,19 +294,19 @@ Public Class School_Unit_Manager
         Dim UnitDS As SchemaLoadedDataSet = New SchemaLoadedDataSet(CStr(My.Forms.Main.GetFilePath))
         UnitAdapter.Fill(UnitDS.Tables(xSchool_Units))
 
-        Dim rr As Integer
-        Dim Good As String
+        Dim Unit_Hier As Integer
+        Dim UnitID As String
 
         Try
             ' CInt throws on a missing or non-numeric value. The Catch turns that, and a failed
             ' second lookup, into an empty string.
-            rr = CInt(UnitDS.FindRowByColumn(xSchool_Units, Field_UnitID, Field_unit_hier, UnitName).Label)
-            Good = MyTable.FindRowByColumn("Field2", "Field3", CStr(rr)).Label
+            Unit_Hier = CInt(UnitDS.FindRowByColumn(xSchool_Units, Field_UnitID, Field_unit_hier, UnitName).Label)
+            UnitID = MyTable.FindRowByColumn("Field2", "Field3", CStr(Unit_Hier)).Label
         Catch ex As Exception
-            Good = String.Empty
+            UnitID = String.Empty
         End Try
 
-        Return Good
+        Return UnitID
     End Function
 
     ' Fills a combo box with the corresponding passed arguements for all the rows of a specified table.
@@ -445,11 +445,11 @@ Public Class School_Unit_Manager
 
                 Dim I_Command As SqlCommand = New SqlCommand(SetSqlCommand, SqlMain2)
                 Dim U_Command As SqlCommand = New SqlCommand(SetSqlUpdate, SqlMain2)
-                Dim Q_Command As SqlParameter = New SqlParameter("Field1", SqlDbType.NVarChar)
+                Dim NameParam As SqlParameter = New SqlParameter("Field1", SqlDbType.NVarChar)
                 Dim DataReader As SqlDataReader
 
-                Q_Command.Value = Txt_Name.Text
-                U_Command.Parameters.Add(Q_Command)
+                NameParam.Value = Txt_Name.Text
+                U_Command.Parameters.Add(NameParam)
 
                 I_Command.Parameters.Add(MyRecord)
 
@@ -578,12 +578,12 @@ Public Class School_Unit_Manager
             Exit Sub
         End If
 
-        Dim UID As New SqlCommand(Sql_SchoolUnits_Select_Name, SqlMain2)
+        Dim NameQuery As New SqlCommand(Sql_SchoolUnits_Select_Name, SqlMain2)
         Dim Result As String = String.Empty
 
         Try ' See name on the list box of Unit type is same than the one on the list box of units
             SqlMain2.Open()
-            Result = CStr(UID.ExecuteScalar)
+            Result = CStr(NameQuery.ExecuteScalar)
             SqlMain2.Close()
         Catch ex As Exception
             MessageDialogs.DisplayErrMessage("There was a problem creating the data location." + Chr(151) + _
@@ -738,12 +738,12 @@ Public Class School_Unit_Manager
         End Try
         SqlMain3.Close()
 
-        Dim UID As New SqlCommand(Sql_SchoolUnits_Select_Name, SqlMain2)
+        Dim NameQuery As New SqlCommand(Sql_SchoolUnits_Select_Name, SqlMain2)
         Dim Result As String = String.Empty
 
         Try ' See name on the list box of Unit type is same than the one on the list box of units
             SqlMain2.Open()
-            Result = CStr(UID.ExecuteScalar)
+            Result = CStr(NameQuery.ExecuteScalar)
             SqlMain2.Close()
         Catch ex As Exception
             MessageDialogs.DisplayErrMessage("There was a problem creating the data location." + Chr(151) + _
@@ -848,17 +848,17 @@ Public Class School_Unit_Manager
     ''' </summary>
     Private Sub Update_Unit()
         ' Update and correct the unit types that are tied to the same as the unit maintenance.
-        Dim ID As SqlConnection = New SqlConnection(CStr(My.Forms.Main.ConnectionSource))
-        Dim QueryID As SqlCommand = New SqlCommand(Sql_SchoolUnits_Select_All, ID)
+        Dim UnitConnection As SqlConnection = New SqlConnection(CStr(My.Forms.Main.ConnectionSource))
+        Dim QueryID As SqlCommand = New SqlCommand(Sql_SchoolUnits_Select_All, UnitConnection)
         ' The index must be read before the Clear below, because afterwards the table is empty.
-        Dim UnitTypeID As Long = SchoolTable.FindRowByColumn("Field1", "Field1", Cmb_Unit.Text).Ticks
+        Dim UnitTypeIndex As Long = SchoolTable.FindRowByColumn("Field1", "Field1", Cmb_Unit.Text).Ticks
 
         SchoolTable.Clear()
 
         Try
             Dim DataReader As SqlDataReader
 
-            ID.Open()
+            UnitConnection.Open()
 
             ' Read back from the table...
 
@@ -875,17 +875,17 @@ Public Class School_Unit_Manager
 
                 SchoolTable.Rows.Add(MyNewRow)
             End While
-            ID.Close()
+            UnitConnection.Close()
             DataReader.Close()
 
             ' Setting Cmb_Unit.Text raises SelectedIndexChanged, which rebuilds Unit_Table with
             ' whatever SetSqlCommand holds now. That is why Add, Edit and Save switch the
             ' statements before calling this.
-            Cmb_Unit.Text = SchoolTable.Rows(CInt(UnitTypeID)).Item("Field1").ToString
+            Cmb_Unit.Text = SchoolTable.Rows(CInt(UnitTypeIndex)).Item("Field1").ToString
         Catch ex As Exception
             ' Any failure, including an old index past the new row count, only closes the
             ' connection. SchoolTable may be left partly filled.
-            ID.Close()
+            UnitConnection.Close()
         End Try
     End Sub
 

@@ -291,17 +291,17 @@ Public Class Export_Manager
 
             Main.SetStatusMessage("Reading Project Source Data.")
             Main.InitialiseProgressBar(Export_Data.Tables(DesignDataSet_Name).Rows.Count, 0, 1)
-            Dim Project_ID1 As String = String.Empty
-            Dim Borat1 As New SchemaLoadedDataSet(CStr(Main.GetFilePath))
-            Dim temp12 As New DataTable
+            Dim Project_Filter As String = String.Empty
+            Dim Project_Source As New SchemaLoadedDataSet(CStr(Main.GetFilePath))
+            Dim Project_Source_Table As New DataTable
 
             For Each Row As DataRow In Export_Data.Tables(DesignDataSet_Name).Rows
-                Project_ID1 = "Project_ID = '" & Row("ID") & "'"
-                Dim Row_test() As DataRow = Export_Data.Tables("tbl_Criteria_Source").Select(Project_ID1)
+                Project_Filter = "Project_ID = '" & Row("ID") & "'"
+                Dim Row_test() As DataRow = Export_Data.Tables("tbl_Criteria_Source").Select(Project_Filter)
 
                 If Row_test.Length > 0 Then
 
-                    Borat1.Tables(DesignDataSet_Name).ImportRow(Row) ' copying existing project source into Borat1
+                    Project_Source.Tables(DesignDataSet_Name).ImportRow(Row) ' copying existing project source into Project_Source
                     i = 0
                     Try
                         i = sqlDest.LookupRow("tbl_Budget_Master", "Project_ID", "Project_ID", sqlDest.LookupRow("tbl_Budget_Master", "Project_ID", "Project_ID", Row("Project_ID")).Label).Ticks
@@ -315,10 +315,10 @@ Public Class Export_Manager
                 Main.UpdateProgressBar(0)
             Next
 
-            temp12 = Borat1.Tables(DesignDataSet_Name)
-            Borat1.Tables.Remove(DesignDataSet_Name)
+            Project_Source_Table = Project_Source.Tables(DesignDataSet_Name)
+            Project_Source.Tables.Remove(DesignDataSet_Name)
             Export_Data.Tables.Remove(DesignDataSet_Name)
-            Export_Data.Tables.Add(temp12)
+            Export_Data.Tables.Add(Project_Source_Table)
 
             'Exporting Wage Values into Datatable
             Dim sqlSource2 As New SchemaLoadedDataSet(CStr(Main.GetFilePath))
@@ -420,13 +420,13 @@ Public Class Export_Manager
                     Dim key() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
                                                     &H0, &H0, &H0, &H0}
 
-                    Dim rbirds As String = Main.GetDirectory & "\Export_Data.xml"
+                    Dim Export_Xml_Path As String = Main.GetDirectory & "\Export_Data.xml"
 
                     FileName = FileSaveDialog.FileName
-                    Export_Data.WriteXml(rbirds)
+                    Export_Data.WriteXml(Export_Xml_Path)
 
                     'encrypting data file
-                    Main.EncryptFile(rbirds, FileName, iv, key)
+                    Main.EncryptFile(Export_Xml_Path, FileName, iv, key)
 
                 Catch
                     MessageDialogs.ShowMessage("Unable to Export Data. Please Check Source Directory.", 3, 0, False, DialogResult.OK)
@@ -524,12 +524,12 @@ Project: ' PROJECT CRITERIA EXPORT ROUTINE
                 Dim key() As Byte = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
                                                 &H0, &H0, &H0, &H0}
 
-                Dim rbirds As String = Main.GetDirectory & "\Export_Data.xml"
+                Dim Export_Xml_Path As String = Main.GetDirectory & "\Export_Data.xml"
                 SaveFileName = SaveDialog.FileName
-                Export_Data.WriteXml(rbirds)
+                Export_Data.WriteXml(Export_Xml_Path)
 
                 'encrypting data file
-                Main.EncryptFile(rbirds, SaveFileName, iv, key)
+                Main.EncryptFile(Export_Xml_Path, SaveFileName, iv, key)
             Catch
                 MessageDialogs.ShowMessage("Unable to Export Data. Please Check Source Directory.", 3, 0, False, DialogResult.OK)
                 Main.ClearStatusMessage() ' clearing status bar text

@@ -133,8 +133,8 @@ Public Class Test_Results
 
         Dim DAPTR As New SqlClient.SqlDataAdapter(Queries.GET_INST_DATA, db_conx)
         Dim CRPTR As String = String.Empty
-        Dim MtchDtt As Main.GpaResult
-        Dim InsnXPRT As Integer
+        Dim RowGrade As Main.GpaResult
+        Dim QueryIndex As Integer
         Dim ARRPTR() As Main.LabelPair
         Dim APPPTR As BackupDataSet
         Dim DTTRPTR As New DataTable()
@@ -177,7 +177,7 @@ Public Class Test_Results
             Throw
         End Try
 
-        InsnXPRT = 0
+        QueryIndex = 0
 
         APPPTR = New BackupDataSet(CStr(My.Forms.Main.GetFilePath))
 
@@ -192,7 +192,7 @@ Public Class Test_Results
 
                 If UnitsComboBox.Text = "ALL TERMS" Then
 
-                    ARRPTR(InsnXPRT).Caption = "Subject = '" & _
+                    ARRPTR(QueryIndex).Caption = "Subject = '" & _
                     ROWPTR("INDEX") & "' AND (year = '" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND (Subject ='" & _
                     ROWPTR("INDEX") & "' AND (year = '" & _
@@ -200,7 +200,7 @@ Public Class Test_Results
 
                 Else
 
-                    ARRPTR(InsnXPRT).Caption = "Subject = '" & _
+                    ARRPTR(QueryIndex).Caption = "Subject = '" & _
                     ROWPTR("INDEX") & "' AND term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND (Subject ='" & _
@@ -210,9 +210,9 @@ Public Class Test_Results
 
                 End If
 
-                ARRPTR(InsnXPRT).Value = Queries.RESULT_REPORT
+                ARRPTR(QueryIndex).Value = Queries.RESULT_REPORT
 
-                InsnXPRT += 1
+                QueryIndex += 1
 
                 My.Forms.Main.SetStatusMessage("Importing " & _
                           (DSPTR.Tables("RESULTS").Rows.IndexOf(ROWPTR) + 1) & " of " & _
@@ -247,26 +247,26 @@ Public Class Test_Results
 
                 'convert the grade letter to a grade point
                 Try
-                    MtchDtt = My.Forms.Main.Calc_GPA_Transcript(CStr(ROWPTR("INDEX")), False, 0, LevelComboBox.Text, TermComboBox.Text)
+                    RowGrade = My.Forms.Main.Calc_GPA_Transcript(CStr(ROWPTR("INDEX")), False, 0, LevelComboBox.Text, TermComboBox.Text)
                 Catch
                     My.Forms.Main.ClearStatusMessage()
                     My.Forms.Main.ResetProgressBar()
                     My.Forms.Main.BusyState = False
                     Throw
                 End Try
-                ROWPTR("GRADE POINT") = MtchDtt.PaperName
-                ROWPTR("GRADE LETTER") = MtchDtt.MarginTop
-                ROWPTR("GRADE COMMENT") = MtchDtt.MarginLeft
+                ROWPTR("GRADE POINT") = RowGrade.PaperName
+                ROWPTR("GRADE LETTER") = RowGrade.MarginTop
+                ROWPTR("GRADE COMMENT") = RowGrade.MarginLeft
 
                 If UnitsComboBox.Text = "ALL TERMS" Then
 
-                    ARRPTR(InsnXPRT).Caption = "(year = '" & _
+                    ARRPTR(QueryIndex).Caption = "(year = '" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "' AND mode='FT') AND (year ='" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "')"
 
                 Else
 
-                    ARRPTR(InsnXPRT).Caption = "term = '" & _
+                    ARRPTR(QueryIndex).Caption = "term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
@@ -274,9 +274,9 @@ Public Class Test_Results
 
                 End If
 
-                ARRPTR(InsnXPRT).Value = Queries.RESULT_REPORT
+                ARRPTR(QueryIndex).Value = Queries.RESULT_REPORT
 
-                InsnXPRT += 1
+                QueryIndex += 1
 
                 My.Forms.Main.SetStatusMessage("Importing " & _
                           (DSPTR.Tables("RESULTS").Rows.IndexOf(ROWPTR) + 1) & " of " & _
@@ -312,13 +312,13 @@ Public Class Test_Results
 
                 If UnitsComboBox.Text = "ALL TERMS" Then
 
-                    ARRPTR(InsnXPRT).Caption = "(year = '" & _
+                    ARRPTR(QueryIndex).Caption = "(year = '" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "' AND mode='FT') AND (year ='" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "')"
 
                 Else
 
-                    ARRPTR(InsnXPRT).Caption = "term = '" & _
+                    ARRPTR(QueryIndex).Caption = "term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
                     TermComboBox.Text & "' AND level = '" & LevelComboBox.Text & "') AND term = '" & _
                     UnitsComboBox.Text & "' AND (year = '" & _
@@ -326,9 +326,9 @@ Public Class Test_Results
 
                 End If
 
-                ARRPTR(InsnXPRT).Value = Queries.RESULT_REPORT
+                ARRPTR(QueryIndex).Value = Queries.RESULT_REPORT
 
-                InsnXPRT += 1
+                QueryIndex += 1
 
                 My.Forms.Main.SetStatusMessage("Importing " & _
                           (DSPTR.Tables("RESULTS").Rows.IndexOf(ROWPTR) + 1) & " of " & _

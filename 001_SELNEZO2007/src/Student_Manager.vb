@@ -25,7 +25,7 @@ Public Class Student_Manager
     Private Control_To_Move_Back_To As String = String.Empty
     Private Save_Event_Focus As Boolean = False
     Private MV_Permissions As Main.UserPermissions
-    Dim MV_Param_Last_Latt As New System.Data.SqlClient.SqlParameter(MV_Param_LAstL, System.Data.SqlDbType.NChar)
+    Dim StudentID_Param As New System.Data.SqlClient.SqlParameter(MV_Param_LAstL, System.Data.SqlDbType.NChar)
     Private SELNEZO_Adapter6 As New SqlDataAdapter(sql_GradeSubject, SELNEZO_Connection)
     Private SELNEZO_Adapter7 As New SqlDataAdapter(Sql_Modules, SELNEZO_Connection)
 
@@ -46,7 +46,7 @@ Public Class Student_Manager
 
         '//Filling the data sets
         SELNEZO_DataSet.Tables(MV_Courses).Clear()
-        MV_Param_Last_Latt.Value = CmbStudentId.Text
+        StudentID_Param.Value = CmbStudentId.Text
         SELNEZO_Adapter3.Fill(SELNEZO_DataSet.Tables(MV_Courses))
 
         SELNEZO_Adapter6.Fill(SELNEZO_DataSet.Tables(MV_GradeSubject))
@@ -145,8 +145,8 @@ Public Class Student_Manager
 
             Dim SELNEZO_SingleDiscpline As New SqlCommand
 
-            MV_Param_Last_Latt.Value = CmbStudentId.Text
-            SELNEZO_SingleDiscpline.Parameters.Add(MV_Param_Last_Latt)
+            StudentID_Param.Value = CmbStudentId.Text
+            SELNEZO_SingleDiscpline.Parameters.Add(StudentID_Param)
             SELNEZO_SingleDiscpline.CommandText = Sql_childcou
             SELNEZO_SingleDiscpline.Connection = SELNEZO_Connection
 
@@ -511,7 +511,7 @@ Public Class Student_Manager
                 CmbDiscipline.Text = ref_Year_Grp
             End If
             SELNEZO_DataSet.Tables(MV_Courses).Clear()
-            MV_Param_Last_Latt.Value = CmbStudentId.Text
+            StudentID_Param.Value = CmbStudentId.Text
             SELNEZO_Adapter3.Fill(SELNEZO_DataSet.Tables(MV_Courses))
             Try
                 GridStudents.Columns.Remove(MV_GradeS_ID)
@@ -825,11 +825,11 @@ Public Class Student_Manager
 
         If SELNEZO_Bind.Count <> 0 Then
             Dim DeleteAnswer As DialogResult = DialogResult.No
-            Dim Text_To_update As String = String.Empty
+            Dim Photo_Path As String = String.Empty
 
             Try
 
-                Text_To_update = CType(SELNEZO_DataSet.Tables(MV_Student).Rows(SELNEZO_Bind.Position).Item(MV_Photo), String)
+                Photo_Path = CType(SELNEZO_DataSet.Tables(MV_Student).Rows(SELNEZO_Bind.Position).Item(MV_Photo), String)
             Catch
 
             End Try
@@ -848,8 +848,8 @@ Public Class Student_Manager
 
                     SELNEZO_Adapter.Fill(SELNEZO_DataSet.Tables(MV_Student))
 
-                    If Text_To_update <> String.Empty Then
-                        My.Computer.FileSystem.DeleteFile(Text_To_update)
+                    If Photo_Path <> String.Empty Then
+                        My.Computer.FileSystem.DeleteFile(Photo_Path)
                     End If
                 Catch ex As Exception
                     DelRow.Row.RejectChanges()
@@ -934,7 +934,7 @@ Public Class Student_Manager
     Private Sub Btn_refresh_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRefresh.Click
 
         SELNEZO_DataSet.Tables(MV_Courses).Clear()
-        MV_Param_Last_Latt.Value = CmbStudentId.Text
+        StudentID_Param.Value = CmbStudentId.Text
         SELNEZO_Adapter3.Fill(SELNEZO_DataSet.Tables(MV_Courses))
     End Sub
 
@@ -948,18 +948,18 @@ Public Class Student_Manager
         Dim Num_Grades As Long = SELNEZO_DataSet.Tables(MV_GradeSubject).Rows.Count
         Dim Low_grade, High_grade As Integer
         Dim Passed_Mark As Integer
-        Dim Mai As Main.LookupResult
-        Dim Subb_GradesRowView As DataRow
-        Dim PerCall As Single
+        Dim Module_Lookup As Main.LookupResult
+        Dim Course_Row As DataRow
+        Dim Module_Weight As Single
 
         Try
-            Mai = SELNEZO_DataSet.FindRow(MV_Modules, MV_Module_ID, "", CStr(GridStudents.CurrentRow.Cells(MV_Module_ID).Value))
-            PerCall = CType(Mai.Label, Single)
+            Module_Lookup = SELNEZO_DataSet.FindRow(MV_Modules, MV_Module_ID, "", CStr(GridStudents.CurrentRow.Cells(MV_Module_ID).Value))
+            Module_Weight = CType(Module_Lookup.Label, Single)
 
-            For Each Subb_GradesRowView In SELNEZO_DataSet.Tables(MV_Courses).Rows
-                If Subb_GradesRowView.Item(MV_ExpertiseGradeID) = GridStudents.CurrentRow.Cells(MV_ExpertiseGradeID).Value Then
-                    Low_grade = CType(Subb_GradesRowView.Item(""), Integer)
-                    High_grade = CType(Subb_GradesRowView.Item(""), Integer)
+            For Each Course_Row In SELNEZO_DataSet.Tables(MV_Courses).Rows
+                If Course_Row.Item(MV_ExpertiseGradeID) = GridStudents.CurrentRow.Cells(MV_ExpertiseGradeID).Value Then
+                    Low_grade = CType(Course_Row.Item(""), Integer)
+                    High_grade = CType(Course_Row.Item(""), Integer)
                 End If
             Next
 
@@ -968,7 +968,7 @@ Public Class Student_Manager
             Exit Sub
         End Try
         '// weight the two marks of the module
-        Passed_Mark = CInt(((Low_grade * (100 - PerCall)) / 100) + (High_grade * (PerCall / 100)))
+        Passed_Mark = CInt(((Low_grade * (100 - Module_Weight)) / 100) + (High_grade * (Module_Weight / 100)))
 
         For i As Integer = 0 To Num_Grades - 1
 
@@ -984,10 +984,10 @@ Public Class Student_Manager
     End Sub
 
     Private Sub BTN_Print_Transcript_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalc.Click
-        Dim Averagearray As Main.GpaResult
-        Averagearray = My.Forms.Main.Calc_GPA(CmbStudentId.Text, CmbYear.Text)
-        LblGpa.Text = CType(Averagearray.MarginLeft, String)
-        LblCgpa.Text = CType(Averagearray.MarginTop, String)
+        Dim Student_Gpa As Main.GpaResult
+        Student_Gpa = My.Forms.Main.Calc_GPA(CmbStudentId.Text, CmbYear.Text)
+        LblGpa.Text = CType(Student_Gpa.MarginLeft, String)
+        LblCgpa.Text = CType(Student_Gpa.MarginTop, String)
 
     End Sub
 

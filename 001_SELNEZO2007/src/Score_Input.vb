@@ -159,21 +159,21 @@ Public Class Score_Input
             Dim Score_Adapter3 As New SqlClient.SqlDataAdapter("SELECT * FROM Student_Subject ORDER BY Student_ID ASC", Local_Connection)
             Dim score_index As Long = -1
             Dim Value As Single = 0
-            Dim Pass_Index As Integer = 0
-            Dim mark_Checker As Integer = 0
+            Dim Pass_Mark As Integer = 0
+            Dim Blended_Mark As Integer = 0
             Dim Old_Value As Integer = 0
             Dim SQL_Rowposit As Long = Score_Bind.Position
             Dim New_Value As Integer = 0
-            Dim error_timer As Boolean
+            Dim Score_Error As Boolean
             ' Commits the pending edit from the bound controls before the rows are read.
             Score_Bind.EndEdit()
             Score_Adapter3.Fill(dscore.Tables("Student_Table"))
-            Dim Show_Contents As Integer = 0
+            Dim Row_Position As Integer = 0
             Try
                 Score_Bind.Position = 0
             Catch : End Try
-            error_timer = False
-            While Show_Contents < Score_Bind.CurrencyManager.Count
+            Score_Error = False
+            While Row_Position < Score_Bind.CurrencyManager.Count
 
                 ' The row matched by Subject_ID supplies the weight (Subject_Mark) and the pass
                 ' line (Pass_Mark).
@@ -182,12 +182,12 @@ Public Class Score_Input
                 Value = dscore.Tables("Student_Table").Rows(score_index).Item("Subject_Mark")
                 With CType(Score_Bind.Current, DataRowView)
                     Try
-                        ' A score that will not convert counts as 0 and sets error_timer, so no
+                        ' A score that will not convert counts as 0 and sets Score_Error, so no
                         ' Pass or Fail is written for that row.
                         Old_Value = .Item("Score").ToString
                     Catch
                         Old_Value = 0
-                        error_timer = True
+                        Score_Error = True
                     End Try
                     Try
                         New_Value = .Item("Mark").ToString
@@ -195,32 +195,32 @@ Public Class Score_Input
                         New_Value = 0
                     End Try
                 End With
-                Pass_Index = dscore.Tables("Student_Table").Rows(score_index).Item("Pass_Mark")
+                Pass_Mark = dscore.Tables("Student_Table").Rows(score_index).Item("Pass_Mark")
                 Try
                     If CType(Score_Bind.Current, DataRowView).Item("Score") = 0 Or CType(Score_Bind.Current, DataRowView).Item("Score") > 0 Then
                         ' Weighted blend: Score keeps (100 - Subject_Mark)% and Mark adds
                         ' Subject_Mark%. Example: Score 60, Mark 80, Subject_Mark 25 gives 45 + 20
                         ' = 65, rounded to a whole number.
-                        mark_Checker = (CInt(Old_Value) * (100 - Value) / 100) + (CInt(New_Value) * (Value / 100))
-                        If error_timer = False Then
+                        Blended_Mark = (CInt(Old_Value) * (100 - Value) / 100) + (CInt(New_Value) * (Value / 100))
+                        If Score_Error = False Then
                             ' A blended mark equal to or above Pass_Mark passes.
-                            If mark_Checker = Pass_Index Or mark_Checker > Pass_Index Then
+                            If Blended_Mark = Pass_Mark Or Blended_Mark > Pass_Mark Then
                                 Main.InsertIntoBind(CType(Score_Bind.Current, DataRowView), "Final_Grade", "Pass")
                             Else
                                 Main.InsertIntoBind(CType(Score_Bind.Current, DataRowView), "Final_Grade", "Fail")
                             End If
                         Else
                             ' Cleared so the next row is graded normally.
-                            error_timer = False
+                            Score_Error = False
                         End If
                     End If
                 Catch
                 End Try
-                Show_Contents = Show_Contents + 1
+                Row_Position = Row_Position + 1
                 ' The flag is raised around the move so the combo handler does not jump the
                 ' position while rows are walked.
                 In_Session = True
-                Score_Bind.Position = Show_Contents
+                Score_Bind.Position = Row_Position
                 In_Session = False
             End While
             ' Saves the edited rows, regrades them through Main.Calc_Mark, then saves again so the

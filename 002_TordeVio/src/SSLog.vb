@@ -9,11 +9,11 @@ Imports System.Text
 Public Class SSLog
 #Region "Member Variables"
 
-    Private cc As SSErrors
+    Private LogErrors As SSErrors
     ''' <summary>
     ''' Entries are compared with each column's Caption, not its ColumnName.
     ''' </summary>
-    Private cd As New List(Of String)
+    Private ExceptionCaptions As New List(Of String)
 
 #End Region
 
@@ -25,7 +25,7 @@ Public Class SSLog
 
     Public ReadOnly Property Errors() As SSErrors
         Get
-            Return cc
+            Return LogErrors
         End Get
     End Property
 
@@ -35,10 +35,10 @@ Public Class SSLog
     ''' </summary>
     Public Property ExceptionColumns() As List(Of String)
         Get
-            Return Me.cd
+            Return Me.ExceptionCaptions
         End Get
         Set(ByVal value As List(Of String))
-            Me.cd = value
+            Me.ExceptionCaptions = value
         End Set
     End Property
 
@@ -77,9 +77,9 @@ Public Class SSLog
             Index = Data.Row.Table.Columns.Count
         Catch ex As Exception
             'An exception here is unlikely.  Right now, not sure what to do with it.
-            cc.HasErrors = True
-            cc.Description = "PerformLog() Error."
-            cc.Message = ex.Message
+            LogErrors.HasErrors = True
+            LogErrors.Description = "PerformLog() Error."
+            LogErrors.Message = ex.Message
         End Try
 
         Try
@@ -95,14 +95,14 @@ Public Class SSLog
                         ' A matching caption is logged only as "Exception". Any other column is
                         ' written once, when the scan reaches the last list entry. IndexOf returns
                         ' the first occurrence, so this relies on the entries being distinct.
-                        If cd.Count > 0 Then
-                            For Each exceptionCheck As String In cd
+                        If ExceptionCaptions.Count > 0 Then
+                            For Each exceptionCheck As String In ExceptionCaptions
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
                                     UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption & ": Exception", "Short Date"))
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
-                                ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
+                                ElseIf ExceptionCaptions.IndexOf(exceptionCheck) = ExceptionCaptions.Count - 1 Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
@@ -118,14 +118,14 @@ Public Class SSLog
                     ' A deleted row has no Current version, and reading it throws, so deletes log
                     ' the Original values.
                     If Data.StatementType = StatementType.Delete Then
-                        If cd.Count > 0 Then
-                            For Each exceptionCheck As String In cd
+                        If ExceptionCaptions.Count > 0 Then
+                            For Each exceptionCheck As String In ExceptionCaptions
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
-                                ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
+                                ElseIf ExceptionCaptions.IndexOf(exceptionCheck) = ExceptionCaptions.Count - 1 Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
@@ -139,14 +139,14 @@ Public Class SSLog
                     Else
                         ' Every column of a new row is logged, including ones whose value is
                         ' DBNull.
-                        If cd.Count > 0 Then
-                            For Each exceptionCheck As String In cd
+                        If ExceptionCaptions.Count > 0 Then
+                            For Each exceptionCheck As String In ExceptionCaptions
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
-                                ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
+                                ElseIf ExceptionCaptions.IndexOf(exceptionCheck) = ExceptionCaptions.Count - 1 Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Current) & "' added.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
@@ -165,22 +165,22 @@ Public Class SSLog
             ' fields.
             If LogEntries Then LogRow("LogEntry") = Left(UpdateBuilder.ToString(), 1000) Else Return
         Catch ex As Exception
-            cc.HasErrors = True
-            cc.Description = "PerformLog() Error."
-            cc.Message = ex.Message
+            LogErrors.HasErrors = True
+            LogErrors.Description = "PerformLog() Error."
+            LogErrors.Message = ex.Message
             Return
         End Try
         Try
             LogTable.Rows.Add(LogRow)
         Catch ex As Exception
-            cc.HasErrors = True
-            cc.Description = "PerformLog() Error."
-            cc.Message = ex.Message
+            LogErrors.HasErrors = True
+            LogErrors.Description = "PerformLog() Error."
+            LogErrors.Message = ex.Message
             Return
         End Try
-        cc.HasErrors = False
-        cc.Description = String.Empty
-        cc.Message = String.Empty
+        LogErrors.HasErrors = False
+        LogErrors.Description = String.Empty
+        LogErrors.Message = String.Empty
     End Sub
 
     ''' <summary>
@@ -211,9 +211,9 @@ Public Class SSLog
             Index = Data.Row.Table.Columns.Count
         Catch ex As Exception
             'An exception here is unlikely.  Right now, not sure what to do with it.
-            cc.HasErrors = True
-            cc.Description = "PerformLog() Error."
-            cc.Message = ex.Message
+            LogErrors.HasErrors = True
+            LogErrors.Description = "PerformLog() Error."
+            LogErrors.Message = ex.Message
             ' In this overload, a failure while filling the header fields stops here, and no log
             ' row is added.
             Return
@@ -231,14 +231,14 @@ Public Class SSLog
                         ' A matching caption is logged only as "Exception". Any other column is
                         ' written once, when the scan reaches the last list entry. IndexOf returns
                         ' the first occurrence, so this relies on the entries being distinct.
-                        If cd.Count > 0 Then
-                            For Each exceptionCheck As String In cd
+                        If ExceptionCaptions.Count > 0 Then
+                            For Each exceptionCheck As String In ExceptionCaptions
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
                                     UpdateBuilder.Append(Format(Row.Table.Columns(i).Caption & ": Exception", "Short Date"))
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
-                                ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
+                                ElseIf ExceptionCaptions.IndexOf(exceptionCheck) = ExceptionCaptions.Count - 1 Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": From '" & Row(i, DataRowVersion.Original) & "' to '" & Row(i, DataRowVersion.Current) & "'.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
@@ -254,14 +254,14 @@ Public Class SSLog
                     ' A deleted row has no Current version, and reading it throws, so deletes log
                     ' the Original values.
                     If Data.StatementType = StatementType.Delete Then
-                        If cd.Count > 0 Then
-                            For Each exceptionCheck As String In cd
+                        If ExceptionCaptions.Count > 0 Then
+                            For Each exceptionCheck As String In ExceptionCaptions
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
-                                ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
+                                ElseIf ExceptionCaptions.IndexOf(exceptionCheck) = ExceptionCaptions.Count - 1 Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Original) & "' deleted.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
@@ -273,14 +273,14 @@ Public Class SSLog
                             LogEntries = True
                         End If
                     Else
-                        If cd.Count > 0 Then
-                            For Each exceptionCheck As String In cd
+                        If ExceptionCaptions.Count > 0 Then
+                            For Each exceptionCheck As String In ExceptionCaptions
                                 If Row.Table.Columns(i).Caption = exceptionCheck Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": Exception")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
                                     Exit For
-                                ElseIf cd.IndexOf(exceptionCheck) = cd.Count - 1 Then
+                                ElseIf ExceptionCaptions.IndexOf(exceptionCheck) = ExceptionCaptions.Count - 1 Then
                                     UpdateBuilder.Append(Row.Table.Columns(i).Caption & ": '" & Row(i, DataRowVersion.Current) & "' added.")
                                     UpdateBuilder.Append(Environment.NewLine)
                                     LogEntries = True
@@ -299,22 +299,22 @@ Public Class SSLog
             ' fields.
             If LogEntries Then LogRow("LogEntry") = Left(UpdateBuilder.ToString(), 1000) Else Return
         Catch ex As Exception
-            cc.HasErrors = True
-            cc.Description = "PerformLog() Error."
-            cc.Message = ex.Message
+            LogErrors.HasErrors = True
+            LogErrors.Description = "PerformLog() Error."
+            LogErrors.Message = ex.Message
             Return
         End Try
         Try
             LogTable.Rows.Add(LogRow)
         Catch ex As Exception
-            cc.HasErrors = True
-            cc.Description = "PerformLog() Error."
-            cc.Message = ex.Message
+            LogErrors.HasErrors = True
+            LogErrors.Description = "PerformLog() Error."
+            LogErrors.Message = ex.Message
             Return
         End Try
-        cc.HasErrors = False
-        cc.Description = String.Empty
-        cc.Message = String.Empty
+        LogErrors.HasErrors = False
+        LogErrors.Description = String.Empty
+        LogErrors.Message = String.Empty
     End Sub
 
 

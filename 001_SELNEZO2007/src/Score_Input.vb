@@ -162,7 +162,6 @@ Public Class Score_Input
             Dim Pass_Mark As Integer = 0
             Dim Blended_Mark As Integer = 0
             Dim Old_Value As Integer = 0
-            Dim SQL_Rowposit As Long = Score_Bind.Position
             Dim New_Value As Integer = 0
             Dim Score_Error As Boolean
             ' Commits the pending edit from the bound controls before the rows are read.

@@ -28,7 +28,6 @@ Public Class User_Manager
     Public Sub CheckForDuplicates(ByVal sender As Object, ByVal args As SqlRowUpdatingEventArgs)
 
         Dim CheckAdapter As SqlDataAdapter = CType(sender, SqlDataAdapter)
-        Dim CurPosIStudentID As Integer = -1
         Dim FoundRowIndex As Integer = -1
 
         If args.Row.RowState = DataRowState.Added Or args.Row.RowState = DataRowState.Modified Then
@@ -37,7 +36,6 @@ Public Class User_Manager
                     FoundRowIndex = args.Row.Table.Rows.IndexOf(OtherRow)
                 End If
             Next
-            CurPosIStudentID = BindSrc.Position
             If FoundRowIndex >= 0 Then
 
                 MessageDialogs.ShowMessage("Nomor ID ini sudah ada.", 3, 0, False, DialogResult.OK)

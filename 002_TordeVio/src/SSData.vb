@@ -207,6 +207,7 @@ Public Class SSData
                 .InsertCommand.Transaction = Me.SqlTransaction
                 .SelectCommand.Transaction = Me.SqlTransaction
             End With
+            Me.bolExternalTransaction = True
         Catch ex As Exception
             Me.SSErrors.HasErrors = True
             Me.SSErrors.Description = "Begin Transaction has failed."
@@ -227,6 +228,7 @@ Public Class SSData
                     Me.SqlTransaction.Rollback()
             End Select
             Me.SqlConnection.Close()
+            Me.bolExternalTransaction = False
         Catch ex As Exception
             Me.SSErrors.HasErrors = True
             Me.SSErrors.Description = "Commit Transaction has failed."

@@ -135,6 +135,7 @@ Public Class SSDataCompact
                 .InsertCommand.Transaction = SSTransaction
                 .SelectCommand.Transaction = SSTransaction
             End With
+            SSUsingTrans = True
         Catch ex As Exception
             SSError.HasErrors = True
             SSError.Description = "The following error has occurred attempting to Begin a Transaction."
@@ -154,6 +155,7 @@ Public Class SSDataCompact
                     SSTransaction.Rollback()
             End Select
             SSConnection.Close()
+            SSUsingTrans = False
         Catch ex As Exception
             SSError.HasErrors = True
             SSError.Description = "The following error has occurred attempting to End a Transaction."

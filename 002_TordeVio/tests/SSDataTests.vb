@@ -81,6 +81,8 @@ Public Class SSDataTests
         data.GetData(New DataTable)
         data.BeginTransaction()
         Run(data.Connection, "UPDATE People SET Name = 'X' WHERE Id = 1", data.Transaction)
+        Assert.Equal("X", data.GetData(New DataTable).Rows(0)("Name"))
+        Assert.Equal(25L, data.Count)
         data.EndTransaction(False)
         Assert.False(data.Errors.HasErrors)
         Assert.Equal("P1", data.GetData(New DataTable).Rows(0)("Name"))

@@ -402,9 +402,10 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Each pair's Caption is the SQL text and its Value is the target table name.
+    ''' Each pair's Caption is the SQL text and its Value is the target table name. Parameters, when
+    ''' given, hold the values that the SQL text names.
     ''' </summary>
-    Public Function Fill_Dataset(ByVal Query() As LabelPair, Optional ByVal SourceData As BackupDataSet = Nothing) As BackupDataSet
+    Public Function Fill_Dataset(ByVal Query() As LabelPair, Optional ByVal SourceData As BackupDataSet = Nothing, Optional ByVal Parameters() As SqlParameter = Nothing) As BackupDataSet
         Dim SqlCon As New SqlConnection(ConnectionSource)
         Dim Sqladap As New SqlDataAdapter(String.Empty, SqlCon)
         Dim MyViewer As New BackupDataSet(GetFilePath)
@@ -426,6 +427,7 @@ Partial Public Class Main
         End Try
 
         Try
+            If Parameters IsNot Nothing Then Sqladap.SelectCommand.Parameters.AddRange(Parameters)
             For Each DataList In Query
                 Sqladap.SelectCommand.CommandText = DataList.Caption
                 Sqladap.Fill(MyViewer.Tables(DataList.Value))

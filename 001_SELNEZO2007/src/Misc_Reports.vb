@@ -124,221 +124,223 @@ SetFilter_3:
         Main.SetStatusMessage(MSD_Mssg)
         Main.BusyState = True
         Main.InitialiseProgressBar(100, 0, 1)
+        Try
 
-        If Cmb_Filter1_Op.Text = "Ends With" Then
-            F_1 = "= Null"
-        ElseIf Cmb_Filter1_Op.Text = "Any" Then
-            F_1 = "Not Null"
-        ElseIf Cmb_Filter1_Op.Text = "Exact" Then
-            F_1 = "Null"
-        Else
-            F_1 = "<> Null"
-        End If
-
-        If Cmb_Filter2_Op.Text = "Ends With" Then
-            F_2 = "= Null"
-        ElseIf Cmb_Filter2_Op.Text = "Any" Then
-            F_2 = "Not Null"
-        ElseIf Cmb_Filter2_Op.Text = "Exact" Then
-            F_2 = "Null"
-        Else
-            F_2 = "<> Null"
-        End If
-
-        If Cmb_Filter3_Op.Text = "Ends With" Then
-            F_3 = "= Null"
-        ElseIf Cmb_Filter3_Op.Text = "Any" Then
-            F_3 = "Not Null"
-        ElseIf Cmb_Filter3_Op.Text = "Exact" Then
-            F_3 = "Null"
-        Else
-            F_3 = "<> Null"
-        End If
-        Main.UpdateProgressBar(10)
-        If Cmb_Filter1.Text = DType9 Or Cmb_Filter1.Text = DType1 Or Cmb_Filter1.Text = DType3 Or Cmb_Filter1.Text = DType8 _
-        Or Cmb_Filter1.Text = "ID" Or Cmb_Filter1.Text = DType22 Or Cmb_Filter1.Text = "Like" _
-        Or Cmb_Filter1.Text = "<>" Or Cmb_Filter1.Text = "Not Like" Then
-            V_1 = Txt_Filter1_Search.Text
-        Else
-            V_1 = Cmb_Filter1_Crit.Text
-        End If
-
-        If Cmb_Filter2.Text = DType9 Or Cmb_Filter2.Text = DType1 Or Cmb_Filter2.Text = DType3 Or Cmb_Filter2.Text = DType8 _
-        Or Cmb_Filter2.Text = "ID" Or Cmb_Filter2.Text = DType22 Or Cmb_Filter2.Text = "Like" _
-        Or Cmb_Filter2.Text = "<>" Or Cmb_Filter2.Text = "Not Like" Then
-            V_2 = Txt_Filter2_Search.Text
-        Else
-            V_2 = Cmb_Filter2_Crit.Text
-        End If
-
-        If Cmb_Filter3.Text = DType9 Or Cmb_Filter3.Text = DType1 Or Cmb_Filter3.Text = DType3 Or Cmb_Filter3.Text = DType8 _
-        Or Cmb_Filter3.Text = "ID" Or Cmb_Filter3.Text = DType22 Or Cmb_Filter3.Text = "Like" _
-        Or Cmb_Filter3.Text = "<>" Or Cmb_Filter3.Text = "Not Like" Then
-            V_3 = Txt_Filter3_Search.Text
-        Else
-            V_3 = Cmb_Filter3_Crit.Text
-        End If
-
-        Main.UpdateProgressBar(30)
-
-        If F_1 = "= Null" Then V_1 = DQte & V_1 & DQte
-        If F_2 = "= Null" Then V_2 = DQte & V_2 & DQte
-        If F_3 = "= Null" Then V_3 = DQte & V_3 & DQte
-
-        Main.UpdateProgressBar(50)
-
-        If Cmb_Base.Text = "Faculty" Then
-            FilArray(0).Caption = Ad2.SelectCommand.CommandText
-        ElseIf Cmb_Base.Text = "Module" Then
-            FilArray(0).Caption = Ad3.SelectCommand.CommandText
-        ElseIf Cmb_Base.Text = "Students" Then
-            FilArray(0).Caption = Ad5.SelectCommand.CommandText
-        Else
-            FilArray(0).Caption = Ad4.SelectCommand.CommandText
-        End If
-
-        If Cmb_Filter1.Text <> String.Empty And Cmb_Filter1.Text <> DType0 Or Cmb_Filter2.Text <> String.Empty _
-        And Cmb_Filter2.Text <> DType0 Or Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 Then
-            FilArray(0).Caption = FilArray(0).Caption & DLOr
-
-            If Cmb_Filter1.Text <> String.Empty And Cmb_Filter1.Text <> DType0 And Cmb_Filter1.Text <> "<>" _
-            And Cmb_Filter1.Text <> "Like" And Cmb_Filter1.Text <> "Not Like" Then
-                FilArray(0).Caption = FilArray(0).Caption & TermSQL & F_1 & AddDT & V_1
-                If F_1 = "= Null" Then FilArray(0).Caption = FilArray(0).Caption & AddQ Else FilArray(0).Caption = FilArray(0).Caption & AddDT
-                If Cmb_Filter2.Text <> String.Empty And Cmb_Filter2.Text <> DType0 Or Cmb_Filter3.Text <> String.Empty _
-                And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
-            ElseIf Cmb_Filter1.Text = "<>" Or Cmb_Filter1.Text = "Like" Or Cmb_Filter1.Text = "Not Like" Then
-                If F_1 <> "<> Null" Then F_1 = Strings.Left(F_1, Len(F_1) - 1)
-                FilArray(0).Caption = FilArray(0).Caption & TermSQL & F_1 & V_1
-                If Cmb_Filter2.Text <> String.Empty And Cmb_Filter2.Text <> DType0 Or Cmb_Filter3.Text <> String.Empty _
-                And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
+            If Cmb_Filter1_Op.Text = "Ends With" Then
+                F_1 = "= Null"
+            ElseIf Cmb_Filter1_Op.Text = "Any" Then
+                F_1 = "Not Null"
+            ElseIf Cmb_Filter1_Op.Text = "Exact" Then
+                F_1 = "Null"
+            Else
+                F_1 = "<> Null"
             End If
 
-            If Cmb_Filter2.Text <> String.Empty And Cmb_Filter2.Text <> DType0 And Cmb_Filter2.Text <> "<>" _
-            And Cmb_Filter2.Text <> "Like" And Cmb_Filter2.Text <> "Not Like" Then
-                FilArray(0).Caption = FilArray(0).Caption & StudySQL & F_2 & AddDT & V_2
-                If F_2 = "= Null" Then FilArray(0).Caption = FilArray(0).Caption & AddQ Else FilArray(0).Caption = FilArray(0).Caption & AddDT
-                If Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
-            ElseIf Cmb_Filter2.Text = "<>" Or Cmb_Filter2.Text = "Like" Or Cmb_Filter2.Text = "Not Like" Then
-                If F_2 <> "<> Null" Then F_2 = Strings.Left(F_2, Len(F_2) - 1)
-                FilArray(0).Caption = FilArray(0).Caption & StudySQL & F_2 & V_2
-                If Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
+            If Cmb_Filter2_Op.Text = "Ends With" Then
+                F_2 = "= Null"
+            ElseIf Cmb_Filter2_Op.Text = "Any" Then
+                F_2 = "Not Null"
+            ElseIf Cmb_Filter2_Op.Text = "Exact" Then
+                F_2 = "Null"
+            Else
+                F_2 = "<> Null"
             End If
 
-            If Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 And Cmb_Filter3.Text <> "<>" _
-            And Cmb_Filter3.Text <> "Like" And Cmb_Filter3.Text <> "Not Like" Then
-                FilArray(0).Caption = FilArray(0).Caption & SemSQL & F_3 & AddDT & V_3
-                If F_3 = "= Null" Then FilArray(0).Caption = FilArray(0).Caption & AddQ Else FilArray(0).Caption = FilArray(0).Caption & AddDT
-            ElseIf Cmb_Filter3.Text = "<>" Or Cmb_Filter3.Text = "Like" Or Cmb_Filter3.Text = "Not Like" Then
-                If F_3 <> "<> Null" Then F_3 = Strings.Left(F_3, Len(F_3) - 1)
-                FilArray(0).Caption = FilArray(0).Caption & SemSQL & F_3 & V_3
+            If Cmb_Filter3_Op.Text = "Ends With" Then
+                F_3 = "= Null"
+            ElseIf Cmb_Filter3_Op.Text = "Any" Then
+                F_3 = "Not Null"
+            ElseIf Cmb_Filter3_Op.Text = "Exact" Then
+                F_3 = "Null"
+            Else
+                F_3 = "<> Null"
+            End If
+            Main.UpdateProgressBar(10)
+            If Cmb_Filter1.Text = DType9 Or Cmb_Filter1.Text = DType1 Or Cmb_Filter1.Text = DType3 Or Cmb_Filter1.Text = DType8 _
+            Or Cmb_Filter1.Text = "ID" Or Cmb_Filter1.Text = DType22 Or Cmb_Filter1.Text = "Like" _
+            Or Cmb_Filter1.Text = "<>" Or Cmb_Filter1.Text = "Not Like" Then
+                V_1 = Txt_Filter1_Search.Text
+            Else
+                V_1 = Cmb_Filter1_Crit.Text
             End If
 
-            FilArray(0).Caption = FilArray(0).Caption & SclB
-        End If
+            If Cmb_Filter2.Text = DType9 Or Cmb_Filter2.Text = DType1 Or Cmb_Filter2.Text = DType3 Or Cmb_Filter2.Text = DType8 _
+            Or Cmb_Filter2.Text = "ID" Or Cmb_Filter2.Text = DType22 Or Cmb_Filter2.Text = "Like" _
+            Or Cmb_Filter2.Text = "<>" Or Cmb_Filter2.Text = "Not Like" Then
+                V_2 = Txt_Filter2_Search.Text
+            Else
+                V_2 = Cmb_Filter2_Crit.Text
+            End If
 
-        Main.UpdateProgressBar(70)
-        FilArray(0).Value = Tab_Name
-        ReportResult = Main.Fill_Dataset(FilArray, Nothing)
-        Main.UpdateProgressBar(100)
-        If CB_GP.Checked Then
-            Dim GPARow As DataRow
-            ReportResult.Tables("Faculty").Columns(DType7).ColumnName = DType6
-            Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
-            Main.SetStatusMessage("Calculating GPA for " & ReportResult.Tables("Faculty").Rows.Count & " students.")
-            For Each GPARow In ReportResult.Tables("Faculty").Rows
-                Dim GradeReturn As Main.GpaResult = Main.Calc_GPA(GPARow(DType12), GPARow("Programme_ID"))
-                GPARow(DType18) = GradeReturn.MarginLeft
-                GPARow(DType19) = GradeReturn.MarginTop
-                GPARow(DType20) = GradeReturn.PaperName
-                GPARow(DType6) = Main.GetDate(GPARow(DType21))
-                Main.SetStatusMessage(SGPMessage & ReportResult.Tables("Faculty").Rows.IndexOf(GPARow) + 1 & SepOfDates & ReportResult.Tables("Faculty").Rows.Count & " students.")
-                Main.UpdateProgressBar(0)
-                If Main.StopLoop = True Then
-                    Main.ResetProgressBar()
-                    Main.ClearStatusMessage()
-                    ReportResult.Dispose()
-                    Main.BusyState = False
-                    Main.StopLoop = False
-                    ReportResult.Clear()
-                    Exit Sub
+            If Cmb_Filter3.Text = DType9 Or Cmb_Filter3.Text = DType1 Or Cmb_Filter3.Text = DType3 Or Cmb_Filter3.Text = DType8 _
+            Or Cmb_Filter3.Text = "ID" Or Cmb_Filter3.Text = DType22 Or Cmb_Filter3.Text = "Like" _
+            Or Cmb_Filter3.Text = "<>" Or Cmb_Filter3.Text = "Not Like" Then
+                V_3 = Txt_Filter3_Search.Text
+            Else
+                V_3 = Cmb_Filter3_Crit.Text
+            End If
+
+            Main.UpdateProgressBar(30)
+
+            If F_1 = "= Null" Then V_1 = DQte & V_1 & DQte
+            If F_2 = "= Null" Then V_2 = DQte & V_2 & DQte
+            If F_3 = "= Null" Then V_3 = DQte & V_3 & DQte
+
+            Main.UpdateProgressBar(50)
+
+            If Cmb_Base.Text = "Faculty" Then
+                FilArray(0).Caption = Ad2.SelectCommand.CommandText
+            ElseIf Cmb_Base.Text = "Module" Then
+                FilArray(0).Caption = Ad3.SelectCommand.CommandText
+            ElseIf Cmb_Base.Text = "Students" Then
+                FilArray(0).Caption = Ad5.SelectCommand.CommandText
+            Else
+                FilArray(0).Caption = Ad4.SelectCommand.CommandText
+            End If
+
+            If Cmb_Filter1.Text <> String.Empty And Cmb_Filter1.Text <> DType0 Or Cmb_Filter2.Text <> String.Empty _
+            And Cmb_Filter2.Text <> DType0 Or Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 Then
+                FilArray(0).Caption = FilArray(0).Caption & DLOr
+
+                If Cmb_Filter1.Text <> String.Empty And Cmb_Filter1.Text <> DType0 And Cmb_Filter1.Text <> "<>" _
+                And Cmb_Filter1.Text <> "Like" And Cmb_Filter1.Text <> "Not Like" Then
+                    FilArray(0).Caption = FilArray(0).Caption & TermSQL & F_1 & "@V_1"
+                    If Cmb_Filter2.Text <> String.Empty And Cmb_Filter2.Text <> DType0 Or Cmb_Filter3.Text <> String.Empty _
+                    And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
+                ElseIf Cmb_Filter1.Text = "<>" Or Cmb_Filter1.Text = "Like" Or Cmb_Filter1.Text = "Not Like" Then
+                    If F_1 <> "<> Null" Then F_1 = Strings.Left(F_1, Len(F_1) - 1)
+                    FilArray(0).Caption = FilArray(0).Caption & TermSQL & F_1 & "@V_1"
+                    If Cmb_Filter2.Text <> String.Empty And Cmb_Filter2.Text <> DType0 Or Cmb_Filter3.Text <> String.Empty _
+                    And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
                 End If
-            Next
-        End If
 
-
-        Dim ResDS As New BackupDataSet(Main.GetFilePath)
-
-
-        ResDS.Tables("Faculty").Columns(DType7).ColumnName = DType6
-        Main.SetStatusMessage(CSRes)
-        If Cmb_Filter1.Text = DType0 And Cmb_Filter1_Crit.Text <> String.Empty Then
-            Dim TabRow As DataRow
-
-            Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
-            For Each TabRow In ReportResult.Tables("Faculty").Rows
-                If TabRow(DType20) = Cmb_Filter1_Crit.Text Then ResDS.Tables("Faculty").ImportRow(TabRow)
-                Main.UpdateProgressBar(0)
-                If Main.StopLoop = True Then
-                    Main.ResetProgressBar()
-                    Main.ClearStatusMessage()
-                    ReportResult.Dispose()
-                    Main.BusyState = False
-                    Main.StopLoop = False
-                    Exit Sub
+                If Cmb_Filter2.Text <> String.Empty And Cmb_Filter2.Text <> DType0 And Cmb_Filter2.Text <> "<>" _
+                And Cmb_Filter2.Text <> "Like" And Cmb_Filter2.Text <> "Not Like" Then
+                    FilArray(0).Caption = FilArray(0).Caption & StudySQL & F_2 & "@V_2"
+                    If Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
+                ElseIf Cmb_Filter2.Text = "<>" Or Cmb_Filter2.Text = "Like" Or Cmb_Filter2.Text = "Not Like" Then
+                    If F_2 <> "<> Null" Then F_2 = Strings.Left(F_2, Len(F_2) - 1)
+                    FilArray(0).Caption = FilArray(0).Caption & StudySQL & F_2 & "@V_2"
+                    If Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 Then FilArray(0).Caption = FilArray(0).Caption & AddLO
                 End If
-            Next
-            ReportResult = ResDS
-        ElseIf Cmb_Filter2.Text = DType0 And Cmb_Filter2_Crit.Text <> String.Empty Then
-            Dim TabRow As DataRow
-            Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
-            For Each TabRow In ReportResult.Tables("Faculty").Rows
-                If TabRow(DType20) = Cmb_Filter2_Crit.Text Then ResDS.Tables("Faculty").ImportRow(TabRow)
-                Main.UpdateProgressBar(0)
-                If Main.StopLoop = True Then
-                    Main.ResetProgressBar()
-                    Main.ClearStatusMessage()
-                    ReportResult.Dispose()
-                    Main.BusyState = False
-                    Main.StopLoop = False
-                    Exit Sub
-                End If
-            Next
-            ReportResult = ResDS
-        ElseIf Cmb_Filter3.Text = DType0 And Cmb_Filter3_Crit.Text <> String.Empty Then
-            Dim TabRow As DataRow
-            Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
-            For Each TabRow In ReportResult.Tables("Faculty").Rows
-                If TabRow(DType20) = Cmb_Filter3_Crit.Text Then ResDS.Tables("Faculty").ImportRow(TabRow)
-                Main.UpdateProgressBar(0)
-                If Main.StopLoop = True Then
-                    Main.ResetProgressBar()
-                    Main.ClearStatusMessage()
-                    ReportResult.Dispose()
-                    Main.BusyState = False
-                    Main.StopLoop = False
-                    Exit Sub
-                End If
-            Next
-            ReportResult = ResDS
-        End If
-        Main.SetStatusMessage(FBLRes)
 
-        With ReportResult.Tables("Faculty").Columns
-            .Remove("ID")
-            .Remove("Remarks")
-            .Remove(DType26)
-            .Remove(DType27)
-        End With
-        With ReportResult.Tables("Modules").Columns
-            .Remove("ID")
-            .Remove(DType18)
-        End With
-        DG_Misc.DataSource = ReportResult.Tables(Tab_Name)
-        Main.ClearStatusMessage()
-        Main.ResetProgressBar()
-        Main.Refresh()
-        Main.BusyState = False
+                If Cmb_Filter3.Text <> String.Empty And Cmb_Filter3.Text <> DType0 And Cmb_Filter3.Text <> "<>" _
+                And Cmb_Filter3.Text <> "Like" And Cmb_Filter3.Text <> "Not Like" Then
+                    FilArray(0).Caption = FilArray(0).Caption & SemSQL & F_3 & "@V_3"
+                ElseIf Cmb_Filter3.Text = "<>" Or Cmb_Filter3.Text = "Like" Or Cmb_Filter3.Text = "Not Like" Then
+                    If F_3 <> "<> Null" Then F_3 = Strings.Left(F_3, Len(F_3) - 1)
+                    FilArray(0).Caption = FilArray(0).Caption & SemSQL & F_3 & "@V_3"
+                End If
+
+                FilArray(0).Caption = FilArray(0).Caption & SclB
+            End If
+
+            Main.UpdateProgressBar(70)
+            FilArray(0).Value = Tab_Name
+            ReportResult = Main.Fill_Dataset(FilArray, Nothing, {New SqlClient.SqlParameter("@V_1", V_1), New SqlClient.SqlParameter("@V_2", V_2), New SqlClient.SqlParameter("@V_3", V_3)})
+            Main.UpdateProgressBar(100)
+            If CB_GP.Checked Then
+                Dim GPARow As DataRow
+                ReportResult.Tables("Faculty").Columns(DType7).ColumnName = DType6
+                Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
+                Main.SetStatusMessage("Calculating GPA for " & ReportResult.Tables("Faculty").Rows.Count & " students.")
+                For Each GPARow In ReportResult.Tables("Faculty").Rows
+                    Dim GradeReturn As Main.GpaResult = Main.Calc_GPA(GPARow(DType12), GPARow("Programme_ID"))
+                    GPARow(DType18) = GradeReturn.MarginLeft
+                    GPARow(DType19) = GradeReturn.MarginTop
+                    GPARow(DType20) = GradeReturn.PaperName
+                    GPARow(DType6) = Main.GetDate(GPARow(DType21))
+                    Main.SetStatusMessage(SGPMessage & ReportResult.Tables("Faculty").Rows.IndexOf(GPARow) + 1 & SepOfDates & ReportResult.Tables("Faculty").Rows.Count & " students.")
+                    Main.UpdateProgressBar(0)
+                    If Main.StopLoop = True Then
+                        Main.ResetProgressBar()
+                        Main.ClearStatusMessage()
+                        ReportResult.Dispose()
+                        Main.BusyState = False
+                        Main.StopLoop = False
+                        ReportResult.Clear()
+                        Exit Sub
+                    End If
+                Next
+            End If
+
+
+            Dim ResDS As New BackupDataSet(Main.GetFilePath)
+
+
+            ResDS.Tables("Faculty").Columns(DType7).ColumnName = DType6
+            Main.SetStatusMessage(CSRes)
+            If Cmb_Filter1.Text = DType0 And Cmb_Filter1_Crit.Text <> String.Empty Then
+                Dim TabRow As DataRow
+
+                Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
+                For Each TabRow In ReportResult.Tables("Faculty").Rows
+                    If TabRow(DType20) = Cmb_Filter1_Crit.Text Then ResDS.Tables("Faculty").ImportRow(TabRow)
+                    Main.UpdateProgressBar(0)
+                    If Main.StopLoop = True Then
+                        Main.ResetProgressBar()
+                        Main.ClearStatusMessage()
+                        ReportResult.Dispose()
+                        Main.BusyState = False
+                        Main.StopLoop = False
+                        Exit Sub
+                    End If
+                Next
+                ReportResult = ResDS
+            ElseIf Cmb_Filter2.Text = DType0 And Cmb_Filter2_Crit.Text <> String.Empty Then
+                Dim TabRow As DataRow
+                Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
+                For Each TabRow In ReportResult.Tables("Faculty").Rows
+                    If TabRow(DType20) = Cmb_Filter2_Crit.Text Then ResDS.Tables("Faculty").ImportRow(TabRow)
+                    Main.UpdateProgressBar(0)
+                    If Main.StopLoop = True Then
+                        Main.ResetProgressBar()
+                        Main.ClearStatusMessage()
+                        ReportResult.Dispose()
+                        Main.BusyState = False
+                        Main.StopLoop = False
+                        Exit Sub
+                    End If
+                Next
+                ReportResult = ResDS
+            ElseIf Cmb_Filter3.Text = DType0 And Cmb_Filter3_Crit.Text <> String.Empty Then
+                Dim TabRow As DataRow
+                Main.InitialiseProgressBar(ReportResult.Tables("Faculty").Rows.Count, 0, 1)
+                For Each TabRow In ReportResult.Tables("Faculty").Rows
+                    If TabRow(DType20) = Cmb_Filter3_Crit.Text Then ResDS.Tables("Faculty").ImportRow(TabRow)
+                    Main.UpdateProgressBar(0)
+                    If Main.StopLoop = True Then
+                        Main.ResetProgressBar()
+                        Main.ClearStatusMessage()
+                        ReportResult.Dispose()
+                        Main.BusyState = False
+                        Main.StopLoop = False
+                        Exit Sub
+                    End If
+                Next
+                ReportResult = ResDS
+            End If
+            Main.SetStatusMessage(FBLRes)
+
+            With ReportResult.Tables("Faculty").Columns
+                .Remove("ID")
+                .Remove("Remarks")
+                .Remove(DType26)
+                .Remove(DType27)
+            End With
+            With ReportResult.Tables("Modules").Columns
+                .Remove("ID")
+                .Remove(DType18)
+            End With
+            DG_Misc.DataSource = ReportResult.Tables(Tab_Name)
+            Main.ClearStatusMessage()
+            Main.ResetProgressBar()
+            Main.Refresh()
+            Main.BusyState = False
+        Finally
+            Main.ResetProgressBar()
+            Main.BusyState = False
+        End Try
     End Sub
 
     Private Sub Misc_Reports_Closing(ByVal Sender As Object, ByVal e As System.EventArgs)
@@ -348,17 +350,21 @@ SetFilter_3:
     Private Sub Cmb_Base_SelectedIndexChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Base.SelectedIndexChanged
         If Cmb_Base.Text = "Faculty" Then
             Tab_Name = "Faculty"
+            TempTab = "[Faculty]"
             CB_GP.Enabled = True
         ElseIf Cmb_Base.Text = "Students" Then
             Tab_Name = "Temp_Report_1"
+            TempTab = "[Students]"
             CB_GP.Enabled = False
             GoTo Students_Base
         ElseIf Cmb_Base.Text = "Module" Then
             Tab_Name = "Modules"
+            TempTab = "[Modules]"
             CB_GP.Enabled = False
             GoTo Module_Base
         Else
             Tab_Name = "Student Summary"
+            TempTab = "[Student_Summary]"
             CB_GP.Enabled = False
             GoTo Summary_Base
         End If
@@ -585,7 +591,7 @@ Summary_Base:
                 CB_GP.Checked = True
                 CB_GP.Enabled = False
             ElseIf TermSQL <> String.Empty Then
-                Dim CurAd As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select " & TermSQL & " From " & Tab_Name, CurProg)
+                Dim CurAd As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select " & TermSQL & " From " & TempTab, CurProg)
                 Dim CurTab As DataTable = New DataTable
                 CurAd.Fill(CurTab)
                 Cmb_Filter1_Crit.DataSource = CurTab
@@ -619,7 +625,7 @@ Summary_Base:
                 CB_GP.Checked = True
                 CB_GP.Enabled = False
             ElseIf StudySQL <> String.Empty Then
-                Dim CurAd As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select " & StudySQL & " From " & Tab_Name, CurProg)
+                Dim CurAd As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select " & StudySQL & " From " & TempTab, CurProg)
                 Dim CurTab As DataTable = New DataTable
                 CurAd.Fill(CurTab)
                 Cmb_Filter2_Crit.DataSource = CurTab
@@ -653,7 +659,7 @@ Summary_Base:
                 CB_GP.Checked = True
                 CB_GP.Enabled = False
             ElseIf SemSQL <> String.Empty Then
-                Dim CurAd As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select " & SemSQL & " From " & Tab_Name, CurProg)
+                Dim CurAd As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("Select " & SemSQL & " From " & TempTab, CurProg)
                 Dim CurTab As DataTable = New DataTable
                 CurAd.Fill(CurTab)
                 Cmb_Filter3_Crit.DataSource = CurTab
@@ -798,7 +804,7 @@ LoadFil_1:
         With TempTextBox
             .Dock = DockStyle.Fill
             .Multiline = True
-            .Text = DG_Misc.CurrentCell.Value
+            .Text = Convert.ToString(DG_Misc.CurrentCell.Value)
             .Enabled = False
         End With
 

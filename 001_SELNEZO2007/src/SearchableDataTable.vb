@@ -20,7 +20,7 @@ Public NotInheritable Class SearchableDataTable
         Dim Recs As Int64 = 0
         Try
             While Recs < Me.Rows.Count
-                If Me.Rows(Recs)(Colcode) = Codval Then
+                If Not IsDBNull(Me.Rows(Recs)(Colcode)) AndAlso Me.Rows(Recs)(Colcode) = Codval Then
                     FindRowByColumn.Label = CStr(Me.Rows(Recs)(Colttl))
                     FindRowByColumn.Ticks = Recs
                     Exit Function

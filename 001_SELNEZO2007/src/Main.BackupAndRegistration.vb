@@ -56,8 +56,11 @@ Partial Public Class Main
         If dlg = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Me.SetStatusMessage(My.Resources.Language.DELETING_OLD_DATA_FROM_DATABASE)
         Try
-            Me.ClearTable(ds)
+            c.Open()
+            tr = c.BeginTransaction
+            Me.ClearTable(ds, tr)
         Catch
+            c.Close()
             MessageDialogs.DisplayError(My.Resources.Language.ERROR_UPDATING_DATABASE, MessageDialogs.ErrorTypes.Information)
             Me.ClearStatusMessage()
             Me.ProgressBar.Visible = False
@@ -79,7 +82,6 @@ Partial Public Class Main
 
         Dim C3 As New SqlClient.SqlConnection(Me.ConnectionSource)
         C3.Open()
-        tr = C3.BeginTransaction
 
 
         Try

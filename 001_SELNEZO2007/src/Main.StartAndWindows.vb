@@ -115,14 +115,17 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Deletes every row of each database table that the data set has a table for, before a
-    ''' restore writes the dump's rows in. The emptied tables are left in the data set.
+    ''' restore writes the dump's rows in, inside the restore's Transaction, so that a failed restore
+    ''' rolls the deletes back. The emptied tables are left in the data set.
     ''' </summary>
-    Public Sub ClearTable(ByVal Data As DataSet)
-        Dim Adapter As New SqlDataAdapter(String.Empty, CStr(ConnectionSource))
+    Public Sub ClearTable(ByVal Data As DataSet, ByVal Transaction As SqlTransaction)
+        Dim Adapter As New SqlDataAdapter(String.Empty, Transaction.Connection)
+        Adapter.SelectCommand.Transaction = Transaction
         For Each Table As DataTable In Data.Tables
             Adapter.SelectCommand.CommandText = "SELECT * FROM [" & Table.TableName.Replace("]", "]]") & "]"
             Adapter.Fill(Table)
             GetAdaptorCommands(Adapter)
+            Adapter.DeleteCommand.Transaction = Transaction
             For Each Row As DataRow In Table.Rows
                 Row.Delete()
             Next

@@ -154,18 +154,18 @@ Partial Public Class Main
 
     ''' <summary>
     ''' The total mark of a student in a subject, blended as Score_Input does: the score keeps
-    ''' (100 - Subject_Mark)% and the Mark stored for the student and subject adds Subject_Mark%.
-    ''' Score 60, Mark 80 and Subject_Mark 25 give 45 + 20 = 65. With no stored row the score
+    ''' (100 - Weight)% and the Mark stored for the student and subject adds the subject's Weight%.
+    ''' Score 60, Mark 80 and Weight 25 give 45 + 20 = 65. With no stored row the score
     ''' stands alone.
     ''' </summary>
     Public Function Calc_Mark(ByVal Student_ID As String, ByVal Subject_ID As String, ByVal Enrolled_ID As String, ByVal Score_Type As String, ByVal Score As Single) As Integer
-        Dim Adapter As New SqlDataAdapter("SELECT Subject_Mark, Mark FROM Student_Subject WHERE Student_ID = @StudentID AND Subject_ID = @SubjectID", CStr(ConnectionSource))
+        Dim Adapter As New SqlDataAdapter("SELECT Subject.Weight, Student_Subject.Mark FROM Student_Subject INNER JOIN Subject ON Subject.ID = Student_Subject.Subject_ID WHERE Student_Subject.Student_ID = @StudentID AND Student_Subject.Subject_ID = @SubjectID", CStr(ConnectionSource))
         Dim Marks As New DataTable
         Adapter.SelectCommand.Parameters.AddWithValue("@StudentID", Student_ID)
         Adapter.SelectCommand.Parameters.AddWithValue("@SubjectID", Subject_ID)
         Adapter.Fill(Marks)
         If Marks.Rows.Count = 0 Then Return CInt(Score)
-        Return CInt(Score * (100 - Marks.Rows(0)("Subject_Mark")) / 100 + Marks.Rows(0)("Mark") * Marks.Rows(0)("Subject_Mark") / 100)
+        Return CInt(Score * (100 - Marks.Rows(0)("Weight")) / 100 + Marks.Rows(0)("Mark") * Marks.Rows(0)("Weight") / 100)
     End Function
 
     ''' <summary>

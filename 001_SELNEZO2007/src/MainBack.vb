@@ -272,7 +272,7 @@ NextUnit:
                                 ProgressStatus = String.Empty
                             End Try
 
-                            If ProgressStatus <> StringLookup.GetString(707911300) AndAlso Not Status.IsActive AndAlso Not HasCompletedPrerequisite(CStr(StudentRow(StringLookup.GetString(707897805))), CStr(ProgressRow(StringLookup.GetString(707897831)))) Then
+                            If ProgressStatus <> StringLookup.GetString(707911300) AndAlso Not HasCompletedPrerequisite(CStr(StudentRow(StringLookup.GetString(707897805))), CStr(ProgressRow(StringLookup.GetString(707897831)))) Then
                                 RowIndex = -1
                                 RowIndex = CInt(_store.FindValue(StringLookup.GetString(707898647), StringLookup.GetString(707897805), StringLookup.GetString(707897805), CStr(StudentRow(StringLookup.GetString(707897805)))).Ticks)
                                 If RowIndex <> -1 Then

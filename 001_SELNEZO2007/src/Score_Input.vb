@@ -156,7 +156,7 @@ Public Class Score_Input
                 Exit Sub
             End If
         Else
-            Dim Score_Adapter3 As New SqlClient.SqlDataAdapter("SELECT * FROM Student_Subject ORDER BY Student_ID ASC", Local_Connection)
+            Dim Score_Adapter3 As New SqlClient.SqlDataAdapter("SELECT * FROM Subject", Local_Connection)
             Dim score_index As Long = -1
             Dim Value As Single = 0
             Dim Pass_Mark As Integer = 0
@@ -166,7 +166,7 @@ Public Class Score_Input
             Dim Score_Error As Boolean
             ' Commits the pending edit from the bound controls before the rows are read.
             Score_Bind.EndEdit()
-            Score_Adapter3.Fill(dscore.Tables("Student_Table"))
+            Score_Adapter3.Fill(dscore.Tables("Subject"))
             Dim Row_Position As Integer = 0
             Try
                 Score_Bind.Position = 0
@@ -174,11 +174,11 @@ Public Class Score_Input
             Score_Error = False
             While Row_Position < Score_Bind.CurrencyManager.Count
 
-                ' The row matched by Subject_ID supplies the weight (Subject_Mark) and the pass
-                ' line (Pass_Mark).
-                score_index = dscore.Find("Student_Table", "Subject_ID", "Subject_ID", dscore.Tables("Student_Subject").Rows(Score_Bind.Position).Item("Subject_ID")).Ticks
+                ' The subject whose ID is the row's Subject_ID supplies the weight (Weight) and the
+                ' pass line (Pass_Mark).
+                score_index = dscore.Find("Subject", "ID", "ID", dscore.Tables("Student_Subject").Rows(Score_Bind.Position).Item("Subject_ID")).Ticks
 
-                Value = dscore.Tables("Student_Table").Rows(score_index).Item("Subject_Mark")
+                Value = dscore.Tables("Subject").Rows(score_index).Item("Weight")
                 With CType(Score_Bind.Current, DataRowView)
                     Try
                         ' A score that will not convert counts as 0 and sets Score_Error, so no
@@ -194,11 +194,11 @@ Public Class Score_Input
                         New_Value = 0
                     End Try
                 End With
-                Pass_Mark = dscore.Tables("Student_Table").Rows(score_index).Item("Pass_Mark")
+                Pass_Mark = dscore.Tables("Subject").Rows(score_index).Item("Pass_Mark")
                 Try
                     If CType(Score_Bind.Current, DataRowView).Item("Score") = 0 Or CType(Score_Bind.Current, DataRowView).Item("Score") > 0 Then
-                        ' Weighted blend: Score keeps (100 - Subject_Mark)% and Mark adds
-                        ' Subject_Mark%. Example: Score 60, Mark 80, Subject_Mark 25 gives 45 + 20
+                        ' Weighted blend: Score keeps (100 - Weight)% and Mark adds
+                        ' Weight%. Example: Score 60, Mark 80, Weight 25 gives 45 + 20
                         ' = 65, rounded to a whole number.
                         Blended_Mark = (CInt(Old_Value) * (100 - Value) / 100) + (CInt(New_Value) * (Value / 100))
                         If Score_Error = False Then

@@ -32,10 +32,12 @@ Public Class Test_Score
             Exit Sub
         End Try
         Dim _Yuzdelik As Integer = 0
+        Dim ConvertAnswer As DialogResult = DialogResult.No
         If Me.BaseTextBox.Text <> String.Empty AndAlso Me.BaseTextBox.Text <> 100 And Me.ScoreTextBox.Text <> String.Empty AndAlso _Base <> 0 Then
-            ' Converts to a percentage, e.g. score 45 on base 50 gives 90.
+            ' Asks first; on Yes converts to a percentage, e.g. score 45 on base 50 gives 90.
             _Yuzdelik = Me.ScoreTextBox.Text / Me.BaseTextBox.Text * 100
-            Dialogs.Show_Message("Yüzde Hesaplansın Mı ?", 3, 0, False, DialogResult.OK)
+            Dialogs.Show_Message("Yüzde Hesaplansın Mı ?", 3, 0, True, ConvertAnswer)
+            If ConvertAnswer = DialogResult.No Then Exit Sub
             Me.ScoreTextBox.Text = _Yuzdelik
             ' With the base set back to 100, the next validation of either box will not convert
             ' the score again.

@@ -475,6 +475,8 @@ Project: ' PROJECT CRITERIA EXPORT ROUTINE
             ' Define what is to be done
             If ExportItemsListBox.SelectedItems(j) = "Contingency Factors" Then
                 ExportItem_Index(j) = "tbl_Contingency_Factors"
+            ElseIf ExportItemsListBox.SelectedItems(j) = "Project Factors" Then
+                ExportItem_Index(j) = "tbl_Project_Factors"
             ElseIf ExportItemsListBox.SelectedItems(j) = "Project Configurations" Then
                 ExportItem_Index(j) = "tbl_Budget_Master"
             ElseIf ExportItemsListBox.SelectedItems(j) = "Station Criteria" Then

@@ -28,7 +28,7 @@ Public NotInheritable Class ReportLayout
     
     Public Overrides Property FullResourceName() As String
         Get
-            Return "Receivers_BlankAddress.rpt"
+            Return "SELNEZO2007.Receivers_BlankAddress.rpt"
         End Get
         Set
             'Do nothing

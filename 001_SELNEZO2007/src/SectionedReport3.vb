@@ -25,7 +25,7 @@ Public NotInheritable Class SectionedReport3
     End Property
     Public Overloads Overrides Property FullResourceName() As String
         Get
-            Return "SELNEZO2007.Rpt.rpt9000.rpt"
+            Return "SELNEZO2007.rpt9000.rpt"
         End Get
         Set(ByVal Value As String)
             ' Do nothing
